@@ -1,0 +1,54 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents AutoNote As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents TTBFcheck As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents Ft2kcomContainer As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebExportButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SavingToWebLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents WebMicListGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents WebMicSettingGrid As ComponentFactory.Krypton.Toolkit.KryptonDataGridView
+    Friend WithEvents WebProgressBar As ExtendedDotNET.Controls.Progress.ProgressBar
+    Friend WithEvents KryptonSplitContainer1 As ComponentFactory.Krypton.Toolkit.KryptonSplitContainer
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents WebDownList As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents ExperimentLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents LoadWebSettingConfirm As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents InternetAccess As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CheckInternetLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents SixShiftGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents SixShiftHzLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents SixShiftHzTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents RptDirGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents KryptonHeaderGroup20 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents SixGroup1 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents Fm50Rpt10 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt9 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt8 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt7 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt6 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Fm50Rpt1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents StoreRotPos As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents StoreRotMem As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents MemDispTxt As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents MemDispNum As ComponentFactory.Krypton.Toolkit.KryptonRadioButton
+    Friend WithEvents RotMemName As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents RotMem4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents RotMem3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents RotMem2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents RotMem1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents GotoDegrees As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents RotGoDegrees As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonGroup2 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+    Friend WithEvents RotAbort As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents HotKeysTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents KryptTabHotKeys As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents SysHotKeysReg As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VK1 As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents KryptonGroup3 As ComponentFactory.Krypton.Toolkit.KryptonGroup
+End Class

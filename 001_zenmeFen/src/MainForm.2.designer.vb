@@ -1,0 +1,53 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents Skin2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Skin4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Skin3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Skin6 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents Skin5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SpeechEngineGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents SayLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents RateOfSpeechBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents VoxOptions As ComponentFactory.Krypton.Toolkit.KryptonComboBox
+    Friend WithEvents SayModeButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SaySignalButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SayFreqButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SayTestButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LanguageButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents RestoreFactoryDefaultGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents LostProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents LostButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents FrequencyReadoutGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents FontListBox As ComponentFactory.Krypton.Toolkit.KryptonListBox
+    Friend WithEvents VfoColorButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents ApplyFontButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SampleFontLabel As System.Windows.Forms.Label
+    Friend WithEvents CharType1Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MainSubVfoGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents DialedGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents KryptonHeaderGroup1 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents PwrTxTabGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents RFgroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents TxGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents VoicePlaybackGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents AntennaGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents SendGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents GraphDispModeGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents MemoriesGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents EqOffGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents TxBandwidthGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents MicSelGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents DvkTxLvlTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents DvkMonLvlTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents MonitorTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents MicGainCursor As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents ProcLevelCursor As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents RfTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents EqualizerOffButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MonitorCheckButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AntButton4 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AntButton3 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AntButton2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AntButton1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+End Class

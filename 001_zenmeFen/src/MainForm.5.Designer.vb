@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents CwPlayButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwPlayButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwPlayButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwPlayButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwPlayButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonHeaderGroup8 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents CwTextPlayGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents CwMsgPlayButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonHeaderGroup7 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents CwTypeMem1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwTypeMem5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwTypeMem4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwTypeMem3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwTypeMem2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwMessage1 As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents CwMessage2 As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents CwMessage5 As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents CwMessage4 As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents CwMessage3 As ComponentFactory.Krypton.Toolkit.KryptonMaskedTextBox
+    Friend WithEvents DvMem5Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents DvMem4Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents DvMem3Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents DvMem2Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents DvMem1Button As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LMButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LMButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LMButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LMButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents LMButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents AbortRepeatButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BKINRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RepeatVoiceKeyerButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents VoiceDelay As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents VoiceSelector As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents DvkTxLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents DelaySecLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents DvkMonLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents RecallMemListBox As ComponentFactory.Krypton.Toolkit.KryptonCheckedListBox
+    Friend WithEvents AutoIncMemCheckBox As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents B_1002900 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents B_0503000 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents B_0003000 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents B_4002600 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents B_3002700 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents B_2002800 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents BandWidthSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+End Class

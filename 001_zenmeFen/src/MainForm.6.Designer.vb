@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents BandSelButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonHeaderGroup4 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents BandSelButton10 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton9 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton8 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton7 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton6 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandSelButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandUpButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents BandDownButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VfoAtoVfoBbutton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VfoBtoVfoAbutton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SwapVfoButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemoryToVfoAButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VfoAtoMemoryButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VMbutton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents VMbutton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemoryUpButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemoryDownButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents QSbutton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents QRutton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemoryReadButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemoryWriteButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemCopyToBButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemCopyToAButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MemFreqLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents MemModeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents MemoryChannel As ComponentFactory.Krypton.Toolkit.KryptonNumericUpDown
+    Friend WithEvents FastButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents LockButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents LSBbutton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents USBbutton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RtxModeSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents Cw2Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents Cw1Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RttylButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents FmButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AmButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents FmnButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents PktfButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents PktlButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents PktuButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RttyuButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+End Class

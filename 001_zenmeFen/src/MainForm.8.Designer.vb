@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents AlcRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CmpRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SwrRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents VdRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents IdRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents MainSubSignalButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents ValueDisplayButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents PercDisplayButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents HoldRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents MeterTypeButton2 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents MeterTypeButton1 As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents TermTabPage As TabPage
+    Friend WithEvents KrypTabTerm As ComponentFactory.Krypton.Toolkit.KryptonPanel
+    Friend WithEvents RxValuesGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents TempPresetGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents TxValuesGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents TxTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents SendButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SaveButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SaveButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SaveButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SaveButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SendButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SendButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents SendButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents RxTextBox As ComponentFactory.Krypton.Toolkit.KryptonRichTextBox
+    Friend WithEvents PresetTextBox As ComponentFactory.Krypton.Toolkit.KryptonTextBox
+    Friend WithEvents KryptonLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents KryptonLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents CatTerminaGroupBox As GroupBox
+    Friend WithEvents EnableCatTerminalButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents ButtonSpecHeaderGroup1 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup2 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents ButtonSpecHeaderGroup3 As ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup
+    Friend WithEvents CwBfoSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents CwAutoBfoButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CwLsbBfoButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CwUsbBfoButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CwPitchDispButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CwFreqDispButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents CwReadoutSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents ProsignButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents CwCodeButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents QuickSplitTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents ClarTrackBar As XComponent.SliderBar.MACTrackBar
+    Friend WithEvents RfGainTrackBar As XComponent.SliderBar.MACTrackBar
+End Class

@@ -1,0 +1,50 @@
+Partial Class MainForm
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Friend WithEvents APFbutton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents OffAgcButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents FastAgcButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents MidAgcButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SlowAgcButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AgcSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents AgcCurveRadioButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AgcPeakLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents AgcDelayLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents AgcLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents AgcLabel2 As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents SharpButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SoftButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SSBdspShapeSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents GentleButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents MediumButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SteepButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents SSBdspSlopeSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents ShapeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents SlopeLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents IpoButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents Amp2Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents Amp1Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RxAmpSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents Att18Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents Att12Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents Att6Button As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents AttOffButton As ComponentFactory.Krypton.Toolkit.KryptonCheckButton
+    Friend WithEvents RxAttSet As ComponentFactory.Krypton.Toolkit.KryptonCheckSet
+    Friend WithEvents UsbCarLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents LsbCarLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents UsbRxCarrierLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents LsbRxCarrierLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents ProcEqualizerOffButton As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents ViewEqSet As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents KryptonHeaderGroup9 As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents IncludeAFrecall As ComponentFactory.Krypton.Toolkit.KryptonCheckBox
+    Friend WithEvents FreqUpDownGroup As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup
+    Friend WithEvents PlusButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton7 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton6 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton5 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton4 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton3 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton2 As ComponentFactory.Krypton.Toolkit.KryptonButton
+    Friend WithEvents MinusButton1 As ComponentFactory.Krypton.Toolkit.KryptonButton
+End Class
