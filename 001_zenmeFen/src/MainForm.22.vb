@@ -398,7 +398,7 @@ Partial Public Class MainForm
             ' Only lines from the header to the last menu are read back. Each is a reply saved by
             ' the download and is sent unchanged as a set command, with WriteLine adding the ";"
             ' terminator.
-            If Mid(Setting(0), 1, 17) = "#ZenmeFen 40 SET : " Then 'Check version to compare to the current one
+            If Mid(Setting(0), 1, 19) = "#ZenmeFen 40 SET : " Then 'Check version to compare to the current one
                 For i = 1 To SettingMaxMenu
                     MenuProgressBar.Value = i
                     Setting(i) = sr.ReadLine()
@@ -407,7 +407,7 @@ Partial Public Class MainForm
                 sr.Close()
                 ' Strips the header prefix, leaving the rig name and date for the confirmation
                 ' prompt.
-                Setting(0) = Mid(Setting(0), 18, Len(Setting(0)) - 17)
+                Setting(0) = Mid(Setting(0), 20, Len(Setting(0)) - 19)
 
                 ' Pre PEP version conversion code
                 If CurrentRtx.IndexOf("2000") > 0 And CurrentRtx.IndexOf("PEP") > 0 And Setting(0).IndexOf("PEP") <= 0 Then
@@ -570,14 +570,14 @@ Partial Public Class MainForm
 
             ' Read the first line
             Memory(0) = sr.ReadLine()
-            If Mid(Memory(0), 1, 17) = "#ZenmeFen 40 MEM : " Then
+            If Mid(Memory(0), 1, 19) = "#ZenmeFen 40 MEM : " Then
                 For i = 1 To 99
                     MemProgressBar.Value = i
                     Memory(i) = sr.ReadLine()
                 Next
                 sr.Close()
 
-                Memory(0) = Mid(Memory(0), 18, Len(Memory(0)) - 17)
+                Memory(0) = Mid(Memory(0), 20, Len(Memory(0)) - 19)
 
                 If MsgBox("Send " & Memory(0) & " to RTX ?", MsgBoxStyle.YesNo, "UPLOAD to RTX") = vbYes Then
 

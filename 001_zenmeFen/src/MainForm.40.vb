@@ -490,7 +490,7 @@ Partial Public Class MainForm
             strSnapshot(Nothing) = sr.ReadLine
             ' The header line is compared by its leading characters only. The model name and time
             ' after it are shown to the user but never checked against CurrentRtx.
-            myrtx = Mid(strSnapshot(Nothing), 1, 22)
+            myrtx = Mid(strSnapshot(Nothing), 1, 24)
             If myrtx = "#ZenmeFen 40 snapshot : " Then
 
                 For MyStep = 1 To 73
@@ -754,7 +754,7 @@ Partial Public Class MainForm
             filename = my_msg.FileName
             Dim sr As New StreamReader(filename)
             Dim myrtx As String
-            myrtx = Mid(sr.ReadLine(), 1, 24)
+            myrtx = Mid(sr.ReadLine(), 1, 26)
             If myrtx = "#ZenmeFen 40 RX setting : " Then
 
                 ' The lines are taken in file order, so presets 1 to 4 must stay in the order

@@ -405,7 +405,7 @@ Partial Public Class MainForm
             mFilePath = opendialogue.FileName
             mStreamReader = New StreamReader(mFilePath)
             MyDeviceOpcode(0) = mStreamReader.ReadLine()
-            If Mid(MyDeviceOpcode(0), 1, 33) = "#ZenmeFen 40 Band Stack Register : " Then
+            If Mid(MyDeviceOpcode(0), 1, 35) = "#ZenmeFen 40 Band Stack Register : " Then
                 For JJ = 1 To 477
                     StackProgressBar.Value = JJ
                     ' ReadLine returns Nothing past the end of the file, so a short file leaves
@@ -552,7 +552,7 @@ Partial Public Class MainForm
             mFilePath = opendialogue.FileName
             mStreamReader = New StreamReader(mFilePath)
             MyDeviceOpcode(0) = mStreamReader.ReadLine()
-            If Mid(MyDeviceOpcode(0), 1, 27) = "#ZenmeFen 40 Cw Keyer text : " Then
+            If Mid(MyDeviceOpcode(0), 1, 29) = "#ZenmeFen 40 Cw Keyer text : " Then
                 For JJ = 1 To 5
                     CwKeyerProgressBar.Value = JJ
                     MyDeviceOpcode(JJ) = mStreamReader.ReadLine()

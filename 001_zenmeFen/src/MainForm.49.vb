@@ -394,7 +394,7 @@ Partial Public Class MainForm
 
             ' ***** Check first line if it is a valid RTX file
             tempmenu(0) = r.ReadLine
-            If Mid(tempmenu(0), 1, 25) <> "#ZenmeFen 60 FULL BACKUP : " Then
+            If Mid(tempmenu(0), 1, 27) <> "#ZenmeFen 60 FULL BACKUP : " Then
                 ' wrong file type
             Else
                 ' ***** Read menu
