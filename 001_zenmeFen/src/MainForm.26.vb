@@ -141,7 +141,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub CarrierWaveShapeTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CarrierWaveShapeTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CarrierWaveShapeTrackBar.Scroll
         ' The slider position (0 to 3) is sent as is. Only the label translates it to
         ' milliseconds.
         RS232.WriteLine(CatCwWaveform & CarrierWaveShapeTrackBar.Value)

@@ -610,7 +610,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Same three-digit format as the data level handlers.
     ''' </summary>
-    Private Sub RttyLevelOutTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RttyLevelOutTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RttyLevelOutTrackBar.Scroll
         Dim RttyLevL As String
         RttyLevL = (RttyLevelOutTrackBar.Value).ToString.PadLeft(3, "0")
         RttyOutLabel.Text = (RttyLevL)

@@ -656,7 +656,7 @@ Partial Public Class MainForm
 #End Region
 #Region " ### ########## various ########## ### "
 
-    Private Sub BaudRateListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BaudRateListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaudRateListBox.SelectedIndexChanged
         ' The group is enabled by list position, not by the rate text. Reordering or inserting
         ' items in the baud list changes which rate unlocks it.
         If BaudRateListBox.SelectedIndex = 3 Then
@@ -668,7 +668,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SafeSettingCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SafeSettingCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SafeSettingCheckBox.CheckedChanged
         If SafeSettingCheckBox.Checked = True Then
             'option "LOCK" 
             My.Settings.SafeSettingPreset = True
@@ -679,7 +679,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub PowerDownCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PowerDownCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PowerDownCheckBox.CheckedChanged
         If PowerDownCheckBox.Checked = True Then
             My.Settings.PowerDownPreset = True
         Else
