@@ -170,9 +170,9 @@ Partial Public Class MainForm
     Private SixtyChannel(18) As SixtyChan
     Private FtOnFly(4) As FtCur ' Advance display
     ''' <summary>
-    ''' Declared upper bound 170 gives 171 slots, 0-170.
+    ''' Declared upper bound 176 gives 177 slots, 0-176.
     ''' </summary>
-    Private SettingMenu(170) As String ' factory setting menu, 170 entry
+    Private SettingMenu(176) As String ' factory setting menu, 176 entry
 
     Dim isDragPoint As Boolean = False
 

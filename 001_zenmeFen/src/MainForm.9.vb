@@ -544,10 +544,9 @@ Partial Public Class MainForm
                 ConnectProgressBar.Maximum = ConnectProgressBar.Maximum + SettingMaxMenu + MYKEYID10
                 LogRichTextBox.AppendText("Saving current RTX setting" & vbNewLine)
                 LogDisplayUpdate()
-                ' Since val starts at 148, the last branch always sets cmd to the plain number.
-                ' For example, 150 sends "EX150;". The raw reply is kept in SettingMenu under the
-                ' same menu number.
-                For val = 148 To SettingMaxMenu
+                ' The menu number is padded to three digits, e.g. 7 sends "EX007;". The raw reply
+                ' is kept in SettingMenu under the same menu number.
+                For val = 1 To SettingMaxMenu
                     LogRichTextBox.AppendText(val & " ")
                     LogDisplayUpdate()
                     If val < MYKEYID10 Then
