@@ -319,7 +319,7 @@ Partial Public Class MainForm
                     SetCatConstantEquFt2000()
                 Case "FT 2000 PEP"
                     SetCatConstantEquFt2000PEP()
-                Case "Ft 950"
+                Case "FT 950"
                     SetCatConstantEquFt950()
             End Select
 
