@@ -365,7 +365,7 @@ Partial Public Class MainForm
 
     Private Sub CwMsgStoreButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CwMsgStoreButton2.Click
         TimerCw.Enabled = False
-        RS232.WriteLine(CatCwMem1Type & "1")
+        RS232.WriteLine(CatCwMem2Type & "1")
         RS232.WriteLine("FK5")   'end measure
         RS232.WriteLine("FK2")   'start measure
         SwitchOffCwMsgStoreButtons()
@@ -374,7 +374,7 @@ Partial Public Class MainForm
 
     Private Sub CwMsgStoreButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CwMsgStoreButton3.Click
         TimerCw.Enabled = False
-        RS232.WriteLine(CatCwMem1Type & "1")
+        RS232.WriteLine(CatCwMem3Type & "1")
         RS232.WriteLine("FK5")   'end measure
         RS232.WriteLine("FK3")   'start measure
         SwitchOffCwMsgStoreButtons()
@@ -383,7 +383,7 @@ Partial Public Class MainForm
 
     Private Sub CwMsgStoreButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CwMsgStoreButton4.Click
         TimerCw.Enabled = False
-        RS232.WriteLine(CatCwMem1Type & "1")
+        RS232.WriteLine(CatCwMem4Type & "1")
         RS232.WriteLine("FK5")   'end measure
         RS232.WriteLine("FK4")   'start measure
         SwitchOffCwMsgStoreButtons()
