@@ -676,7 +676,7 @@ Partial Public Class MainForm
                     RS232.WriteLine("MD0A")    'pkt
                 End If
             Case 11
-                If PktfButton.Focused Then
+                If FmnButton.Focused Then
                     RS232.WriteLine("MD0B")    'pkt
                 End If
         End Select
