@@ -495,9 +495,9 @@ Partial Public Class MainForm
 
 		For i = 1 To 4
 
-			' Each preset must split into at least three comma fields: frequency, gain and
-			' bandwidth.
-			TmpStr = RxPreset(i).Split(",")
+			' The first comma field (contour on/off) is skipped, so the next three fields are
+			' frequency, gain and bandwidth.
+			TmpStr = Mid(RxPreset(i), InStr(RxPreset(i), ",") + 1).Split(",")
 			Rx(i) = TmpStr(0)
 			' Values are padded to two digits, so "5" becomes "05".
 			If Val(Rx(i)) < 10 Then
@@ -529,6 +529,10 @@ Partial Public Class MainForm
 
 		If CurrentRtx = "FT 2000" Or CurrentRtx = "FT 2000D" Then
 			SetCatConstantEquFt2000()
+		ElseIf CurrentRtx = "FT 2000 PEP" Or CurrentRtx = "FT 2000D PEP" Then
+			SetCatConstantEquFt2000PEP()
+		ElseIf CurrentRtx = "FT 9000" Then
+			SetCatConstantEquFt9000()
 		Else
 			SetCatConstantEquFt950()
 		End If
