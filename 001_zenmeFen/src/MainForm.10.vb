@@ -393,21 +393,21 @@ Partial Public Class MainForm
             Case 2300
                 behfreq = -4
             Case 2400
-                behfreq = 6
+                behfreq = 1
             Case 2500
-                behfreq = 12
+                behfreq = 7
             Case 2600
-                behfreq = 17
+                behfreq = 13
             Case 2700
-                behfreq = 23
+                behfreq = 18
             Case 2800
-                behfreq = 29
+                behfreq = 24
             Case 2900
-                behfreq = 35
+                behfreq = 30
             Case 3000
-                behfreq = 41
+                behfreq = 36
             Case 3100
-                behfreq = 47
+                behfreq = 42
             Case 3200
                 behfreq = 48
         End Select

@@ -69,8 +69,8 @@ Partial Public Class MainForm
                         TrackBarFreqLow.Value = 1
                     Case "05", 500
                         DisplayLowFreq.Text = 500
-                        ' This constant, like MYKEYID10, MYKEYID12 and MYKEYID17 below, serves
-                        ' only as a slider position equal to its value.
+                        ' This constant, like MYKEYID10 below, serves only as a slider position
+                        ' equal to its value.
                         TrackBarFreqLow.Value = MYKEYID15
                     Case "06", 600
                         DisplayLowFreq.Text = 600
@@ -181,28 +181,28 @@ Partial Public Class MainForm
                         TrackBarFreqHigh.Value = -4
                     Case "10", 2400
                         DisplayHighFreq.Text = 2400
-                        TrackBarFreqHigh.Value = 6
+                        TrackBarFreqHigh.Value = 1
                     Case "11", 2500
                         DisplayHighFreq.Text = 2500
-                        TrackBarFreqHigh.Value = MYKEYID12
+                        TrackBarFreqHigh.Value = 7
                     Case "12", 2600
                         DisplayHighFreq.Text = 2600
-                        TrackBarFreqHigh.Value = MYKEYID17
+                        TrackBarFreqHigh.Value = 13
                     Case "13", 2700
                         DisplayHighFreq.Text = 2700
-                        TrackBarFreqHigh.Value = 23
+                        TrackBarFreqHigh.Value = 18
                     Case "14", 2800
                         DisplayHighFreq.Text = 2800
-                        TrackBarFreqHigh.Value = 29
+                        TrackBarFreqHigh.Value = 24
                     Case "15", 2900
                         DisplayHighFreq.Text = 2900
-                        TrackBarFreqHigh.Value = 35
+                        TrackBarFreqHigh.Value = 30
                     Case "16", 3000
                         DisplayHighFreq.Text = 3000
-                        TrackBarFreqHigh.Value = 41
+                        TrackBarFreqHigh.Value = 36
                     Case "17", 3100
                         DisplayHighFreq.Text = 3100
-                        TrackBarFreqHigh.Value = 47
+                        TrackBarFreqHigh.Value = 42
                     Case "18", 3200
                         DisplayHighFreq.Text = 3200
                         TrackBarFreqHigh.Value = 48

@@ -164,28 +164,28 @@ Partial Public Class MainForm
 				TrackBarFreqHigh.Value = -4
 			Case "10"
 				DisplayHighFreq.Text = 2400
-				TrackBarFreqHigh.Value = 6
+				TrackBarFreqHigh.Value = 1
 			Case "11"
 				DisplayHighFreq.Text = 2500
-                TrackBarFreqHigh.Value = MYKEYID12
+                TrackBarFreqHigh.Value = 7
 			Case "12"
 				DisplayHighFreq.Text = 2600
-                TrackBarFreqHigh.Value = MYKEYID17
+                TrackBarFreqHigh.Value = 13
 			Case "13"
 				DisplayHighFreq.Text = 2700
-				TrackBarFreqHigh.Value = 23
+				TrackBarFreqHigh.Value = 18
 			Case "14"
 				DisplayHighFreq.Text = 2800
-				TrackBarFreqHigh.Value = 29
+				TrackBarFreqHigh.Value = 24
 			Case "15"
 				DisplayHighFreq.Text = 2900
-				TrackBarFreqHigh.Value = 35
+				TrackBarFreqHigh.Value = 30
 			Case "16"
 				DisplayHighFreq.Text = 3000
-				TrackBarFreqHigh.Value = 41
+				TrackBarFreqHigh.Value = 36
 			Case "17"
 				DisplayHighFreq.Text = 3100
-				TrackBarFreqHigh.Value = 47
+				TrackBarFreqHigh.Value = 42
 			Case "18"
 				DisplayHighFreq.Text = 3200
                 TrackBarFreqHigh.Value = 48
@@ -356,28 +356,28 @@ Partial Public Class MainForm
 				TrackBarFreqHigh.Value = -4
 			Case "10"
 				DisplayHighFreq.Text = 2400
-				TrackBarFreqHigh.Value = 6
+				TrackBarFreqHigh.Value = 1
 			Case "11"
 				DisplayHighFreq.Text = 2500
-                TrackBarFreqHigh.Value = MYKEYID12
+                TrackBarFreqHigh.Value = 7
 			Case "12"
 				DisplayHighFreq.Text = 2600
-                TrackBarFreqHigh.Value = MYKEYID17
+                TrackBarFreqHigh.Value = 13
 			Case "13"
 				DisplayHighFreq.Text = 2700
-				TrackBarFreqHigh.Value = 23
+				TrackBarFreqHigh.Value = 18
 			Case "14"
 				DisplayHighFreq.Text = 2800
-				TrackBarFreqHigh.Value = 29
+				TrackBarFreqHigh.Value = 24
 			Case "15"
 				DisplayHighFreq.Text = 2900
-				TrackBarFreqHigh.Value = 35
+				TrackBarFreqHigh.Value = 30
 			Case "16"
 				DisplayHighFreq.Text = 3000
-				TrackBarFreqHigh.Value = 41
+				TrackBarFreqHigh.Value = 36
 			Case "17"
 				DisplayHighFreq.Text = 3100
-				TrackBarFreqHigh.Value = 47
+				TrackBarFreqHigh.Value = 42
 			Case "18"
 				DisplayHighFreq.Text = 3200
                 TrackBarFreqHigh.Value = 48
