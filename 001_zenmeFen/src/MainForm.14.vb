@@ -440,12 +440,12 @@ Partial Public Class MainForm
         simpleControGraphPane.YAxis.Scale.Max = 25
         ' Set horizontal line location from (-25,0) to (65,0)
         Dim LineO As New LineObj(Color.Yellow, -25, 0, 65, 0)
-        lineS9.Line.Style = Drawing2D.DashStyle.Custom
-        lineS9.Line.DashOff = 6
-        lineS9.Line.DashOn = 2
-        lineS9.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        LineO.Line.Style = Drawing2D.DashStyle.Custom
+        LineO.Line.DashOff = 6
+        LineO.Line.DashOn = 2
+        LineO.Location.CoordinateFrame = CoordType.AxisXYScale
         ' It should always be clipped to the chart rect in any case
-        lineS9.IsClippedToChartRect = True
+        LineO.IsClippedToChartRect = True
         simpleControGraphPane.GraphObjList.Add(LineO) 'Add horizontal line
 
         ContGraph.AxisChange()
@@ -480,13 +480,13 @@ Partial Public Class MainForm
         bandwidthNotchgraphPane.YAxis.MajorGrid.IsVisible = True
         bandwidthNotchgraphPane.YAxis.MajorGrid.Color = Color.Beige
         ' Add bandwidth and notch curves
-        Dim Bwcurve As LineItem = simpleControGraphPane.AddCurve("Bandwidth", BwGraphPaneContainerPts, Color.LimeGreen, SymbolType.None)
+        Dim Bwcurve As LineItem = bandwidthNotchgraphPane.AddCurve("Bandwidth", BwGraphPaneContainerPts, Color.LimeGreen, SymbolType.None)
         Bwcurve.Line.Width = 2
         Bwcurve.Line.IsAntiAlias = True
         Bwcurve.Line.SmoothTension = 0.2F
         Bwcurve.Line.StepType = StepType.NonStep
         Bwcurve.Line.IsSmooth = True
-        Dim NotchCurve As LineItem = simpleControGraphPane.AddCurve("Notch", NotchGraphPaneContainerPts, Color.Green, SymbolType.None)
+        Dim NotchCurve As LineItem = bandwidthNotchgraphPane.AddCurve("Notch", NotchGraphPaneContainerPts, Color.Green, SymbolType.None)
         NotchCurve.Line.Width = 2
         NotchCurve.Line.IsAntiAlias = True
         NotchCurve.Line.SmoothTension = 0.2F
@@ -500,12 +500,12 @@ Partial Public Class MainForm
         bandwidthNotchgraphPane.YAxis.Scale.Max = 80
         ' Set vertical line location from (1000,0) to (1000,80)
         Dim LineO0 As New LineObj(Color.Yellow, 1000, 0, 1000, 80)
-        lineS9.Line.Style = Drawing2D.DashStyle.Custom
-        lineS9.Line.DashOff = 6
-        lineS9.Line.DashOn = 2
-        lineS9.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        LineO0.Line.Style = Drawing2D.DashStyle.Custom
+        LineO0.Line.DashOff = 6
+        LineO0.Line.DashOn = 2
+        LineO0.Location.CoordinateFrame = CoordType.AxisXYScale
         ' It should always be clipped to the chart rect in any case
-        lineS9.IsClippedToChartRect = True
+        LineO0.IsClippedToChartRect = True
         bandwidthNotchgraphPane.GraphObjList.Add(LineO0) 'Add vertical line
         BwGraph.AxisChange()
         'redraw control after invalidated
