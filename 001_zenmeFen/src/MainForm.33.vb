@@ -217,7 +217,7 @@ Partial Public Class MainForm
 		SixShiftHzLabel.Enabled = True
 		RS232.WriteLine(Cat50mhzShift & "0500")
 		SixShiftHzLabel.Text = "- 0500 Hz"
-		SixShiftHzTrackBar.Value = MYKEYID10
+		SixShiftHzTrackBar.Value = 50
 	End Sub
 
 	Sub RptPlusFm()
@@ -243,7 +243,7 @@ Partial Public Class MainForm
 		SixShiftHzLabel.Enabled = True
 		RS232.WriteLine(Cat50mhzShift & "0500")
 		SixShiftHzLabel.Text = "+ 0500 Hz"
-		SixShiftHzTrackBar.Value = MYKEYID10
+		SixShiftHzTrackBar.Value = 50
 	End Sub
 
 	''' <summary>

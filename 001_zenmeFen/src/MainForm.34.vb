@@ -575,10 +575,10 @@ Partial Public Class MainForm
 
     Public Sub FmFreq(ByVal Frq As String)
 
-        ' During a scan the swept frequency is shown on the second label in red, and the first
-        ' label is blanked.
-        FmLabel1.Text = "TX : --.--- Mhz"
-        FmLabel2.Text = Frq
+        ' During a scan the swept frequency is shown on the RX label, and the TX label is blanked
+        ' and shown in red.
+        FmLabel1.Text = Frq
+        FmLabel2.Text = "TX : --.--- Mhz"
         FmLabel2.ForeColor = Color.Red
 
     End Sub
