@@ -296,11 +296,11 @@ Partial Public Class MainForm
 		Dim Fr As String
 		Dim FreqRx As String
 		' Each ReadLine takes the reply to the query just written, so the queries and reads must
-		' stay paired and in this order. Val keeps only the leading numeric value of the single
-		' mode character.
+		' stay paired and in this order. The single mode character, a digit or the hexadecimal
+		' A, B or C, is resent as it is.
 		RS232.WriteLine("MD1")
 		Mm = RS232.ReadLine
-		Mm = Val(Mid(Mm, 4, 1))
+		Mm = Mid(Mm, 4, 1)
 		RS232.WriteLine("MD0" + Mm)
 		RS232.WriteLine("FB")
 
