@@ -58,7 +58,7 @@ Partial Public Class MainForm
         End If
         RotAbort.Refresh()
         RotOff.Refresh()
-        If RotOff.Focused = True Then TimerToPosition.Enabled = False
+        If RotOff.Checked = True Then TimerToPosition.Enabled = False
     End Sub
 
     Private Sub RotAbort_Click(sender As Object, e As EventArgs) Handles RotAbort.Click
