@@ -10,22 +10,21 @@ namespace NGridDrawer.Report.Layout
     public class BlockComment : BlockAbstract
     {
         private static readonly Font font = new Font("Tahoma", 7, FontStyle.Italic);
+        private readonly string text;
 
         public BlockComment(string text, int rowIndex, int columnIndex)
         {
-            Text = string.Format("({0}, {1}) {2}", rowIndex + 1, columnIndex + 1, text);
+            this.text = string.Format("({0}, {1}) {2}", rowIndex + 1, columnIndex + 1, text);
         }
-
-        public string Text { get; private set; }
 
         public override SizeF GetSize(Graphics graphic, SizeF clipSize)
         {
-            return graphic.MeasureString(Text, font, (int) clipSize.Width);
+            return graphic.MeasureString(text, font, (int) clipSize.Width);
         }
 
         public override void Draw(Graphics graphic, Dictionary<TemplateCode, string> codes, RectangleF clipBounds)
         {
-            graphic.DrawString(Text, font, Brushes.Black, Inbounds(graphic, clipBounds));
+            graphic.DrawString(text, font, Brushes.Black, Inbounds(graphic, clipBounds));
         }
     }
 }
