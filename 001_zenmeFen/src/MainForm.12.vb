@@ -3,6 +3,7 @@ Partial Public Class MainForm
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
     Public Declare Function UnregisterHotKey Lib "user32" (ByVal hwnd As IntPtr, ByVal id As Int32) As Int32
+    Public Declare Function RegisterHotKey Lib "user32" (ByVal hwnd As IntPtr, ByVal id As Int32, ByVal fsModifiers As Int32, ByVal vk As Int32) As Int32
 
     ''' <summary>
     ''' These are Bytes, so the replay indexes and the progress bar Maximum stay within 0 to 255.

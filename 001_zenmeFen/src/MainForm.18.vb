@@ -33,6 +33,30 @@ Partial Public Class MainForm
     Private CurBndwM As Integer
     Private CurBndwH As Integer
 
+    Private Freq1, Freq2, Freq3 As Integer          ' EQ frequency in Hz of the low, mid and high slider
+    Private Offset1, Offset2 As Integer             ' IF width and shift offsets of the passband graph
+    Private FaderQstart As Integer                  ' Q value when a graph drag starts
+    Private Xoffset, Yoffset, Y0 As Integer
+    Private PeakHold As Byte
+    Private MeterSwitchUpdate As Byte
+    Private Cycle As Byte
+    Private Volume As Integer                       ' AF gain kept while muted
+    Private FoundEOM As Boolean                     ' voice message finished
+    Private CounterUpdateControls As Integer
+    Private ReadRtxStatusCounter As String
+    Private TimerSignalSlow, TimerSignalMid, TimerSignalFast As Integer   ' meter timer intervals in ms
+    Private ItuRegion As Integer                    ' 1 to 3
+    Private MyProgramDir As String                  ' ends with "\"
+    Private FmStartFrequencyKHz As Integer
+    Private EncoderStep As String
+    Private TraceAcat, TraceBcat As String          ' meter queries of the SWR sweep
+    Private Preset1, Preset2, Preset3, Preset4 As String    ' CAT terminal presets
+    Private BackupVFOAfreq, BackupVFOAmode As String
+    Private FrequencyBeforeTune, ModeBeforeTune, PowerBeforeTune As String
+    Private RotatorGotoPosition As Integer          ' degrees
+    Private RotDeg1, RotDeg2, RotDeg3, RotDeg4 As Integer
+    Private RotName1, RotName2, RotName3, RotName4 As String
+
 #End Region
 
 #Region "Routines and  Functions"

@@ -24,7 +24,6 @@ Imports NGridDrawer
 Imports zenmeFen.Library
 Imports ZedGraph
 Imports System.Drawing
-Imports System.Drawing.Pen
 Imports System.Dynamic
 Imports Microsoft.Office 'add microsoft excel 11.0 object library
 Imports Microsoft.Office.Interop

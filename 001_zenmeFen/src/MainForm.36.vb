@@ -16,6 +16,10 @@ Partial Public Class MainForm
 	Private BandLowerLimitSwr As String
 	Private BandHigerLimitSwr As String
 
+	Private BandLowerLimit, BandHigerLimit, BandSpeed As Integer	' band scope sweep, 10 Hz units inside Band
+	Private CurrentFreq, CurrentMode, CurrentFastSwitch, CurrentKnobStep As String	' replies resent after the sweep
+	Private CurrentFreqOnPan As String
+
 	Private GotoButtonPressed As Boolean
 
 	Private Band160low As String

@@ -911,5 +911,47 @@ Partial Public Class MainForm
 
     End Sub
 
+    ''' <summary>
+    ''' The FT 9000 counterpart of Ft2kPepValueToItems: replaces the raw menu values in column 5
+    ''' with display text, in place, once per download. The texts come from the FT 9000 menu table
+    ''' (LoadFt9kMenu). A list of choices gives the choice at the raw index, and a plain number in
+    ''' it takes the unit of the last choice ("170, 200, 425, 850 Hz": raw 2 → "425 Hz"). A range
+    ''' appends its unit to the raw value. A range that starts with OFF shows OFF for raw 0 and
+    ''' counts its steps from the lower end ("OFF/700 ~ 1500 Hz (100 Hz/step)": raw 1 → "700 Hz").
+    ''' A range with no unit, and an entry whose factory preset names several items, keep the raw
+    ''' value.
+    ''' </summary>
+    Public Sub Ft9kPepValueToItems()
+        For index As Integer = 1 To SettingMaxMenu
+            Dim Avail As String = Replace(YAESUmenu(index).AvailableValue, " - ", "~")
+            Dim RawValue = DataGridView.Rows(index).Cells(5).Value
+            Dim Unit As String = ""
+            If Avail = "" Or InStr(YAESUmenu(index).FactoryPreset, ",") > 0 Then Continue For
+            If InStr(Avail, "~") > 0 Then
+                ' The unit follows the upper end, before any bracket: "20 ~ 4000 msec (20 msec/step)".
+                Dim Upper As String = Mid(Avail, InStrRev(Avail, "~") + 1)
+                If InStr(Upper, "(") > 0 Then Upper = Left(Upper, InStr(Upper, "(") - 1)
+                Upper = Trim(Upper).TrimEnd("."c)
+                If InStr(Upper, " ") > 0 Then Unit = Mid(Upper, InStr(Upper, " "))
+                If UCase(Left(Avail, 3)) = "OFF" And Val(RawValue) = 0 Then
+                    RawValue = "OFF"
+                ElseIf UCase(Left(Avail, 3)) = "OFF" And InStr(Avail, "(") > 0 Then
+                    RawValue = Val(Mid(Avail, 5)) + (Val(RawValue) - 1) * Val(Mid(Avail, InStr(Avail, "(") + 1)) & Unit
+                Else
+                    RawValue = RawValue & Unit
+                End If
+            Else
+                Dim Choices() As String = Avail.Split(New Char() {","c, "/"c}, StringSplitOptions.RemoveEmptyEntries)
+                Dim LastChoice As String = Trim(Choices(Choices.Length - 1))
+                If InStr(LastChoice, " ") > 0 AndAlso IsNumeric(Left(LastChoice, InStr(LastChoice, " ") - 1)) Then Unit = Mid(LastChoice, InStr(LastChoice, " "))
+                If Val(RawValue) >= 0 And Val(RawValue) < Choices.Length Then
+                    RawValue = Trim(Choices(CInt(Val(RawValue))))
+                    If IsNumeric(RawValue) Then RawValue = RawValue & Unit
+                End If
+            End If
+            DataGridView.Rows(index).Cells(5).Value = RawValue
+        Next
+    End Sub
+
 
 End Class

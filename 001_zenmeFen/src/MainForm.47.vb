@@ -71,26 +71,26 @@ Partial Public Class MainForm
                             ' is 1.810 MHz. FA goes to the A side and FB to the B side, chosen by
                             ' ScanA.
                             CurCmd = "FA01810000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                         Case 2
                             CurCmd = "FA01800000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                         Case 3
                             CurCmd = "FA01800000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                     End Select
                 Else
                     Band2SelLabel.Text = "1.8"
                     Select Case ItuRegion
                         Case 1
                             CurCmd = "FB01810000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                         Case 2
                             CurCmd = "FB01800000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                         Case 3
                             CurCmd = "FB01800000"
-                            RS232.WriteLine(Cmd:=CurCmd)
+                            RS232.WriteLine(CurCmd)
                     End Select
                 End If
                 ' The copy runs after the command, so the side just set is the source. Both labels
@@ -126,11 +126,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "3.5"
                     CurCmd = "FA03500000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "3.5"
                     CurCmd = "FB03500000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -164,11 +164,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "7.0"
                     CurCmd = "FA07000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "7.0"
                     CurCmd = "FB07000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -193,11 +193,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "10"
                     CurCmd = "FA10100000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "10"
                     CurCmd = "FB10100000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -222,11 +222,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "14"
                     CurCmd = "FA14000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "14"
                     CurCmd = "FB14000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -251,11 +251,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "18"
                     CurCmd = "FA18068000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "18"
                     CurCmd = "FB18068000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -280,11 +280,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "21"
                     CurCmd = "FA21000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "21"
                     CurCmd = "FB21000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -309,11 +309,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "24"
                     CurCmd = "FA24890000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "24"
                     CurCmd = "FB24890000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -338,11 +338,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "28"
                     CurCmd = "FA28000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "28"
                     CurCmd = "FB28000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -367,11 +367,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "29"
                     CurCmd = "FA29000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "29"
                     CurCmd = "FB29000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -398,11 +398,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "29.5"
                     CurCmd = "FA29500000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "29.5"
                     CurCmd = "FB29500000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -427,11 +427,11 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = "50"
                     CurCmd = "FA50000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = "50"
                     CurCmd = "FB50000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -467,11 +467,11 @@ Partial Public Class MainForm
                     ' FA7000000. The radio is always set to the whole-MHz start, never to the
                     ' custom lower limit.
                     CurCmd = "FA" & BandSelLabel.Text & "000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 Else
                     Band2SelLabel.Text = Band
                     CurCmd = "FB" & Band2SelLabel.Text & "000000"
-                    RS232.WriteLine(Cmd:=CurCmd)
+                    RS232.WriteLine(CurCmd)
                 End If
                 If AfollowB.Checked Then
                     If ScanA.Checked Then
@@ -534,7 +534,7 @@ Partial Public Class MainForm
 					' The index is always sent as two digits, "00" to "11". The widths are not
 					' evenly spaced: 300, then 320, then 350, and 500 then 600.
 					CurCmd = CatSsbDspNarrowFilter & "00"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 50
 					' The Scroll handler is called directly so everything derived from the new
 					' width is recomputed now. It gets Nothing for sender and e, so it must not
@@ -543,57 +543,57 @@ Partial Public Class MainForm
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 1
 					CurCmd = CatSsbDspNarrowFilter & "01"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 100
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 2
 					CurCmd = CatSsbDspNarrowFilter & "02"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 150
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 3
 					CurCmd = CatSsbDspNarrowFilter & "03"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 200
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 4
 					CurCmd = CatSsbDspNarrowFilter & "04"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 250
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 5
 					CurCmd = CatSsbDspNarrowFilter & "05"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 300
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 6
 					CurCmd = CatSsbDspNarrowFilter & "06"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 320
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 7
 					CurCmd = CatSsbDspNarrowFilter & "07"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 350
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 8
 					CurCmd = CatSsbDspNarrowFilter & "08"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 400
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 9
 					CurCmd = CatSsbDspNarrowFilter & "09"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 450
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 10
 					CurCmd = CatSsbDspNarrowFilter & "10"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 500
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 11
 					CurCmd = CatSsbDspNarrowFilter & "11"
-					RS232.WriteLine(Cmd:=CurCmd)
+					RS232.WriteLine(CurCmd)
 					BwWidthTrackBar.Value = 600
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 			End Select
@@ -608,11 +608,11 @@ Partial Public Class MainForm
 					' locked. In narrow mode it is the other way round.
 					BwWidthTrackBar.Enabled = True
 					NarFilterGroup.Enabled = False
-					RS232.WriteLine(Cmd:="NA00")
+					RS232.WriteLine("NA00")
 				Case 1
 					BwWidthTrackBar.Enabled = False
 					NarFilterGroup.Enabled = True
-					RS232.WriteLine(Cmd:="NA01")
+					RS232.WriteLine("NA01")
 			End Select
 		End If
 	End Sub
@@ -627,7 +627,7 @@ Partial Public Class MainForm
 		' disabled.
 		If IfNar.Checked Then
 			NarFilterGroup.Enabled = True
-			RS232.WriteLine(Cmd:=CatSsbDspNarrowFilter)
+			RS232.WriteLine(CatSsbDspNarrowFilter)
 			Dim CurCmd As String
 			Dim CurNorNarState As Byte
 			CurCmd = RS232.ReadLine()
@@ -696,7 +696,7 @@ Partial Public Class MainForm
 	''' bar.
 	''' </summary>
 	Sub ReadCurrentRtxFilterSwitch()
-		RS232.WriteLine(Cmd:="NA0")
+		RS232.WriteLine("NA0")
 		Dim CurCmd As String
 		CurCmd = RS232.ReadLine()
 		' The fourth character of a reply such as "NA01" decides the state. Anything other than
@@ -719,9 +719,9 @@ Partial Public Class MainForm
 		' There is no focus guard here. Setting Checked from code also keys or unkeys the
 		' transmitter.
 		If DialPTTbutton.Checked Then
-			RS232.WriteLine(Cmd:="TX1")
+			RS232.WriteLine("TX1")
 		Else
-			RS232.WriteLine(Cmd:="TX0")
+			RS232.WriteLine("TX0")
 		End If
 	End Sub
 
@@ -733,27 +733,27 @@ Partial Public Class MainForm
 		' The checked index is appended as the command's value. If nothing is checked,
 		' CheckedIndex is -1 and "-1" is what gets sent. None of these CW handlers check focus, so
 		' changes made from code are sent too.
-		RS232.WriteLine(Cmd:=CatCwFrontJack & CStr(FrontJackSet.CheckedIndex))
+		RS232.WriteLine(CatCwFrontJack & CStr(FrontJackSet.CheckedIndex))
 	End Sub
 
 	Private Sub FrontNorRevSet_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FrontNorRevSet.CheckedButtonChanged
-		RS232.WriteLine(Cmd:=CatCwFrontWire & CStr(FrontNorRevSet.CheckedIndex))
+		RS232.WriteLine(CatCwFrontWire & CStr(FrontNorRevSet.CheckedIndex))
 	End Sub
 
 	Private Sub RearJackSet_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RearJackSet.CheckedButtonChanged
-		RS232.WriteLine(Cmd:=CatCwRearJack & CStr(RearJackSet.CheckedIndex))
+		RS232.WriteLine(CatCwRearJack & CStr(RearJackSet.CheckedIndex))
 	End Sub
 
 	Private Sub RearNorRevSet_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RearNorRevSet.CheckedButtonChanged
-		RS232.WriteLine(Cmd:=CatCwRearWire & CStr(RearNorRevSet.CheckedIndex))
+		RS232.WriteLine(CatCwRearWire & CStr(RearNorRevSet.CheckedIndex))
 	End Sub
 
 	Private Sub CwDspSet1_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CwDspSet1.CheckedButtonChanged
-		RS232.WriteLine(Cmd:=CatCwDspCaracter & CStr(CwDspSet1.CheckedIndex))
+		RS232.WriteLine(CatCwDspCaracter & CStr(CwDspSet1.CheckedIndex))
 	End Sub
 
 	Private Sub CwDspSet2_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CwDspSet2.CheckedButtonChanged
-		RS232.WriteLine(Cmd:=CatCwDspShape & CStr(CwDspSet2.CheckedIndex))
+		RS232.WriteLine(CatCwDspShape & CStr(CwDspSet2.CheckedIndex))
 	End Sub
 
 	Private Sub MonitorRadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonitorRadioButton2.CheckedChanged
@@ -768,9 +768,9 @@ Partial Public Class MainForm
 		If CwModeGroupBox.Panel.ContainsFocus Then
 			Select Case CwNorRevSet.CheckedIndex
 				Case 0
-					RS232.WriteLine(Cmd:="MD03")
+					RS232.WriteLine("MD03")
 				Case 1
-					RS232.WriteLine(Cmd:="MD07")
+					RS232.WriteLine("MD07")
 			End Select
 		End If
 	End Sub
@@ -798,9 +798,9 @@ Partial Public Class MainForm
 		' one of them sends VX.
 		If VoxOnButton.Focused Or VoxOffButton.Focused Then
 			If VoxOnOffSet.CheckedIndex = 0 Then
-				RS232.WriteLine(Cmd:="VX0")
+				RS232.WriteLine("VX0")
 			Else
-				RS232.WriteLine(Cmd:="VX1")
+				RS232.WriteLine("VX1")
 			End If
 		End If
 	End Sub
@@ -811,9 +811,9 @@ Partial Public Class MainForm
 		' Only a click on the button sends DS. A state set from code updates the button alone.
 		If DimButton.Focused Then
 			If DimButton.Checked Then
-				RS232.WriteLine(Cmd:="DS1")
+				RS232.WriteLine("DS1")
 			Else
-				RS232.WriteLine(Cmd:="DS0")
+				RS232.WriteLine("DS0")
 			End If
 		End If
 	End Sub
@@ -824,7 +824,7 @@ Partial Public Class MainForm
 				' Only the command depends on focus. The labels and track bars below are updated
 				' on every change, so a state set from code still refreshes the display.
 				If RptDirGroup.ContainsFocus Then
-					RS232.WriteLine(Cmd:="OS02")
+					RS232.WriteLine("OS02")
 				End If
 				' The offset text is the track bar value scaled by MYKEYID10.
 				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * MYKEYID10) & " KHz"
@@ -837,7 +837,7 @@ Partial Public Class MainForm
 				SixShiftHzTrackBar.Enabled = True : SixShiftHzLabel.Enabled = True
 			Case 1
 				If RptDirGroup.ContainsFocus Then
-					RS232.WriteLine(Cmd:="OS01")
+					RS232.WriteLine("OS01")
 				End If
 				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * MYKEYID10) & " KHz"
 				FmLabel4.Text = "SHIFT : Reverse (+)"
@@ -847,7 +847,7 @@ Partial Public Class MainForm
 				SixShiftHzTrackBar.Enabled = True : SixShiftHzLabel.Enabled = True
 			Case 2
 				If RptDirGroup.ContainsFocus Then
-					RS232.WriteLine(Cmd:="OS00")
+					RS232.WriteLine("OS00")
 				End If
 				' Simplex leaves the sign characters as they were and only disables the shift
 				' controls.
@@ -864,13 +864,13 @@ Partial Public Class MainForm
 				' The command values do not follow the index: 0 sends CT01, 1 sends CT00 and 2
 				' sends CT02. This handler has no focus guard, so it also sends when the index is
 				' set from code.
-				RS232.WriteLine(Cmd:="CT01")
+				RS232.WriteLine("CT01")
 				FmLabel6.Text = "CTCSS : Encoder On  - Decoder On "
 			Case 1
-				RS232.WriteLine(Cmd:="CT00")
+				RS232.WriteLine("CT00")
 				FmLabel6.Text = "CTCSS : Encoder Off - Decoder Off"
 			Case 2
-				RS232.WriteLine(Cmd:="CT02")
+				RS232.WriteLine("CT02")
 				FmLabel6.Text = "CTCSS : Encoder On  - Decoder Off"
 		End Select
 	End Sub
@@ -915,10 +915,10 @@ Partial Public Class MainForm
 			Case 0
 				' There is no focus guard. Setting the index from code also sends the mode and
 				' checks the matching mode button.
-				RS232.WriteLine(Cmd:="MD04")
+				RS232.WriteLine("MD04")
 				FmButton.Checked = True
 			Case 1
-				RS232.WriteLine(Cmd:="MD0B")
+				RS232.WriteLine("MD0B")
 				FmnButton.Checked = True
 		End Select
 	End Sub
@@ -926,7 +926,7 @@ Partial Public Class MainForm
 	Private Sub RtxMeterSwitchSet_CheckedButtonChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RtxMeterSwitchSet.CheckedButtonChanged
 		If RtMeterSwitchGroup.ContainsFocus Then
 			' The meter selection is sent as MS followed by the checked index.
-			RS232.WriteLine(Cmd:="MS" & CStr(RtxMeterSwitchSet.CheckedIndex))
+			RS232.WriteLine("MS" & CStr(RtxMeterSwitchSet.CheckedIndex))
 		End If
 	End Sub
 #End Region

@@ -21,6 +21,16 @@ Partial Public Class MainForm
     Private CatHeadphoneMode As String
     Private CatMaxOutPowerLimit As String
     Private CatTuneDrivePower As String
+    Private Cat28mhzShift, Cat50mhzShift, CatFmMicGain As String
+    Private CatAfskDspCaracter, CatAfskDspShape, CatRttyDspCaracter, CatRttyDspShape As String
+    Private CatRttyTxPol, CatRttyRxPol, CatRttyTones, CatRttyShift, CatRttyOutLvl, CatRttyOutRx As String
+    Private CatDataVoxDel, CatDataVoxGain, CatDataOutRx, CatDataInLvl, CatDataOutLvl As String
+    Private CatDvTxLvl, CatDvPlyLvl, CatBeepLvl, CatVoxOperation As String
+    Private CatAgcCurve, CatNotchWidth, CatSsbMicSource As String
+    Private CatSsbDspCaracter, CatSsbDspShape, CatSsbDspNarrowFilter As String
+    Private CatCwMem1Type, CatCwMem2Type, CatCwMem3Type, CatCwMem4Type, CatCwMem5Type As String
+    Private CatCwDispFreq, CatCwBfoSide, CatCwBeacon, CatCwDspCaracter, CatCwDspShape As String
+    Private CatCwFrontJack, CatCwFrontWire, CatCwRearJack, CatCwRearWire As String
 
 #End Region
 

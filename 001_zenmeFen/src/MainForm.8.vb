@@ -61,6 +61,7 @@ Partial Public Class MainForm
 
 
     Public Const WM_HOTKEY = &H312
+    Public Const WM_NCLBUTTONDOWN As Integer = &HA1
     ''' <summary>
     ''' Each WM_HOTKEY carries in WParam the id it was registered under; ids 1-13 and 18-20 run an
     ''' action here, and any other id falls through to the base handler.
@@ -162,6 +163,26 @@ Partial Public Class MainForm
     ' on,off
     ' 5 - Comment
 
+
+    Private Structure FtMenu      ' one setup-menu entry of a rig
+        Dim [Type] As String
+        Dim MenuItem As String
+        Dim Description As String
+        Dim AvailableValue As String
+        Dim FactoryPreset As String
+        Dim CatCmd As String
+    End Structure
+
+    Private Structure SixtyChan   ' a 60 m channel; CatFreq is the 8-digit FA frequency
+        Dim Frequency As String
+        Dim Description As String
+        Dim CatFreq As String
+    End Structure
+
+    Private Structure FtCur       ' a stored FA frequency and MD mode command
+        Dim FtFreq As String
+        Dim FtMode As String
+    End Structure
 
     Private YAESUmenu(240) As FtMenu
     ''' <summary>

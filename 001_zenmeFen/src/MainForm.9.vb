@@ -9,7 +9,6 @@ Imports System.Math
 Imports System.Drawing
 Imports System.Object
 Imports ZedGraph
-Imports ZedGraph.Axis
 Imports System.Runtime.InteropServices
 Imports System.Runtime.InteropServices.Marshal
 Imports System.Windows.forms
