@@ -930,12 +930,12 @@ Partial Public Class MainForm
             If InStr(Avail, "~") > 0 Then
                 ' The unit follows the upper end, before any bracket: "20 ~ 4000 msec (20 msec/step)".
                 Dim Upper As String = Mid(Avail, InStrRev(Avail, "~") + 1)
-                If InStr(Upper, "(") > 0 Then Upper = Left(Upper, InStr(Upper, "(") - 1)
+                If InStr(Upper, "(") > 0 Then Upper = Mid(Upper, 1, InStr(Upper, "(") - 1)
                 Upper = Trim(Upper).TrimEnd("."c)
                 If InStr(Upper, " ") > 0 Then Unit = Mid(Upper, InStr(Upper, " "))
-                If UCase(Left(Avail, 3)) = "OFF" And Val(RawValue) = 0 Then
+                If UCase(Mid(Avail, 1, 3)) = "OFF" And Val(RawValue) = 0 Then
                     RawValue = "OFF"
-                ElseIf UCase(Left(Avail, 3)) = "OFF" And InStr(Avail, "(") > 0 Then
+                ElseIf UCase(Mid(Avail, 1, 3)) = "OFF" And InStr(Avail, "(") > 0 Then
                     RawValue = Val(Mid(Avail, 5)) + (Val(RawValue) - 1) * Val(Mid(Avail, InStr(Avail, "(") + 1)) & Unit
                 Else
                     RawValue = RawValue & Unit
@@ -943,7 +943,7 @@ Partial Public Class MainForm
             Else
                 Dim Choices() As String = Avail.Split(New Char() {","c, "/"c}, StringSplitOptions.RemoveEmptyEntries)
                 Dim LastChoice As String = Trim(Choices(Choices.Length - 1))
-                If InStr(LastChoice, " ") > 0 AndAlso IsNumeric(Left(LastChoice, InStr(LastChoice, " ") - 1)) Then Unit = Mid(LastChoice, InStr(LastChoice, " "))
+                If InStr(LastChoice, " ") > 0 AndAlso IsNumeric(Mid(LastChoice, 1, InStr(LastChoice, " ") - 1)) Then Unit = Mid(LastChoice, InStr(LastChoice, " "))
                 If Val(RawValue) >= 0 And Val(RawValue) < Choices.Length Then
                     RawValue = Trim(Choices(CInt(Val(RawValue))))
                     If IsNumeric(RawValue) Then RawValue = RawValue & Unit
