@@ -34,7 +34,8 @@ namespace SendFileTo
             mail.Append("--" + boundary + "\r\nContent-Type: text/plain; charset=utf-8\r\nContent-Transfer-Encoding: 8bit\r\n\r\n" + strBody + "\r\n");
             foreach (string file in attachments)
             {
-                string name = Header(Path.GetFileName(file));
+                // The program names files Windows-style, so a backslash also ends a folder.
+                string name = Header(file.Substring(file.LastIndexOfAny(new[] { '/', '\\' }) + 1));
                 mail.Append("--" + boundary + "\r\nContent-Type: application/octet-stream; name=\"" + name + "\"\r\n");
                 mail.Append("Content-Disposition: attachment; filename=\"" + name + "\"\r\nContent-Transfer-Encoding: base64\r\n\r\n");
                 mail.Append(Base64(File.ReadAllBytes(file)));

@@ -35,17 +35,12 @@ namespace SpeechLib
     /// </summary>
     public class SpVoiceClass : SpVoice
     {
-        private int rate;
         private static int spoken;
 
         public ISpeechObjectToken Voice { get; set; }
 
         /// <summary>SAPI rate, -10 (slowest) to 10 (fastest); 0 is the normal pace.</summary>
-        public int Rate
-        {
-            get { return rate; }
-            set { rate = Math.Max(-10, Math.Min(10, value)); }
-        }
+        public int Rate { get; set; }
 
         /// <summary>Every voice espeak-ng has (its --voices list); the attributes filter nothing here.</summary>
         public ISpeechObjectTokens GetVoices(string RequiredAttributes = "", string OptionalAttributes = "")
@@ -61,7 +56,7 @@ namespace SpeechLib
             // Speaking waits until done, so nothing is ever left queued for a purge to drop.
             if (string.IsNullOrEmpty(Text)) return 1;
             // SAPI's normal pace is about espeak's 175 words a minute; each step of 10 triples or thirds it.
-            int wpm = Math.Max(80, Math.Min(450, (int)(175 * Math.Pow(3, rate / 10.0))));
+            int wpm = Math.Max(80, Math.Min(450, (int)(175 * Math.Pow(3, Rate / 10.0))));
             string args = "-s " + wpm + (Voice == null ? "" : " -v " + ((Token)Voice).Name);
             string dir = Environment.GetEnvironmentVariable("ZENMEFEN_SPEECH_WAV_DIR");
             if (!string.IsNullOrEmpty(dir))
