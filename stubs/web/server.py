@@ -40,7 +40,7 @@ class Site(BaseHTTPRequestHandler):
                                       for v in [n] + [p.get(f, "") for f in FIELDS]) + "</tr>"
                      for n, p in enumerate(profiles(), 1)]
             self.answer(200, page("Shared mic profiles", "<table border=\"1\">\n" + "\n".join(rows) + "\n</table>"))
-        elif path in ("/", "/index.html", "/index.php"):
+        elif path == "/":
             self.answer(200, page("Mic archive", f"<p>{len(profiles())} mic profiles shared.</p>"
                                   "<p><a href=\"http://mic-profiles.example/viewtable.php\">View the profiles</a></p>"))
         else:
