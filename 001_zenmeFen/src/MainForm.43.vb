@@ -928,10 +928,8 @@ Partial Public Class MainForm
             Dim Unit As String = ""
             If Avail = "" Or InStr(YAESUmenu(index).FactoryPreset, ",") > 0 Then Continue For
             If InStr(Avail, "~") > 0 Then
-                ' The unit follows the upper end, before any bracket: "20 ~ 4000 msec (20 msec/step)".
-                Dim Upper As String = Mid(Avail, InStrRev(Avail, "~") + 1)
-                If InStr(Upper, "(") > 0 Then Upper = Mid(Upper, 1, InStr(Upper, "(") - 1)
-                Upper = Trim(Upper).TrimEnd("."c)
+                ' The unit follows the upper end, before any bracket or comma.
+                Dim Upper As String = Trim(Split(Split(Mid(Avail, InStrRev(Avail, "~") + 1), "(")(0), ",")(0)).TrimEnd("."c)
                 If InStr(Upper, " ") > 0 Then Unit = Mid(Upper, InStr(Upper, " "))
                 If UCase(Mid(Avail, 1, 3)) = "OFF" And Val(RawValue) = 0 Then
                     RawValue = "OFF"
@@ -943,7 +941,9 @@ Partial Public Class MainForm
             Else
                 Dim Choices() As String = Avail.Split(New Char() {","c, "/"c}, StringSplitOptions.RemoveEmptyEntries)
                 Dim LastChoice As String = Trim(Choices(Choices.Length - 1))
-                If InStr(LastChoice, " ") > 0 AndAlso IsNumeric(Mid(LastChoice, 1, InStr(LastChoice, " ") - 1)) Then Unit = Mid(LastChoice, InStr(LastChoice, " "))
+                If InStr(LastChoice, " ") > 0 AndAlso IsNumeric(Mid(LastChoice, 1, InStr(LastChoice, " ") - 1)) Then
+                    Unit = Mid(LastChoice, InStr(LastChoice, " "))
+                End If
                 If Val(RawValue) >= 0 And Val(RawValue) < Choices.Length Then
                     RawValue = Trim(Choices(CInt(Val(RawValue))))
                     If IsNumeric(RawValue) Then RawValue = RawValue & Unit
