@@ -3,7 +3,7 @@
 """Reads CAT commands ending in ';' on stdin (socat joins stdin/stdout to a pseudo-terminal), keeps the
 radio's state, answers each query on stdout in the form the program parses, logs every command with its
 reply and rewrites a JSON dump of the state after each command."""
-import argparse, json, math, os, sys, time
+import argparse, json, math, os, time
 
 # model: (ID reply, EX menu of the quick split offset)
 MODELS = {"FT 2000": ("0251", 31), "FT 2000D": ("0252", 31), "FT 2000 PEP": ("0251", 33),
@@ -53,7 +53,7 @@ def menu(model):
 
 class Radio:
     def __init__(self, model):
-        self.model, (self.id, self.qs_menu) = model, MODELS[model]
+        self.id, self.qs_menu = MODELS[model]
         self.st = dict(PANEL, **menu(model))
         self.st.update(MC="001", CLAR="+0000", VM="0", QMB="", RO="0000050", KM1="", KM2="", KM3="", KM4="", KM5="")
         for ch, (freq, mode) in enumerate([("07050000", "1"), ("14200000", "2"), ("29600000", "4")]):
@@ -117,7 +117,7 @@ class Radio:
             return "ID" + self.id
         if cmd == "IF":
             return "IF" + s["MC"] + self.info()
-        if c == "EX" and cmd[:5] in s:
+        if c == "EX" and cmd[:5] in s and not cmd[5:].strip("+-0123456789"):
             if len(cmd) == 5:
                 return cmd + s[cmd]
             s[cmd[:5]] = cmd[5:]
@@ -195,7 +195,8 @@ class Radio:
         return None
 
     def panel(self, cmd):
-        """Front-panel commands: the key alone queries it, the key and a value of its length sets it."""
+        """Front-panel commands: the key alone queries it, the key and a value of the default's form sets it
+        (a digit for each digit, hexadecimal for the mode, keyer and width keys, a sign for each sign)."""
         s = self.st
         if cmd[:2] == "FT" and cmd[2:] in ("2", "3"):
             cmd = "FT" + str(int(cmd[2]) - 2)
@@ -208,7 +209,9 @@ class Radio:
             s["PB0"] = "0"
         if not value:
             return key + s[key]
-        if len(value) != len(PANEL[key]) and key != "VF0":
+        digits = "0123456789ABCDEF" if key[:2] in ("MD", "KY", "SF") else "0123456789"
+        if key != "VF0" and (len(value) != len(PANEL[key]) or any(
+                v not in (digits if d.isdigit() else "+-") for d, v in zip(PANEL[key], value))):
             return "?"
         s[key] = value.ljust(4, "0")[:4] if key == "VF0" else value
         if key == "PB0":
@@ -224,6 +227,8 @@ def main():
                     help="JSON dump of the state, rewritten after each command")
     ap.add_argument("--log", default=env("RADIO_LOG", "radio.log"), help="one line per command: command;<TAB>reply")
     a = ap.parse_args()
+    if a.model not in MODELS:
+        ap.error("unknown model %r" % a.model)
     radio, buf = Radio(a.model), b""
 
     def dump():
@@ -242,7 +247,10 @@ def main():
                 raw, buf = buf.split(b";", 1)
                 cmd = raw.decode("latin-1")
                 before = dict(radio.st)
-                reply = radio.handle(cmd)
+                try:
+                    reply = radio.handle(cmd)
+                except ValueError:  # a menu value that is no number where the stand-in counts with it
+                    reply = "?"
                 out = "" if reply is None else reply + ";"
                 if before["AI"] == radio.st["AI"] == "1" and radio.st != before and reply is None:
                     out += "IF" + radio.st["MC"] + radio.info() + ";"

@@ -3,11 +3,12 @@
 #   radio.sh start [MODEL]  starts it in the background (MODEL as in radio.py --model, default "FT 2000"; or
 #                           RADIO_MODEL) and prints export lines: RADIO_PORT, RADIO_PRELOAD, RADIO_STATE, RADIO_LOG
 #   radio.sh stop           stops it
-# RADIO_DIR (default /tmp/zenmefen-radio) holds the state dump, the command log and the pid file.
+# RADIO_DIR (default: a folder in /tmp named after this checkout) holds the state dump, the command log, the pid file
+# and the built shim.
 # RADIO_PORT picks the port name; otherwise the first free /dev/ttyUSBn is taken.
 set -euo pipefail
 here=$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)
-dir=${RADIO_DIR:-/tmp/zenmefen-radio}
+dir=${RADIO_DIR:-/tmp/zenmefen-radio-$(cksum <<<"$here" | cut -d' ' -f1)}
 preload=$dir/ptyshim.so
 
 stop() {
@@ -17,7 +18,9 @@ stop() {
     kill "$pid"
     for _ in $(seq 30); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
   fi
-  rm -f "$dir/pid" "$(cat "$dir/port" 2>/dev/null)"
+  local port; port=$(cat "$dir/port" 2>/dev/null || true)
+  [ ! -L "$port" ] || rm -f "$port"
+  rm -f "$dir/pid"
 }
 
 case "${1:-}" in
@@ -33,8 +36,8 @@ case "${1:-}" in
       socat PTY,link="$port",rawer,echo=0 EXEC:"python3 $here/radio.py" </dev/null >"$dir/socat.log" 2>&1 &
     echo $! >"$dir/pid"
     echo "$port" >"$dir/port"
-    for _ in $(seq 50); do [ -e "$port" ] && break; sleep 0.1; done
-    [ -e "$port" ] || { cat "$dir/socat.log" >&2; exit 1; }
+    for _ in $(seq 50); do [ -e "$port" ] && [ -e "$dir/state.json" ] && break; sleep 0.1; done
+    [ -e "$dir/state.json" ] || { cat "$dir/socat.log" >&2; exit 1; }
     echo "export RADIO_PORT=$port RADIO_PRELOAD=$preload RADIO_STATE=$dir/state.json RADIO_LOG=$dir/radio.log"
     ;;
   stop) stop ;;
