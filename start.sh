@@ -6,7 +6,9 @@ cd "$(dirname "$0")"
 exe=001_zenmeFen/src/bin/Release/net48/zenmeFen.exe
 [ -f "$exe" ] || dotnet build zenmeFen.sln -c Release -nologo -v q
 eval "$(stubs/radio/radio.sh start "${1:-}")"
-trap 'stubs/radio/radio.sh stop' EXIT
+stubs/web/web.sh start
+stubs/printer/printer.sh
+trap 'stubs/radio/radio.sh stop; stubs/web/web.sh stop' EXIT
 echo "Stand-in radio ${1:-${RADIO_MODEL:-FT 2000}} on $RADIO_PORT (log $RADIO_LOG)"
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then

@@ -12,6 +12,7 @@ export RADIO_DIR=$out/radio ZENMEFEN_SPEECH_WAV_DIR=$out/speech ZENMEFEN_OUTBOX=
 mkdir -p "$ZENMEFEN_SPEECH_WAV_DIR"
 eval "$(stubs/radio/radio.sh start)"
 stubs/web/web.sh start
+stubs/printer/printer.sh
 trap 'stubs/radio/radio.sh stop; stubs/web/web.sh stop' EXIT
 passed=0; failed=0; status=0
 for dll in tests/*/bin/Release/net48/*.Tests.dll; do
