@@ -437,9 +437,9 @@ Partial Class MainForm
         Me.WeightLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.WeighthTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.WeightLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.QskLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.QskTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.v = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.QskTrackBar = New XComponent.SliderBar.MACTrackBar()
+        Me.QskLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.CarrierLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.CarrierWaveShapeTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.CarrierWaveLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
@@ -2065,7 +2065,7 @@ Partial Class MainForm
         'NumpadPlusMiunsGroup
         Me.NumpadPlusMiunsGroup.Panel.Controls.Add(Me.QsyIncDec)
         Me.NumpadPlusMiunsGroup.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.ButtonSpecPlusMinusA, Me.ButtonSpecPlusMinusB})
-        Me.NumpadPlusMiunsGroup.Location = New System.Drawing.Point(4, 236)
+        Me.NumpadPlusMiunsGroup.Location = New System.Drawing.Point(1006, 162)
         Me.NumpadPlusMiunsGroup.Name = "NumpadPlusMiunsGroup"
         Me.NumpadPlusMiunsGroup.Size = New System.Drawing.Size(191, 59)
         Me.NumpadPlusMiunsGroup.TabIndex = 7
@@ -2081,7 +2081,7 @@ Partial Class MainForm
         'KryptonHeaderGroup10
         Me.KryptonHeaderGroup10.Panel.Controls.Add(Me.Qsy2IncDec)
         Me.KryptonHeaderGroup10.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.ButtonSpecMultDivA, Me.ButtonSpecMultDivB})
-        Me.KryptonHeaderGroup10.Location = New System.Drawing.Point(200, 236)
+        Me.KryptonHeaderGroup10.Location = New System.Drawing.Point(1006, 226)
         Me.KryptonHeaderGroup10.Name = "KryptonHeaderGroup10"
         Me.KryptonHeaderGroup10.Size = New System.Drawing.Size(177, 59)
         Me.KryptonHeaderGroup10.TabIndex = 8
@@ -2097,7 +2097,7 @@ Partial Class MainForm
         'RxVfoSelGroupBox
         Me.RxVfoSelGroupBox.Panel.Controls.Add(Me.VfoARxButton)
         Me.RxVfoSelGroupBox.Panel.Controls.Add(Me.VfoBRxButton)
-        Me.RxVfoSelGroupBox.Location = New System.Drawing.Point(1024, 102)
+        Me.RxVfoSelGroupBox.Location = New System.Drawing.Point(4, 236)
         Me.RxVfoSelGroupBox.Name = "RxVfoSelGroupBox"
         Me.RxVfoSelGroupBox.Size = New System.Drawing.Size(113, 63)
         Me.RxVfoSelGroupBox.TabIndex = 9
@@ -2117,7 +2117,7 @@ Partial Class MainForm
         'TxVfoSelGroupBox
         Me.TxVfoSelGroupBox.Panel.Controls.Add(Me.VfoATxButton)
         Me.TxVfoSelGroupBox.Panel.Controls.Add(Me.VfoBTxButton)
-        Me.TxVfoSelGroupBox.Location = New System.Drawing.Point(1006, 170)
+        Me.TxVfoSelGroupBox.Location = New System.Drawing.Point(122, 236)
         Me.TxVfoSelGroupBox.Name = "TxVfoSelGroupBox"
         Me.TxVfoSelGroupBox.Size = New System.Drawing.Size(113, 63)
         Me.TxVfoSelGroupBox.TabIndex = 10
@@ -2138,7 +2138,7 @@ Partial Class MainForm
         Me.SwapVfoGroupBox.Panel.Controls.Add(Me.VfoAtoVfoBbutton)
         Me.SwapVfoGroupBox.Panel.Controls.Add(Me.VfoBtoVfoAbutton)
         Me.SwapVfoGroupBox.Panel.Controls.Add(Me.SwapVfoButton)
-        Me.SwapVfoGroupBox.Location = New System.Drawing.Point(1006, 238)
+        Me.SwapVfoGroupBox.Location = New System.Drawing.Point(240, 236)
         Me.SwapVfoGroupBox.Name = "SwapVfoGroupBox"
         Me.SwapVfoGroupBox.Size = New System.Drawing.Size(127, 93)
         Me.SwapVfoGroupBox.TabIndex = 11
@@ -2204,7 +2204,7 @@ Partial Class MainForm
         Me.ClarifierGroupBox.Panel.Controls.Add(Me.ClarIncButton)
         Me.ClarifierGroupBox.Panel.Controls.Add(Me.ClarOffsetLabel)
         Me.ClarifierGroupBox.Panel.Controls.Add(Me.ClarTrackBar)
-        Me.ClarifierGroupBox.Location = New System.Drawing.Point(4, 300)
+        Me.ClarifierGroupBox.Location = New System.Drawing.Point(4, 334)
         Me.ClarifierGroupBox.Name = "ClarifierGroupBox"
         Me.ClarifierGroupBox.Size = New System.Drawing.Size(312, 130)
         Me.ClarifierGroupBox.TabIndex = 13
@@ -2263,7 +2263,7 @@ Partial Class MainForm
         Me.MemoryGroupBox.Panel.Controls.Add(Me.MemoryWriteButton)
         Me.MemoryGroupBox.Panel.Controls.Add(Me.MemCopyToAButton)
         Me.MemoryGroupBox.Panel.Controls.Add(Me.MemCopyToBButton)
-        Me.MemoryGroupBox.Location = New System.Drawing.Point(321, 300)
+        Me.MemoryGroupBox.Location = New System.Drawing.Point(895, 290)
         Me.MemoryGroupBox.Name = "MemoryGroupBox"
         Me.MemoryGroupBox.Size = New System.Drawing.Size(288, 178)
         Me.MemoryGroupBox.TabIndex = 14
@@ -2337,7 +2337,7 @@ Partial Class MainForm
         Me.VfoMemoryGroupBox.Panel.Controls.Add(Me.VfoAtoMemoryButton)
         Me.VfoMemoryGroupBox.Panel.Controls.Add(Me.QSbutton)
         Me.VfoMemoryGroupBox.Panel.Controls.Add(Me.QRutton)
-        Me.VfoMemoryGroupBox.Location = New System.Drawing.Point(895, 336)
+        Me.VfoMemoryGroupBox.Location = New System.Drawing.Point(372, 290)
         Me.VfoMemoryGroupBox.Name = "VfoMemoryGroupBox"
         Me.VfoMemoryGroupBox.Size = New System.Drawing.Size(190, 123)
         Me.VfoMemoryGroupBox.TabIndex = 15
@@ -2349,7 +2349,7 @@ Partial Class MainForm
         Me.VMbutton1.TabIndex = 0
         Me.VMbutton1.Text = "VFO"
         'VMbutton2
-        Me.VMbutton2.Location = New System.Drawing.Point(53, 4)
+        Me.VMbutton2.Location = New System.Drawing.Point(92, 4)
         Me.VMbutton2.Name = "VMbutton2"
         Me.VMbutton2.Size = New System.Drawing.Size(44, 25)
         Me.VMbutton2.TabIndex = 1
@@ -2381,9 +2381,9 @@ Partial Class MainForm
         'PowerGroup
         Me.PowerGroup.Panel.Controls.Add(Me.RfTrackBar2)
         Me.PowerGroup.Panel.Controls.Add(Me.RfLabel2)
-        Me.PowerGroup.Location = New System.Drawing.Point(614, 365)
+        Me.PowerGroup.Location = New System.Drawing.Point(567, 365)
         Me.PowerGroup.Name = "PowerGroup"
-        Me.PowerGroup.Size = New System.Drawing.Size(248, 70)
+        Me.PowerGroup.Size = New System.Drawing.Size(277, 70)
         Me.PowerGroup.TabIndex = 16
         Me.PowerGroup.ValuesPrimary.Heading = "RF power"
         'RfTrackBar2
@@ -2396,15 +2396,15 @@ Partial Class MainForm
         'RfLabel2
         Me.RfLabel2.Location = New System.Drawing.Point(209, 4)
         Me.RfLabel2.Name = "RfLabel2"
-        Me.RfLabel2.Size = New System.Drawing.Size(31, 20)
+        Me.RfLabel2.Size = New System.Drawing.Size(60, 20)
         Me.RfLabel2.TabIndex = 1
         Me.RfLabel2.Text = "0 %"
         'KryptonHeaderGroup2
         Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.AfTrackBar2)
         Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.AfLabel2)
-        Me.KryptonHeaderGroup2.Location = New System.Drawing.Point(4, 435)
+        Me.KryptonHeaderGroup2.Location = New System.Drawing.Point(321, 440)
         Me.KryptonHeaderGroup2.Name = "KryptonHeaderGroup2"
-        Me.KryptonHeaderGroup2.Size = New System.Drawing.Size(248, 70)
+        Me.KryptonHeaderGroup2.Size = New System.Drawing.Size(277, 70)
         Me.KryptonHeaderGroup2.TabIndex = 17
         Me.KryptonHeaderGroup2.ValuesPrimary.Heading = "Main AF gain"
         'AfTrackBar2
@@ -2416,15 +2416,15 @@ Partial Class MainForm
         'AfLabel2
         Me.AfLabel2.Location = New System.Drawing.Point(209, 4)
         Me.AfLabel2.Name = "AfLabel2"
-        Me.AfLabel2.Size = New System.Drawing.Size(31, 20)
+        Me.AfLabel2.Size = New System.Drawing.Size(60, 20)
         Me.AfLabel2.TabIndex = 1
         Me.AfLabel2.Text = "0 %"
         'KryptonHeaderGroup3
         Me.KryptonHeaderGroup3.Panel.Controls.Add(Me.AfTrackBar3)
         Me.KryptonHeaderGroup3.Panel.Controls.Add(Me.AfLabel3)
-        Me.KryptonHeaderGroup3.Location = New System.Drawing.Point(614, 440)
+        Me.KryptonHeaderGroup3.Location = New System.Drawing.Point(603, 440)
         Me.KryptonHeaderGroup3.Name = "KryptonHeaderGroup3"
-        Me.KryptonHeaderGroup3.Size = New System.Drawing.Size(248, 70)
+        Me.KryptonHeaderGroup3.Size = New System.Drawing.Size(277, 70)
         Me.KryptonHeaderGroup3.TabIndex = 18
         Me.KryptonHeaderGroup3.ValuesPrimary.Heading = "Sub AF gain"
         'AfTrackBar3
@@ -2436,13 +2436,13 @@ Partial Class MainForm
         'AfLabel3
         Me.AfLabel3.Location = New System.Drawing.Point(209, 4)
         Me.AfLabel3.Name = "AfLabel3"
-        Me.AfLabel3.Size = New System.Drawing.Size(31, 20)
+        Me.AfLabel3.Size = New System.Drawing.Size(60, 20)
         Me.AfLabel3.TabIndex = 1
         Me.AfLabel3.Text = "0 %"
         'KryptonHeaderGroup16
         Me.KryptonHeaderGroup16.Panel.Controls.Add(Me.SpecialTune)
         Me.KryptonHeaderGroup16.Panel.Controls.Add(Me.BKINRadioButton)
-        Me.KryptonHeaderGroup16.Location = New System.Drawing.Point(867, 464)
+        Me.KryptonHeaderGroup16.Location = New System.Drawing.Point(4, 469)
         Me.KryptonHeaderGroup16.Name = "KryptonHeaderGroup16"
         Me.KryptonHeaderGroup16.Size = New System.Drawing.Size(162, 63)
         Me.KryptonHeaderGroup16.TabIndex = 19
@@ -2465,7 +2465,7 @@ Partial Class MainForm
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyNumericUpDown)
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyFreqTextBox)
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyDescriptionTextBox)
-        Me.SixtyMeterGroupBox.Location = New System.Drawing.Point(257, 483)
+        Me.SixtyMeterGroupBox.Location = New System.Drawing.Point(885, 473)
         Me.SixtyMeterGroupBox.Name = "SixtyMeterGroupBox"
         Me.SixtyMeterGroupBox.Size = New System.Drawing.Size(272, 113)
         Me.SixtyMeterGroupBox.TabIndex = 20
@@ -2497,7 +2497,7 @@ Partial Class MainForm
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.BclGroupBox)
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.AmCbButton)
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.CbGroupBox)
-        Me.AmSwlGroupBox.Location = New System.Drawing.Point(534, 515)
+        Me.AmSwlGroupBox.Location = New System.Drawing.Point(171, 515)
         Me.AmSwlGroupBox.Name = "AmSwlGroupBox"
         Me.AmSwlGroupBox.Size = New System.Drawing.Size(313, 222)
         Me.AmSwlGroupBox.TabIndex = 21
@@ -2615,7 +2615,7 @@ Partial Class MainForm
         Me.VfoBtrackgroup.Panel.Controls.Add(Me.TuningTrackBar)
         Me.VfoBtrackgroup.Location = New System.Drawing.Point(4, 742)
         Me.VfoBtrackgroup.Name = "VfoBtrackgroup"
-        Me.VfoBtrackgroup.Size = New System.Drawing.Size(1069, 137)
+        Me.VfoBtrackgroup.Size = New System.Drawing.Size(1077, 137)
         Me.VfoBtrackgroup.TabIndex = 22
         Me.VfoBtrackgroup.ValuesPrimary.Heading = "Tuning sliders"
         'VfoAsliderButton
@@ -2633,22 +2633,22 @@ Partial Class MainForm
         'CoarseLabel
         Me.CoarseLabel.Location = New System.Drawing.Point(4, 34)
         Me.CoarseLabel.Name = "CoarseLabel"
-        Me.CoarseLabel.Size = New System.Drawing.Size(52, 20)
+        Me.CoarseLabel.Size = New System.Drawing.Size(60, 20)
         Me.CoarseLabel.TabIndex = 2
         Me.CoarseLabel.Text = "Coarse"
         'TuneTrackBar
-        Me.TuneTrackBar.Location = New System.Drawing.Point(61, 34)
+        Me.TuneTrackBar.Location = New System.Drawing.Point(69, 34)
         Me.TuneTrackBar.Name = "TuneTrackBar"
         Me.TuneTrackBar.Size = New System.Drawing.Size(1000, 32)
         Me.TuneTrackBar.TabIndex = 3
         'FineLabel
         Me.FineLabel.Location = New System.Drawing.Point(4, 71)
         Me.FineLabel.Name = "FineLabel"
-        Me.FineLabel.Size = New System.Drawing.Size(38, 20)
+        Me.FineLabel.Size = New System.Drawing.Size(60, 20)
         Me.FineLabel.TabIndex = 4
         Me.FineLabel.Text = "Fine"
         'TuningTrackBar
-        Me.TuningTrackBar.Location = New System.Drawing.Point(47, 71)
+        Me.TuningTrackBar.Location = New System.Drawing.Point(69, 71)
         Me.TuningTrackBar.Maximum = 99
         Me.TuningTrackBar.Name = "TuningTrackBar"
         Me.TuningTrackBar.Size = New System.Drawing.Size(1000, 32)
@@ -2742,7 +2742,7 @@ Partial Class MainForm
         Me.EqualizerGroup.Panel.Controls.Add(Me.DisplayHighQ)
         Me.EqualizerGroup.Location = New System.Drawing.Point(778, 4)
         Me.EqualizerGroup.Name = "EqualizerGroup"
-        Me.EqualizerGroup.Size = New System.Drawing.Size(345, 366)
+        Me.EqualizerGroup.Size = New System.Drawing.Size(385, 366)
         Me.EqualizerGroup.TabIndex = 2
         Me.EqualizerGroup.ValuesPrimary.Heading = "Mic Equalizer Control"
         'LabelFreqLow
@@ -2752,16 +2752,16 @@ Partial Class MainForm
         Me.LabelFreqLow.TabIndex = 0
         Me.LabelFreqLow.Text = "Low freq"
         'TrackBarFreqLow
-        Me.TrackBarFreqLow.Location = New System.Drawing.Point(75, 4)
+        Me.TrackBarFreqLow.Location = New System.Drawing.Point(82, 4)
         Me.TrackBarFreqLow.Maximum = 50
         Me.TrackBarFreqLow.Minimum = -50
         Me.TrackBarFreqLow.Name = "TrackBarFreqLow"
         Me.TrackBarFreqLow.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarFreqLow.TabIndex = 1
         'DisplayLowFreq
-        Me.DisplayLowFreq.Location = New System.Drawing.Point(310, 4)
+        Me.DisplayLowFreq.Location = New System.Drawing.Point(317, 4)
         Me.DisplayLowFreq.Name = "DisplayLowFreq"
-        Me.DisplayLowFreq.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayLowFreq.Size = New System.Drawing.Size(60, 20)
         Me.DisplayLowFreq.TabIndex = 2
         Me.DisplayLowFreq.Text = "0"
         'LabelGainLow
@@ -2771,35 +2771,35 @@ Partial Class MainForm
         Me.LabelGainLow.TabIndex = 3
         Me.LabelGainLow.Text = "Low gain"
         'TrackBarGainLow
-        Me.TrackBarGainLow.Location = New System.Drawing.Point(75, 41)
+        Me.TrackBarGainLow.Location = New System.Drawing.Point(82, 41)
         Me.TrackBarGainLow.Maximum = 200
         Me.TrackBarGainLow.Minimum = -200
         Me.TrackBarGainLow.Name = "TrackBarGainLow"
         Me.TrackBarGainLow.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarGainLow.TabIndex = 4
         'DisplayLowGain
-        Me.DisplayLowGain.Location = New System.Drawing.Point(310, 41)
+        Me.DisplayLowGain.Location = New System.Drawing.Point(317, 41)
         Me.DisplayLowGain.Name = "DisplayLowGain"
-        Me.DisplayLowGain.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayLowGain.Size = New System.Drawing.Size(60, 20)
         Me.DisplayLowGain.TabIndex = 5
         Me.DisplayLowGain.Text = "0"
         'LabelQlow
         Me.LabelQlow.Location = New System.Drawing.Point(4, 78)
         Me.LabelQlow.Name = "LabelQlow"
-        Me.LabelQlow.Size = New System.Drawing.Size(45, 20)
+        Me.LabelQlow.Size = New System.Drawing.Size(60, 20)
         Me.LabelQlow.TabIndex = 6
         Me.LabelQlow.Text = "Low Q"
         'TrackBarQlow
-        Me.TrackBarQlow.Location = New System.Drawing.Point(54, 78)
+        Me.TrackBarQlow.Location = New System.Drawing.Point(82, 78)
         Me.TrackBarQlow.Maximum = 50
         Me.TrackBarQlow.Name = "TrackBarQlow"
         Me.TrackBarQlow.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarQlow.TabIndex = 7
         Me.TrackBarQlow.Value = 25
         'DisplayLowQ
-        Me.DisplayLowQ.Location = New System.Drawing.Point(289, 78)
+        Me.DisplayLowQ.Location = New System.Drawing.Point(317, 78)
         Me.DisplayLowQ.Name = "DisplayLowQ"
-        Me.DisplayLowQ.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayLowQ.Size = New System.Drawing.Size(60, 20)
         Me.DisplayLowQ.TabIndex = 8
         Me.DisplayLowQ.Text = "5"
         'LabelFreqMid
@@ -2809,16 +2809,16 @@ Partial Class MainForm
         Me.LabelFreqMid.TabIndex = 9
         Me.LabelFreqMid.Text = "Mid freq"
         'TrackBarFreqMid
-        Me.TrackBarFreqMid.Location = New System.Drawing.Point(75, 115)
+        Me.TrackBarFreqMid.Location = New System.Drawing.Point(82, 115)
         Me.TrackBarFreqMid.Maximum = 50
         Me.TrackBarFreqMid.Minimum = -50
         Me.TrackBarFreqMid.Name = "TrackBarFreqMid"
         Me.TrackBarFreqMid.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarFreqMid.TabIndex = 10
         'DisplayMidFreq
-        Me.DisplayMidFreq.Location = New System.Drawing.Point(310, 115)
+        Me.DisplayMidFreq.Location = New System.Drawing.Point(317, 115)
         Me.DisplayMidFreq.Name = "DisplayMidFreq"
-        Me.DisplayMidFreq.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayMidFreq.Size = New System.Drawing.Size(60, 20)
         Me.DisplayMidFreq.TabIndex = 11
         Me.DisplayMidFreq.Text = "0"
         'LabelGainMid
@@ -2828,35 +2828,35 @@ Partial Class MainForm
         Me.LabelGainMid.TabIndex = 12
         Me.LabelGainMid.Text = "Mid gain"
         'TrackBarGainMid
-        Me.TrackBarGainMid.Location = New System.Drawing.Point(75, 152)
+        Me.TrackBarGainMid.Location = New System.Drawing.Point(82, 152)
         Me.TrackBarGainMid.Maximum = 200
         Me.TrackBarGainMid.Minimum = -200
         Me.TrackBarGainMid.Name = "TrackBarGainMid"
         Me.TrackBarGainMid.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarGainMid.TabIndex = 13
         'DisplayMidGain
-        Me.DisplayMidGain.Location = New System.Drawing.Point(310, 152)
+        Me.DisplayMidGain.Location = New System.Drawing.Point(317, 152)
         Me.DisplayMidGain.Name = "DisplayMidGain"
-        Me.DisplayMidGain.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayMidGain.Size = New System.Drawing.Size(60, 20)
         Me.DisplayMidGain.TabIndex = 14
         Me.DisplayMidGain.Text = "0"
         'LabelQmid
         Me.LabelQmid.Location = New System.Drawing.Point(4, 189)
         Me.LabelQmid.Name = "LabelQmid"
-        Me.LabelQmid.Size = New System.Drawing.Size(45, 20)
+        Me.LabelQmid.Size = New System.Drawing.Size(60, 20)
         Me.LabelQmid.TabIndex = 15
         Me.LabelQmid.Text = "Mid Q"
         'TrackBarQmid
-        Me.TrackBarQmid.Location = New System.Drawing.Point(54, 189)
+        Me.TrackBarQmid.Location = New System.Drawing.Point(82, 189)
         Me.TrackBarQmid.Maximum = 50
         Me.TrackBarQmid.Name = "TrackBarQmid"
         Me.TrackBarQmid.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarQmid.TabIndex = 16
         Me.TrackBarQmid.Value = 25
         'DisplayMidQ
-        Me.DisplayMidQ.Location = New System.Drawing.Point(289, 189)
+        Me.DisplayMidQ.Location = New System.Drawing.Point(317, 189)
         Me.DisplayMidQ.Name = "DisplayMidQ"
-        Me.DisplayMidQ.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayMidQ.Size = New System.Drawing.Size(60, 20)
         Me.DisplayMidQ.TabIndex = 17
         Me.DisplayMidQ.Text = "5"
         'LabelFreqHigh
@@ -2875,7 +2875,7 @@ Partial Class MainForm
         'DisplayHighFreq
         Me.DisplayHighFreq.Location = New System.Drawing.Point(317, 226)
         Me.DisplayHighFreq.Name = "DisplayHighFreq"
-        Me.DisplayHighFreq.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayHighFreq.Size = New System.Drawing.Size(60, 20)
         Me.DisplayHighFreq.TabIndex = 20
         Me.DisplayHighFreq.Text = "0"
         'LabelGainHigh
@@ -2894,26 +2894,26 @@ Partial Class MainForm
         'DisplayHighGain
         Me.DisplayHighGain.Location = New System.Drawing.Point(317, 263)
         Me.DisplayHighGain.Name = "DisplayHighGain"
-        Me.DisplayHighGain.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayHighGain.Size = New System.Drawing.Size(60, 20)
         Me.DisplayHighGain.TabIndex = 23
         Me.DisplayHighGain.Text = "0"
         'LabelQhigh
         Me.LabelQhigh.Location = New System.Drawing.Point(4, 300)
         Me.LabelQhigh.Name = "LabelQhigh"
-        Me.LabelQhigh.Size = New System.Drawing.Size(52, 20)
+        Me.LabelQhigh.Size = New System.Drawing.Size(60, 20)
         Me.LabelQhigh.TabIndex = 24
         Me.LabelQhigh.Text = "High Q"
         'TrackBarQhigh
-        Me.TrackBarQhigh.Location = New System.Drawing.Point(61, 300)
+        Me.TrackBarQhigh.Location = New System.Drawing.Point(82, 300)
         Me.TrackBarQhigh.Maximum = 50
         Me.TrackBarQhigh.Name = "TrackBarQhigh"
         Me.TrackBarQhigh.Size = New System.Drawing.Size(230, 32)
         Me.TrackBarQhigh.TabIndex = 25
         Me.TrackBarQhigh.Value = 25
         'DisplayHighQ
-        Me.DisplayHighQ.Location = New System.Drawing.Point(296, 300)
+        Me.DisplayHighQ.Location = New System.Drawing.Point(317, 300)
         Me.DisplayHighQ.Name = "DisplayHighQ"
-        Me.DisplayHighQ.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayHighQ.Size = New System.Drawing.Size(60, 20)
         Me.DisplayHighQ.TabIndex = 26
         Me.DisplayHighQ.Text = "5"
         'EQGraphSmallGroup
@@ -3153,7 +3153,7 @@ Partial Class MainForm
         Me.B_0503000.TabIndex = 4
         Me.B_0503000.Text = "50-3000"
         'B_0003000
-        Me.B_0003000.Location = New System.Drawing.Point(159, 34)
+        Me.B_0003000.Location = New System.Drawing.Point(166, 34)
         Me.B_0003000.Name = "B_0003000"
         Me.B_0003000.Size = New System.Drawing.Size(48, 25)
         Me.B_0003000.TabIndex = 5
@@ -3193,7 +3193,7 @@ Partial Class MainForm
         Me.PwrTxTabGroup.Panel.Controls.Add(Me.ProcLabel)
         Me.PwrTxTabGroup.Location = New System.Drawing.Point(4, 560)
         Me.PwrTxTabGroup.Name = "PwrTxTabGroup"
-        Me.PwrTxTabGroup.Size = New System.Drawing.Size(248, 137)
+        Me.PwrTxTabGroup.Size = New System.Drawing.Size(277, 137)
         Me.PwrTxTabGroup.TabIndex = 12
         Me.PwrTxTabGroup.ValuesPrimary.Heading = "Mic gain / processor"
         'MicGainCursor
@@ -3205,7 +3205,7 @@ Partial Class MainForm
         'MicLabel
         Me.MicLabel.Location = New System.Drawing.Point(209, 4)
         Me.MicLabel.Name = "MicLabel"
-        Me.MicLabel.Size = New System.Drawing.Size(31, 20)
+        Me.MicLabel.Size = New System.Drawing.Size(60, 20)
         Me.MicLabel.TabIndex = 1
         Me.MicLabel.Text = "0 %"
         'ProcOnOffButton
@@ -3223,15 +3223,15 @@ Partial Class MainForm
         'ProcLabel
         Me.ProcLabel.Location = New System.Drawing.Point(209, 71)
         Me.ProcLabel.Name = "ProcLabel"
-        Me.ProcLabel.Size = New System.Drawing.Size(31, 20)
+        Me.ProcLabel.Size = New System.Drawing.Size(60, 20)
         Me.ProcLabel.TabIndex = 4
         Me.ProcLabel.Text = "0 %"
         'RFgroup
         Me.RFgroup.Panel.Controls.Add(Me.RfTrackBar)
         Me.RFgroup.Panel.Controls.Add(Me.RfLabel)
-        Me.RFgroup.Location = New System.Drawing.Point(257, 563)
+        Me.RFgroup.Location = New System.Drawing.Point(286, 563)
         Me.RFgroup.Name = "RFgroup"
-        Me.RFgroup.Size = New System.Drawing.Size(248, 70)
+        Me.RFgroup.Size = New System.Drawing.Size(277, 70)
         Me.RFgroup.TabIndex = 13
         Me.RFgroup.ValuesPrimary.Heading = "RF power"
         'RfTrackBar
@@ -3244,7 +3244,7 @@ Partial Class MainForm
         'RfLabel
         Me.RfLabel.Location = New System.Drawing.Point(209, 4)
         Me.RfLabel.Name = "RfLabel"
-        Me.RfLabel.Size = New System.Drawing.Size(31, 20)
+        Me.RfLabel.Size = New System.Drawing.Size(60, 20)
         Me.RfLabel.TabIndex = 1
         Me.RfLabel.Text = "0 %"
         'TxGroup
@@ -3254,7 +3254,7 @@ Partial Class MainForm
         Me.TxGroup.Panel.Controls.Add(Me.MonLvlLabel)
         Me.TxGroup.Panel.Controls.Add(Me.MonLvlValLabel)
         Me.TxGroup.Panel.Controls.Add(Me.MonitorTrackBar)
-        Me.TxGroup.Location = New System.Drawing.Point(510, 598)
+        Me.TxGroup.Location = New System.Drawing.Point(568, 598)
         Me.TxGroup.Name = "TxGroup"
         Me.TxGroup.Size = New System.Drawing.Size(212, 130)
         Me.TxGroup.TabIndex = 14
@@ -3307,9 +3307,9 @@ Partial Class MainForm
         Me.VoxGroupBox.Panel.Controls.Add(Me.AntitripLbl)
         Me.VoxGroupBox.Panel.Controls.Add(Me.VoxAntiTrackBar)
         Me.VoxGroupBox.Panel.Controls.Add(Me.VoxAntiLabel)
-        Me.VoxGroupBox.Location = New System.Drawing.Point(727, 608)
+        Me.VoxGroupBox.Location = New System.Drawing.Point(785, 608)
         Me.VoxGroupBox.Name = "VoxGroupBox"
-        Me.VoxGroupBox.Size = New System.Drawing.Size(315, 174)
+        Me.VoxGroupBox.Size = New System.Drawing.Size(333, 174)
         Me.VoxGroupBox.TabIndex = 15
         Me.VoxGroupBox.ValuesPrimary.Heading = "VOX"
         'VoxOnButton
@@ -3331,13 +3331,13 @@ Partial Class MainForm
         Me.VoxLbl.TabIndex = 2
         Me.VoxLbl.Text = "Gain"
         'VoxGainTrackBar
-        Me.VoxGainTrackBar.Location = New System.Drawing.Point(47, 34)
+        Me.VoxGainTrackBar.Location = New System.Drawing.Point(82, 34)
         Me.VoxGainTrackBar.Maximum = 255
         Me.VoxGainTrackBar.Name = "VoxGainTrackBar"
         Me.VoxGainTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.VoxGainTrackBar.TabIndex = 3
         'VoxGainLabel
-        Me.VoxGainLabel.Location = New System.Drawing.Point(252, 34)
+        Me.VoxGainLabel.Location = New System.Drawing.Point(287, 34)
         Me.VoxGainLabel.Name = "VoxGainLabel"
         Me.VoxGainLabel.Size = New System.Drawing.Size(20, 20)
         Me.VoxGainLabel.TabIndex = 4
@@ -3349,14 +3349,14 @@ Partial Class MainForm
         Me.DelayLbl.TabIndex = 5
         Me.DelayLbl.Text = "Delay"
         'VoxDelayTrackBar
-        Me.VoxDelayTrackBar.Location = New System.Drawing.Point(54, 71)
+        Me.VoxDelayTrackBar.Location = New System.Drawing.Point(82, 71)
         Me.VoxDelayTrackBar.Maximum = 300
         Me.VoxDelayTrackBar.Minimum = 1
         Me.VoxDelayTrackBar.Name = "VoxDelayTrackBar"
         Me.VoxDelayTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.VoxDelayTrackBar.TabIndex = 6
         'VoxDelayLabel
-        Me.VoxDelayLabel.Location = New System.Drawing.Point(259, 71)
+        Me.VoxDelayLabel.Location = New System.Drawing.Point(287, 71)
         Me.VoxDelayLabel.Name = "VoxDelayLabel"
         Me.VoxDelayLabel.Size = New System.Drawing.Size(38, 20)
         Me.VoxDelayLabel.TabIndex = 7
@@ -3387,7 +3387,7 @@ Partial Class MainForm
         Me.AntennaGroup.Panel.Controls.Add(Me.AntButtonRx)
         Me.AntennaGroup.Panel.Controls.Add(Me.AtuCheckButton)
         Me.AntennaGroup.Panel.Controls.Add(Me.TuneButton)
-        Me.AntennaGroup.Location = New System.Drawing.Point(257, 638)
+        Me.AntennaGroup.Location = New System.Drawing.Point(286, 638)
         Me.AntennaGroup.Name = "AntennaGroup"
         Me.AntennaGroup.Size = New System.Drawing.Size(247, 93)
         Me.AntennaGroup.TabIndex = 16
@@ -3564,7 +3564,7 @@ Partial Class MainForm
         Me.DvkTxLabel.TabIndex = 16
         Me.DvkTxLabel.Text = "TX level"
         'DvkTxLvlTrackBar
-        Me.DvkTxLvlTrackBar.Location = New System.Drawing.Point(75, 144)
+        Me.DvkTxLvlTrackBar.Location = New System.Drawing.Point(110, 144)
         Me.DvkTxLvlTrackBar.Maximum = 100
         Me.DvkTxLvlTrackBar.Name = "DvkTxLvlTrackBar"
         Me.DvkTxLvlTrackBar.Size = New System.Drawing.Size(200, 32)
@@ -3795,13 +3795,13 @@ Partial Class MainForm
         Me.AgcLabel2.TabIndex = 8
         Me.AgcLabel2.Text = "Hold"
         'AgcPeakTrackBar
-        Me.AgcPeakTrackBar.Location = New System.Drawing.Point(47, 101)
+        Me.AgcPeakTrackBar.Location = New System.Drawing.Point(54, 101)
         Me.AgcPeakTrackBar.Maximum = 2000
         Me.AgcPeakTrackBar.Name = "AgcPeakTrackBar"
         Me.AgcPeakTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.AgcPeakTrackBar.TabIndex = 9
         'AgcPeakLabel
-        Me.AgcPeakLabel.Location = New System.Drawing.Point(252, 101)
+        Me.AgcPeakLabel.Location = New System.Drawing.Point(259, 101)
         Me.AgcPeakLabel.Name = "AgcPeakLabel"
         Me.AgcPeakLabel.Size = New System.Drawing.Size(38, 20)
         Me.AgcPeakLabel.TabIndex = 10
@@ -3810,7 +3810,7 @@ Partial Class MainForm
         Me.RxNbGroup.Panel.Controls.Add(Me.NbRadioButton)
         Me.RxNbGroup.Panel.Controls.Add(Me.NbWidthRadioButton)
         Me.RxNbGroup.Panel.Controls.Add(Me.NbTrackBar)
-        Me.RxNbGroup.Location = New System.Drawing.Point(768, 102)
+        Me.RxNbGroup.Location = New System.Drawing.Point(963, 4)
         Me.RxNbGroup.Name = "RxNbGroup"
         Me.RxNbGroup.Size = New System.Drawing.Size(212, 100)
         Me.RxNbGroup.TabIndex = 5
@@ -3861,7 +3861,7 @@ Partial Class MainForm
         Me.RxNotchGroup.Panel.Controls.Add(Me.DnfRadioButton)
         Me.RxNotchGroup.Panel.Controls.Add(Me.NotchTrackBar)
         Me.RxNotchGroup.Panel.Controls.Add(Me.NotchFreqLabel)
-        Me.RxNotchGroup.Location = New System.Drawing.Point(768, 207)
+        Me.RxNotchGroup.Location = New System.Drawing.Point(768, 109)
         Me.RxNotchGroup.Name = "RxNotchGroup"
         Me.RxNotchGroup.Size = New System.Drawing.Size(255, 100)
         Me.RxNotchGroup.TabIndex = 7
@@ -3899,7 +3899,7 @@ Partial Class MainForm
         Me.NotchFreqLabel.Text = "0 Hz"
         'RoofGroupBox
         Me.RoofGroupBox.Panel.Controls.Add(Me.RoofButton)
-        Me.RoofGroupBox.Location = New System.Drawing.Point(1028, 4)
+        Me.RoofGroupBox.Location = New System.Drawing.Point(1028, 109)
         Me.RoofGroupBox.Name = "RoofGroupBox"
         Me.RoofGroupBox.Size = New System.Drawing.Size(128, 63)
         Me.RoofGroupBox.TabIndex = 8
@@ -3947,7 +3947,7 @@ Partial Class MainForm
         'IFNorNarGroup
         Me.IFNorNarGroup.Panel.Controls.Add(Me.IfNor)
         Me.IFNorNarGroup.Panel.Controls.Add(Me.IfNar)
-        Me.IFNorNarGroup.Location = New System.Drawing.Point(241, 214)
+        Me.IFNorNarGroup.Location = New System.Drawing.Point(1028, 177)
         Me.IFNorNarGroup.Name = "IFNorNarGroup"
         Me.IFNorNarGroup.Size = New System.Drawing.Size(141, 63)
         Me.IFNorNarGroup.TabIndex = 10
@@ -3977,7 +3977,7 @@ Partial Class MainForm
         Me.NarFilterGroup.Panel.Controls.Add(Me.Nar9)
         Me.NarFilterGroup.Panel.Controls.Add(Me.Nar10)
         Me.NarFilterGroup.Panel.Controls.Add(Me.Nar11)
-        Me.NarFilterGroup.Location = New System.Drawing.Point(387, 274)
+        Me.NarFilterGroup.Location = New System.Drawing.Point(768, 245)
         Me.NarFilterGroup.Name = "NarFilterGroup"
         Me.NarFilterGroup.Size = New System.Drawing.Size(301, 93)
         Me.NarFilterGroup.TabIndex = 11
@@ -4062,7 +4062,7 @@ Partial Class MainForm
         Me.SSBrxDsp.Panel.Controls.Add(Me.GentleButton)
         Me.SSBrxDsp.Panel.Controls.Add(Me.MediumButton)
         Me.SSBrxDsp.Panel.Controls.Add(Me.SteepButton)
-        Me.SSBrxDsp.Location = New System.Drawing.Point(4, 297)
+        Me.SSBrxDsp.Location = New System.Drawing.Point(241, 274)
         Me.SSBrxDsp.Name = "SSBrxDsp"
         Me.SSBrxDsp.Size = New System.Drawing.Size(251, 93)
         Me.SSBrxDsp.TabIndex = 12
@@ -4116,7 +4116,7 @@ Partial Class MainForm
         Me.RxCarrierGroup.Panel.Controls.Add(Me.UsbCarLabel)
         Me.RxCarrierGroup.Panel.Controls.Add(Me.UsbRxCarrierTrackBar)
         Me.RxCarrierGroup.Panel.Controls.Add(Me.UsbRxCarrierLabel)
-        Me.RxCarrierGroup.Location = New System.Drawing.Point(693, 312)
+        Me.RxCarrierGroup.Location = New System.Drawing.Point(497, 343)
         Me.RxCarrierGroup.Name = "RxCarrierGroup"
         Me.RxCarrierGroup.Size = New System.Drawing.Size(291, 107)
         Me.RxCarrierGroup.TabIndex = 13
@@ -4168,9 +4168,9 @@ Partial Class MainForm
         Me.IfFilterControlGroup.Panel.Controls.Add(Me.BwShiftTrackBar)
         Me.IfFilterControlGroup.Panel.Controls.Add(Me.IFshiftValueLabel)
         Me.IfFilterControlGroup.Panel.Controls.Add(Me.WidthShiftRestoreButton)
-        Me.IfFilterControlGroup.Location = New System.Drawing.Point(260, 372)
+        Me.IfFilterControlGroup.Location = New System.Drawing.Point(793, 343)
         Me.IfFilterControlGroup.Name = "IfFilterControlGroup"
-        Me.IfFilterControlGroup.Size = New System.Drawing.Size(332, 292)
+        Me.IfFilterControlGroup.Size = New System.Drawing.Size(342, 292)
         Me.IfFilterControlGroup.TabIndex = 14
         Me.IfFilterControlGroup.ValuesPrimary.Heading = "IF width / shift"
         'BwGraph
@@ -4181,39 +4181,39 @@ Partial Class MainForm
         'IFwidthLbl
         Me.IFwidthLbl.Location = New System.Drawing.Point(4, 159)
         Me.IFwidthLbl.Name = "IFwidthLbl"
-        Me.IFwidthLbl.Size = New System.Drawing.Size(45, 20)
+        Me.IFwidthLbl.Size = New System.Drawing.Size(60, 20)
         Me.IFwidthLbl.TabIndex = 1
         Me.IFwidthLbl.Text = "Width"
         'BwWidthTrackBar
-        Me.BwWidthTrackBar.Location = New System.Drawing.Point(54, 159)
+        Me.BwWidthTrackBar.Location = New System.Drawing.Point(69, 159)
         Me.BwWidthTrackBar.Maximum = 1500
         Me.BwWidthTrackBar.Name = "BwWidthTrackBar"
         Me.BwWidthTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.BwWidthTrackBar.TabIndex = 2
         Me.BwWidthTrackBar.Value = 750
         'IFwidthValueLabel
-        Me.IFwidthValueLabel.Location = New System.Drawing.Point(259, 159)
+        Me.IFwidthValueLabel.Location = New System.Drawing.Point(274, 159)
         Me.IFwidthValueLabel.Name = "IFwidthValueLabel"
-        Me.IFwidthValueLabel.Size = New System.Drawing.Size(38, 20)
+        Me.IFwidthValueLabel.Size = New System.Drawing.Size(60, 20)
         Me.IFwidthValueLabel.TabIndex = 3
         Me.IFwidthValueLabel.Text = "0 Hz"
         'IFshiftLbl
         Me.IFshiftLbl.Location = New System.Drawing.Point(4, 196)
         Me.IFshiftLbl.Name = "IFshiftLbl"
-        Me.IFshiftLbl.Size = New System.Drawing.Size(45, 20)
+        Me.IFshiftLbl.Size = New System.Drawing.Size(60, 20)
         Me.IFshiftLbl.TabIndex = 4
         Me.IFshiftLbl.Text = "Shift"
         'BwShiftTrackBar
-        Me.BwShiftTrackBar.Location = New System.Drawing.Point(54, 196)
+        Me.BwShiftTrackBar.Location = New System.Drawing.Point(69, 196)
         Me.BwShiftTrackBar.Maximum = 1000
         Me.BwShiftTrackBar.Minimum = -1000
         Me.BwShiftTrackBar.Name = "BwShiftTrackBar"
         Me.BwShiftTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.BwShiftTrackBar.TabIndex = 5
         'IFshiftValueLabel
-        Me.IFshiftValueLabel.Location = New System.Drawing.Point(259, 196)
+        Me.IFshiftValueLabel.Location = New System.Drawing.Point(274, 196)
         Me.IFshiftValueLabel.Name = "IFshiftValueLabel"
-        Me.IFshiftValueLabel.Size = New System.Drawing.Size(38, 20)
+        Me.IFshiftValueLabel.Size = New System.Drawing.Size(60, 20)
         Me.IFshiftValueLabel.TabIndex = 6
         Me.IFshiftValueLabel.Text = "0 Hz"
         'WidthShiftRestoreButton
@@ -4226,9 +4226,9 @@ Partial Class MainForm
         Me.ContourGroup.Panel.Controls.Add(Me.ContGraph)
         Me.ContourGroup.Panel.Controls.Add(Me.ContourGroupBox)
         Me.ContourGroup.Panel.Controls.Add(Me.ApfContourGroupBox)
-        Me.ContourGroup.Location = New System.Drawing.Point(597, 424)
+        Me.ContourGroup.Location = New System.Drawing.Point(4, 372)
         Me.ContourGroup.Name = "ContourGroup"
-        Me.ContourGroup.Size = New System.Drawing.Size(332, 435)
+        Me.ContourGroup.Size = New System.Drawing.Size(354, 435)
         Me.ContourGroup.TabIndex = 15
         Me.ContourGroup.ValuesPrimary.Heading = "Contour / APF"
         'ContGraph
@@ -4250,7 +4250,7 @@ Partial Class MainForm
         Me.ContourGroupBox.Panel.Controls.Add(Me.DisplayContourQ)
         Me.ContourGroupBox.Location = New System.Drawing.Point(4, 159)
         Me.ContourGroupBox.Name = "ContourGroupBox"
-        Me.ContourGroupBox.Size = New System.Drawing.Size(280, 174)
+        Me.ContourGroupBox.Size = New System.Drawing.Size(342, 174)
         Me.ContourGroupBox.TabIndex = 1
         Me.ContourGroupBox.ValuesPrimary.Heading = "Contour"
         'ContourOnOffButton
@@ -4268,58 +4268,58 @@ Partial Class MainForm
         'LabelFreqContour
         Me.LabelFreqContour.Location = New System.Drawing.Point(4, 34)
         Me.LabelFreqContour.Name = "LabelFreqContour"
-        Me.LabelFreqContour.Size = New System.Drawing.Size(38, 20)
+        Me.LabelFreqContour.Size = New System.Drawing.Size(60, 20)
         Me.LabelFreqContour.TabIndex = 2
         Me.LabelFreqContour.Text = "Freq"
         'TrackBarContourFreq
-        Me.TrackBarContourFreq.Location = New System.Drawing.Point(47, 34)
+        Me.TrackBarContourFreq.Location = New System.Drawing.Point(69, 34)
         Me.TrackBarContourFreq.Maximum = 40
         Me.TrackBarContourFreq.Minimum = 1
         Me.TrackBarContourFreq.Name = "TrackBarContourFreq"
         Me.TrackBarContourFreq.Size = New System.Drawing.Size(200, 32)
         Me.TrackBarContourFreq.TabIndex = 3
         'DisplayContourFreq
-        Me.DisplayContourFreq.Location = New System.Drawing.Point(252, 34)
+        Me.DisplayContourFreq.Location = New System.Drawing.Point(274, 34)
         Me.DisplayContourFreq.Name = "DisplayContourFreq"
-        Me.DisplayContourFreq.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayContourFreq.Size = New System.Drawing.Size(60, 20)
         Me.DisplayContourFreq.TabIndex = 4
         Me.DisplayContourFreq.Text = "0"
         'LabelGainContour
         Me.LabelGainContour.Location = New System.Drawing.Point(4, 71)
         Me.LabelGainContour.Name = "LabelGainContour"
-        Me.LabelGainContour.Size = New System.Drawing.Size(38, 20)
+        Me.LabelGainContour.Size = New System.Drawing.Size(60, 20)
         Me.LabelGainContour.TabIndex = 5
         Me.LabelGainContour.Text = "Gain"
         'TrackBarContourGain
-        Me.TrackBarContourGain.Location = New System.Drawing.Point(47, 71)
+        Me.TrackBarContourGain.Location = New System.Drawing.Point(69, 71)
         Me.TrackBarContourGain.Maximum = 20
         Me.TrackBarContourGain.Minimum = -40
         Me.TrackBarContourGain.Name = "TrackBarContourGain"
         Me.TrackBarContourGain.Size = New System.Drawing.Size(200, 32)
         Me.TrackBarContourGain.TabIndex = 6
         'DisplayContourGain
-        Me.DisplayContourGain.Location = New System.Drawing.Point(252, 71)
+        Me.DisplayContourGain.Location = New System.Drawing.Point(274, 71)
         Me.DisplayContourGain.Name = "DisplayContourGain"
-        Me.DisplayContourGain.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayContourGain.Size = New System.Drawing.Size(60, 20)
         Me.DisplayContourGain.TabIndex = 7
         Me.DisplayContourGain.Text = "0"
         'LabelQContour
         Me.LabelQContour.Location = New System.Drawing.Point(4, 108)
         Me.LabelQContour.Name = "LabelQContour"
-        Me.LabelQContour.Size = New System.Drawing.Size(20, 20)
+        Me.LabelQContour.Size = New System.Drawing.Size(60, 20)
         Me.LabelQContour.TabIndex = 8
         Me.LabelQContour.Text = "Q"
         'TrackBarContourQ
-        Me.TrackBarContourQ.Location = New System.Drawing.Point(29, 108)
+        Me.TrackBarContourQ.Location = New System.Drawing.Point(69, 108)
         Me.TrackBarContourQ.Maximum = 11
         Me.TrackBarContourQ.Minimum = 1
         Me.TrackBarContourQ.Name = "TrackBarContourQ"
         Me.TrackBarContourQ.Size = New System.Drawing.Size(200, 32)
         Me.TrackBarContourQ.TabIndex = 9
         'DisplayContourQ
-        Me.DisplayContourQ.Location = New System.Drawing.Point(234, 108)
+        Me.DisplayContourQ.Location = New System.Drawing.Point(274, 108)
         Me.DisplayContourQ.Name = "DisplayContourQ"
-        Me.DisplayContourQ.Size = New System.Drawing.Size(20, 20)
+        Me.DisplayContourQ.Size = New System.Drawing.Size(60, 20)
         Me.DisplayContourQ.TabIndex = 10
         Me.DisplayContourQ.Text = "0"
         'ApfContourGroupBox
@@ -4344,7 +4344,7 @@ Partial Class MainForm
         Me.RxSetMemGroup.Panel.Controls.Add(Me.RxLoadBButton)
         Me.RxSetMemGroup.Panel.Controls.Add(Me.RxLoadCButton)
         Me.RxSetMemGroup.Panel.Controls.Add(Me.RxLoadDButton)
-        Me.RxSetMemGroup.Location = New System.Drawing.Point(4, 669)
+        Me.RxSetMemGroup.Location = New System.Drawing.Point(363, 455)
         Me.RxSetMemGroup.Name = "RxSetMemGroup"
         Me.RxSetMemGroup.Size = New System.Drawing.Size(303, 93)
         Me.RxSetMemGroup.TabIndex = 16
@@ -4380,26 +4380,26 @@ Partial Class MainForm
         Me.RxLoadAButton.TabIndex = 4
         Me.RxLoadAButton.Text = "Load A"
         'RxLoadBButton
-        Me.RxLoadBButton.Location = New System.Drawing.Point(71, 34)
+        Me.RxLoadBButton.Location = New System.Drawing.Point(78, 34)
         Me.RxLoadBButton.Name = "RxLoadBButton"
         Me.RxLoadBButton.Size = New System.Drawing.Size(62, 25)
         Me.RxLoadBButton.TabIndex = 5
         Me.RxLoadBButton.Text = "Load B"
         'RxLoadCButton
-        Me.RxLoadCButton.Location = New System.Drawing.Point(138, 34)
+        Me.RxLoadCButton.Location = New System.Drawing.Point(152, 34)
         Me.RxLoadCButton.Name = "RxLoadCButton"
         Me.RxLoadCButton.Size = New System.Drawing.Size(62, 25)
         Me.RxLoadCButton.TabIndex = 6
         Me.RxLoadCButton.Text = "Load C"
         'RxLoadDButton
-        Me.RxLoadDButton.Location = New System.Drawing.Point(205, 34)
+        Me.RxLoadDButton.Location = New System.Drawing.Point(226, 34)
         Me.RxLoadDButton.Name = "RxLoadDButton"
         Me.RxLoadDButton.Size = New System.Drawing.Size(62, 25)
         Me.RxLoadDButton.TabIndex = 7
         Me.RxLoadDButton.Text = "Load D"
         'KryptonHeaderGroup9
         Me.KryptonHeaderGroup9.Panel.Controls.Add(Me.IncludeAFrecall)
-        Me.KryptonHeaderGroup9.Location = New System.Drawing.Point(989, 312)
+        Me.KryptonHeaderGroup9.Location = New System.Drawing.Point(363, 553)
         Me.KryptonHeaderGroup9.Name = "KryptonHeaderGroup9"
         Me.KryptonHeaderGroup9.Size = New System.Drawing.Size(168, 60)
         Me.KryptonHeaderGroup9.TabIndex = 17
@@ -4530,7 +4530,7 @@ Partial Class MainForm
         Me.TimingGroupBox.Panel.Controls.Add(Me.CwLabel3)
         Me.TimingGroupBox.Panel.Controls.Add(Me.CwBreakinTimeTrackBar)
         Me.TimingGroupBox.Panel.Controls.Add(Me.BreakinTimeLabel)
-        Me.TimingGroupBox.Location = New System.Drawing.Point(4, 79)
+        Me.TimingGroupBox.Location = New System.Drawing.Point(886, 4)
         Me.TimingGroupBox.Name = "TimingGroupBox"
         Me.TimingGroupBox.Size = New System.Drawing.Size(305, 70)
         Me.TimingGroupBox.TabIndex = 3
@@ -4558,15 +4558,15 @@ Partial Class MainForm
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeightLbl)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeighthTrackBar)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeightLabel)
-        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskLabel)
-        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskTrackBar)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.v)
+        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskTrackBar)
+        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskLabel)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.CarrierLabel)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.CarrierWaveShapeTrackBar)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.CarrierWaveLabel)
-        Me.KeyerSettinGroupBox.Location = New System.Drawing.Point(314, 79)
+        Me.KeyerSettinGroupBox.Location = New System.Drawing.Point(4, 79)
         Me.KeyerSettinGroupBox.Name = "KeyerSettinGroupBox"
-        Me.KeyerSettinGroupBox.Size = New System.Drawing.Size(340, 144)
+        Me.KeyerSettinGroupBox.Size = New System.Drawing.Size(347, 144)
         Me.KeyerSettinGroupBox.TabIndex = 4
         Me.KeyerSettinGroupBox.ValuesPrimary.Heading = "Keyer settings"
         'WeightLbl
@@ -4576,36 +4576,36 @@ Partial Class MainForm
         Me.WeightLbl.TabIndex = 0
         Me.WeightLbl.Text = "Weight"
         'WeighthTrackBar
-        Me.WeighthTrackBar.Location = New System.Drawing.Point(61, 4)
+        Me.WeighthTrackBar.Location = New System.Drawing.Point(89, 4)
         Me.WeighthTrackBar.Maximum = 45
         Me.WeighthTrackBar.Minimum = 25
         Me.WeighthTrackBar.Name = "WeighthTrackBar"
         Me.WeighthTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.WeighthTrackBar.TabIndex = 1
         'WeightLabel
-        Me.WeightLabel.Location = New System.Drawing.Point(266, 4)
+        Me.WeightLabel.Location = New System.Drawing.Point(294, 4)
         Me.WeightLabel.Name = "WeightLabel"
         Me.WeightLabel.Size = New System.Drawing.Size(45, 20)
         Me.WeightLabel.TabIndex = 2
         Me.WeightLabel.Text = "1:3.0"
-        'QskLabel
-        Me.QskLabel.Location = New System.Drawing.Point(4, 41)
-        Me.QskLabel.Name = "QskLabel"
-        Me.QskLabel.Size = New System.Drawing.Size(45, 20)
-        Me.QskLabel.TabIndex = 3
-        Me.QskLabel.Text = "15 ms"
+        'v
+        Me.v.Location = New System.Drawing.Point(4, 41)
+        Me.v.Name = "v"
+        Me.v.Size = New System.Drawing.Size(31, 20)
+        Me.v.TabIndex = 3
+        Me.v.Text = "QSK"
         'QskTrackBar
-        Me.QskTrackBar.Location = New System.Drawing.Point(54, 41)
+        Me.QskTrackBar.Location = New System.Drawing.Point(89, 41)
         Me.QskTrackBar.Maximum = 3
         Me.QskTrackBar.Name = "QskTrackBar"
         Me.QskTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.QskTrackBar.TabIndex = 4
-        'v
-        Me.v.Location = New System.Drawing.Point(259, 41)
-        Me.v.Name = "v"
-        Me.v.Size = New System.Drawing.Size(31, 20)
-        Me.v.TabIndex = 5
-        Me.v.Text = "QSK"
+        'QskLabel
+        Me.QskLabel.Location = New System.Drawing.Point(294, 41)
+        Me.QskLabel.Name = "QskLabel"
+        Me.QskLabel.Size = New System.Drawing.Size(45, 20)
+        Me.QskLabel.TabIndex = 5
+        Me.QskLabel.Text = "15 ms"
         'CarrierLabel
         Me.CarrierLabel.Location = New System.Drawing.Point(4, 78)
         Me.CarrierLabel.Name = "CarrierLabel"
@@ -4627,7 +4627,7 @@ Partial Class MainForm
         'CwModeGroupBox
         Me.CwModeGroupBox.Panel.Controls.Add(Me.Cwn)
         Me.CwModeGroupBox.Panel.Controls.Add(Me.Cwr)
-        Me.CwModeGroupBox.Location = New System.Drawing.Point(886, 4)
+        Me.CwModeGroupBox.Location = New System.Drawing.Point(356, 79)
         Me.CwModeGroupBox.Name = "CwModeGroupBox"
         Me.CwModeGroupBox.Size = New System.Drawing.Size(109, 63)
         Me.CwModeGroupBox.TabIndex = 5
@@ -4648,7 +4648,7 @@ Partial Class MainForm
         Me.CwBfoGroupBox.Panel.Controls.Add(Me.CwUsbBfoButton)
         Me.CwBfoGroupBox.Panel.Controls.Add(Me.CwLsbBfoButton)
         Me.CwBfoGroupBox.Panel.Controls.Add(Me.CwAutoBfoButton)
-        Me.CwBfoGroupBox.Location = New System.Drawing.Point(1000, 4)
+        Me.CwBfoGroupBox.Location = New System.Drawing.Point(470, 79)
         Me.CwBfoGroupBox.Name = "CwBfoGroupBox"
         Me.CwBfoGroupBox.Size = New System.Drawing.Size(158, 63)
         Me.CwBfoGroupBox.TabIndex = 6
@@ -4674,7 +4674,7 @@ Partial Class MainForm
         'CwReadoutGroupBox
         Me.CwReadoutGroupBox.Panel.Controls.Add(Me.CwFreqDispButton)
         Me.CwReadoutGroupBox.Panel.Controls.Add(Me.CwPitchDispButton)
-        Me.CwReadoutGroupBox.Location = New System.Drawing.Point(886, 72)
+        Me.CwReadoutGroupBox.Location = New System.Drawing.Point(633, 79)
         Me.CwReadoutGroupBox.Name = "CwReadoutGroupBox"
         Me.CwReadoutGroupBox.Size = New System.Drawing.Size(120, 63)
         Me.CwReadoutGroupBox.TabIndex = 7
@@ -4693,7 +4693,7 @@ Partial Class MainForm
         Me.CwPitchDispButton.Text = "Pitch"
         'CwMonitorGroup
         Me.CwMonitorGroup.Panel.Controls.Add(Me.MonitorRadioButton2)
-        Me.CwMonitorGroup.Location = New System.Drawing.Point(1011, 72)
+        Me.CwMonitorGroup.Location = New System.Drawing.Point(758, 79)
         Me.CwMonitorGroup.Name = "CwMonitorGroup"
         Me.CwMonitorGroup.Size = New System.Drawing.Size(81, 63)
         Me.CwMonitorGroup.TabIndex = 8
@@ -4706,7 +4706,7 @@ Partial Class MainForm
         Me.MonitorRadioButton2.Text = "Monitor"
         'KryptonHeaderGroup8
         Me.KryptonHeaderGroup8.Panel.Controls.Add(Me.CwSpotCheckBox)
-        Me.KryptonHeaderGroup8.Location = New System.Drawing.Point(1097, 72)
+        Me.KryptonHeaderGroup8.Location = New System.Drawing.Point(844, 79)
         Me.KryptonHeaderGroup8.Name = "KryptonHeaderGroup8"
         Me.KryptonHeaderGroup8.Size = New System.Drawing.Size(60, 63)
         Me.KryptonHeaderGroup8.TabIndex = 9
@@ -4725,7 +4725,7 @@ Partial Class MainForm
         Me.CwRxDspGroupBox.Panel.Controls.Add(Me.CwSteepButton)
         Me.CwRxDspGroupBox.Panel.Controls.Add(Me.CwMediumButton)
         Me.CwRxDspGroupBox.Panel.Controls.Add(Me.CwGentleButton)
-        Me.CwRxDspGroupBox.Location = New System.Drawing.Point(659, 140)
+        Me.CwRxDspGroupBox.Location = New System.Drawing.Point(909, 79)
         Me.CwRxDspGroupBox.Name = "CwRxDspGroupBox"
         Me.CwRxDspGroupBox.Size = New System.Drawing.Size(251, 93)
         Me.CwRxDspGroupBox.TabIndex = 10
@@ -4779,7 +4779,7 @@ Partial Class MainForm
         Me.FrontJackGroupBox.Panel.Controls.Add(Me.FrontJack3)
         Me.FrontJackGroupBox.Panel.Controls.Add(Me.FrontNor)
         Me.FrontJackGroupBox.Panel.Controls.Add(Me.FrontRev)
-        Me.FrontJackGroupBox.Location = New System.Drawing.Point(915, 140)
+        Me.FrontJackGroupBox.Location = New System.Drawing.Point(356, 147)
         Me.FrontJackGroupBox.Name = "FrontJackGroupBox"
         Me.FrontJackGroupBox.Size = New System.Drawing.Size(203, 93)
         Me.FrontJackGroupBox.TabIndex = 11
@@ -4827,7 +4827,7 @@ Partial Class MainForm
         Me.RearJackGroupBox.Panel.Controls.Add(Me.RearJack3)
         Me.RearJackGroupBox.Panel.Controls.Add(Me.RearNor)
         Me.RearJackGroupBox.Panel.Controls.Add(Me.RearRev)
-        Me.RearJackGroupBox.Location = New System.Drawing.Point(4, 154)
+        Me.RearJackGroupBox.Location = New System.Drawing.Point(564, 147)
         Me.RearJackGroupBox.Name = "RearJackGroupBox"
         Me.RearJackGroupBox.Size = New System.Drawing.Size(203, 93)
         Me.RearJackGroupBox.TabIndex = 12
@@ -4870,7 +4870,7 @@ Partial Class MainForm
         Me.RearRev.Text = "Rev"
         'BeaconGroupBox
         Me.BeaconGroupBox.Panel.Controls.Add(Me.CwBeaconSec)
-        Me.BeaconGroupBox.Location = New System.Drawing.Point(212, 154)
+        Me.BeaconGroupBox.Location = New System.Drawing.Point(772, 147)
         Me.BeaconGroupBox.Name = "BeaconGroupBox"
         Me.BeaconGroupBox.Size = New System.Drawing.Size(100, 60)
         Me.BeaconGroupBox.TabIndex = 13
@@ -4883,7 +4883,7 @@ Partial Class MainForm
         Me.CwBeaconSec.TabIndex = 0
         'ContestGroupBox
         Me.ContestGroupBox.Panel.Controls.Add(Me.CwNumUpDown)
-        Me.ContestGroupBox.Location = New System.Drawing.Point(212, 228)
+        Me.ContestGroupBox.Location = New System.Drawing.Point(877, 177)
         Me.ContestGroupBox.Name = "ContestGroupBox"
         Me.ContestGroupBox.Size = New System.Drawing.Size(128, 60)
         Me.ContestGroupBox.TabIndex = 14
@@ -4897,7 +4897,7 @@ Partial Class MainForm
         'CodeHelpGroup
         Me.CodeHelpGroup.Panel.Controls.Add(Me.ProsignButton)
         Me.CodeHelpGroup.Panel.Controls.Add(Me.CwCodeButton)
-        Me.CodeHelpGroup.Location = New System.Drawing.Point(345, 228)
+        Me.CodeHelpGroup.Location = New System.Drawing.Point(1010, 177)
         Me.CodeHelpGroup.Name = "CodeHelpGroup"
         Me.CodeHelpGroup.Size = New System.Drawing.Size(162, 63)
         Me.CodeHelpGroup.TabIndex = 15
@@ -4925,7 +4925,7 @@ Partial Class MainForm
         Me.KeyerMemoriesGroupBox.Panel.Controls.Add(Me.CwStoreButton4)
         Me.KeyerMemoriesGroupBox.Panel.Controls.Add(Me.CwMessage5)
         Me.KeyerMemoriesGroupBox.Panel.Controls.Add(Me.CwStoreButton5)
-        Me.KeyerMemoriesGroupBox.Location = New System.Drawing.Point(512, 238)
+        Me.KeyerMemoriesGroupBox.Location = New System.Drawing.Point(4, 245)
         Me.KeyerMemoriesGroupBox.Name = "KeyerMemoriesGroupBox"
         Me.KeyerMemoriesGroupBox.Size = New System.Drawing.Size(466, 183)
         Me.KeyerMemoriesGroupBox.TabIndex = 16
@@ -4991,7 +4991,7 @@ Partial Class MainForm
         Me.CwTextPlayGroup.Panel.Controls.Add(Me.CwPlayButton3)
         Me.CwTextPlayGroup.Panel.Controls.Add(Me.CwPlayButton4)
         Me.CwTextPlayGroup.Panel.Controls.Add(Me.CwPlayButton5)
-        Me.CwTextPlayGroup.Location = New System.Drawing.Point(4, 296)
+        Me.CwTextPlayGroup.Location = New System.Drawing.Point(475, 245)
         Me.CwTextPlayGroup.Name = "CwTextPlayGroup"
         Me.CwTextPlayGroup.Size = New System.Drawing.Size(342, 63)
         Me.CwTextPlayGroup.TabIndex = 17
@@ -5036,7 +5036,7 @@ Partial Class MainForm
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton2)
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton3)
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton4)
-        Me.KeyerMessagesGroupBox.Location = New System.Drawing.Point(4, 364)
+        Me.KeyerMessagesGroupBox.Location = New System.Drawing.Point(822, 245)
         Me.KeyerMessagesGroupBox.Name = "KeyerMessagesGroupBox"
         Me.KeyerMessagesGroupBox.Size = New System.Drawing.Size(307, 93)
         Me.KeyerMessagesGroupBox.TabIndex = 18
@@ -5101,7 +5101,7 @@ Partial Class MainForm
         Me.KryptonHeaderGroup7.Panel.Controls.Add(Me.CwTypeMem3)
         Me.KryptonHeaderGroup7.Panel.Controls.Add(Me.CwTypeMem4)
         Me.KryptonHeaderGroup7.Panel.Controls.Add(Me.CwTypeMem5)
-        Me.KryptonHeaderGroup7.Location = New System.Drawing.Point(316, 426)
+        Me.KryptonHeaderGroup7.Location = New System.Drawing.Point(475, 313)
         Me.KryptonHeaderGroup7.Name = "KryptonHeaderGroup7"
         Me.KryptonHeaderGroup7.Size = New System.Drawing.Size(292, 93)
         Me.KryptonHeaderGroup7.TabIndex = 19
@@ -5148,7 +5148,7 @@ Partial Class MainForm
         Me.BankGroupBox.Panel.Controls.Add(Me.StoreCButton)
         Me.BankGroupBox.Panel.Controls.Add(Me.StoreDButton)
         Me.BankGroupBox.Panel.Controls.Add(Me.StoreEButton)
-        Me.BankGroupBox.Location = New System.Drawing.Point(613, 426)
+        Me.BankGroupBox.Location = New System.Drawing.Point(772, 343)
         Me.BankGroupBox.Name = "BankGroupBox"
         Me.BankGroupBox.Size = New System.Drawing.Size(377, 93)
         Me.BankGroupBox.TabIndex = 20
@@ -5222,7 +5222,7 @@ Partial Class MainForm
         'MemoryModeGroupBox
         Me.MemoryModeGroupBox.Panel.Controls.Add(Me.TextMemModeButton)
         Me.MemoryModeGroupBox.Panel.Controls.Add(Me.MessageMemModeButton)
-        Me.MemoryModeGroupBox.Location = New System.Drawing.Point(995, 238)
+        Me.MemoryModeGroupBox.Location = New System.Drawing.Point(475, 411)
         Me.MemoryModeGroupBox.Name = "MemoryModeGroupBox"
         Me.MemoryModeGroupBox.Size = New System.Drawing.Size(134, 63)
         Me.MemoryModeGroupBox.TabIndex = 21
@@ -5242,7 +5242,7 @@ Partial Class MainForm
         'SendCwMemGroupBox
         Me.SendCwMemGroupBox.Panel.Controls.Add(Me.CwStoreAllButton)
         Me.SendCwMemGroupBox.Panel.Controls.Add(Me.EndMemButton)
-        Me.SendCwMemGroupBox.Location = New System.Drawing.Point(995, 306)
+        Me.SendCwMemGroupBox.Location = New System.Drawing.Point(614, 411)
         Me.SendCwMemGroupBox.Name = "SendCwMemGroupBox"
         Me.SendCwMemGroupBox.Size = New System.Drawing.Size(144, 63)
         Me.SendCwMemGroupBox.TabIndex = 22
@@ -5262,7 +5262,7 @@ Partial Class MainForm
         Me.EndMemButton.Text = "End"
         'KryptonHeaderGroup13
         Me.KryptonHeaderGroup13.Panel.Controls.Add(Me.CwAutoRefreshButton)
-        Me.KryptonHeaderGroup13.Location = New System.Drawing.Point(995, 374)
+        Me.KryptonHeaderGroup13.Location = New System.Drawing.Point(4, 433)
         Me.KryptonHeaderGroup13.Name = "KryptonHeaderGroup13"
         Me.KryptonHeaderGroup13.Size = New System.Drawing.Size(81, 63)
         Me.KryptonHeaderGroup13.TabIndex = 23
@@ -5322,7 +5322,7 @@ Partial Class MainForm
         'RxTxLbl
         Me.RxTxLbl.Location = New System.Drawing.Point(78, 53)
         Me.RxTxLbl.Name = "RxTxLbl"
-        Me.RxTxLbl.Size = New System.Drawing.Size(24, 20)
+        Me.RxTxLbl.Size = New System.Drawing.Size(60, 20)
         Me.RxTxLbl.TabIndex = 2
         Me.RxTxLbl.Text = "RX"
         'MetersEnableGroupBox
@@ -5362,7 +5362,7 @@ Partial Class MainForm
         Me.RxLedMetersGroupBox.Panel.Controls.Add(Me.SsubValLabel)
         Me.RxLedMetersGroupBox.Location = New System.Drawing.Point(369, 4)
         Me.RxLedMetersGroupBox.Name = "RxLedMetersGroupBox"
-        Me.RxLedMetersGroupBox.Size = New System.Drawing.Size(322, 83)
+        Me.RxLedMetersGroupBox.Size = New System.Drawing.Size(337, 83)
         Me.RxLedMetersGroupBox.TabIndex = 2
         Me.RxLedMetersGroupBox.ValuesPrimary.Heading = "RX meters"
         'SunitsProgressBar
@@ -5374,7 +5374,7 @@ Partial Class MainForm
         'SunitsValLabel
         Me.SunitsValLabel.Location = New System.Drawing.Point(269, 4)
         Me.SunitsValLabel.Name = "SunitsValLabel"
-        Me.SunitsValLabel.Size = New System.Drawing.Size(20, 20)
+        Me.SunitsValLabel.Size = New System.Drawing.Size(60, 20)
         Me.SunitsValLabel.TabIndex = 1
         Me.SunitsValLabel.Text = "S"
         'SsubProgressBar
@@ -5386,7 +5386,7 @@ Partial Class MainForm
         'SsubValLabel
         Me.SsubValLabel.Location = New System.Drawing.Point(269, 29)
         Me.SsubValLabel.Name = "SsubValLabel"
-        Me.SsubValLabel.Size = New System.Drawing.Size(45, 20)
+        Me.SsubValLabel.Size = New System.Drawing.Size(60, 20)
         Me.SsubValLabel.TabIndex = 3
         Me.SsubValLabel.Text = "Sub S"
         'TxLedMetersGroupBox
@@ -5402,9 +5402,9 @@ Partial Class MainForm
         Me.TxLedMetersGroupBox.Panel.Controls.Add(Me.IdValLabel)
         Me.TxLedMetersGroupBox.Panel.Controls.Add(Me.VdProgressBar)
         Me.TxLedMetersGroupBox.Panel.Controls.Add(Me.VdValLabel)
-        Me.TxLedMetersGroupBox.Location = New System.Drawing.Point(696, 4)
+        Me.TxLedMetersGroupBox.Location = New System.Drawing.Point(711, 4)
         Me.TxLedMetersGroupBox.Name = "TxLedMetersGroupBox"
-        Me.TxLedMetersGroupBox.Size = New System.Drawing.Size(315, 183)
+        Me.TxLedMetersGroupBox.Size = New System.Drawing.Size(337, 183)
         Me.TxLedMetersGroupBox.TabIndex = 3
         Me.TxLedMetersGroupBox.ValuesPrimary.Heading = "TX meters"
         'PwrProgressBar
@@ -5416,7 +5416,7 @@ Partial Class MainForm
         'PwrValLabel
         Me.PwrValLabel.Location = New System.Drawing.Point(269, 4)
         Me.PwrValLabel.Name = "PwrValLabel"
-        Me.PwrValLabel.Size = New System.Drawing.Size(24, 20)
+        Me.PwrValLabel.Size = New System.Drawing.Size(60, 20)
         Me.PwrValLabel.TabIndex = 1
         Me.PwrValLabel.Text = "PO"
         'SwrProgressBar
@@ -5428,7 +5428,7 @@ Partial Class MainForm
         'SwrValLabel
         Me.SwrValLabel.Location = New System.Drawing.Point(269, 29)
         Me.SwrValLabel.Name = "SwrValLabel"
-        Me.SwrValLabel.Size = New System.Drawing.Size(31, 20)
+        Me.SwrValLabel.Size = New System.Drawing.Size(60, 20)
         Me.SwrValLabel.TabIndex = 3
         Me.SwrValLabel.Text = "SWR"
         'AlcProgressBar
@@ -5440,7 +5440,7 @@ Partial Class MainForm
         'AlcValLabel
         Me.AlcValLabel.Location = New System.Drawing.Point(269, 54)
         Me.AlcValLabel.Name = "AlcValLabel"
-        Me.AlcValLabel.Size = New System.Drawing.Size(31, 20)
+        Me.AlcValLabel.Size = New System.Drawing.Size(60, 20)
         Me.AlcValLabel.TabIndex = 5
         Me.AlcValLabel.Text = "ALC"
         'CompProgressBar
@@ -5452,7 +5452,7 @@ Partial Class MainForm
         'CompValLabel
         Me.CompValLabel.Location = New System.Drawing.Point(269, 79)
         Me.CompValLabel.Name = "CompValLabel"
-        Me.CompValLabel.Size = New System.Drawing.Size(38, 20)
+        Me.CompValLabel.Size = New System.Drawing.Size(60, 20)
         Me.CompValLabel.TabIndex = 7
         Me.CompValLabel.Text = "COMP"
         'IdProgressBar
@@ -5464,7 +5464,7 @@ Partial Class MainForm
         'IdValLabel
         Me.IdValLabel.Location = New System.Drawing.Point(269, 104)
         Me.IdValLabel.Name = "IdValLabel"
-        Me.IdValLabel.Size = New System.Drawing.Size(24, 20)
+        Me.IdValLabel.Size = New System.Drawing.Size(60, 20)
         Me.IdValLabel.TabIndex = 9
         Me.IdValLabel.Text = "ID"
         'VdProgressBar
@@ -5476,15 +5476,15 @@ Partial Class MainForm
         'VdValLabel
         Me.VdValLabel.Location = New System.Drawing.Point(269, 129)
         Me.VdValLabel.Name = "VdValLabel"
-        Me.VdValLabel.Size = New System.Drawing.Size(24, 20)
+        Me.VdValLabel.Size = New System.Drawing.Size(60, 20)
         Me.VdValLabel.TabIndex = 11
         Me.VdValLabel.Text = "VD"
         'GroupBox25
         Me.GroupBox25.Controls.Add(Me.GroupBox18)
         Me.GroupBox25.Controls.Add(Me.PoGroupBox)
-        Me.GroupBox25.Location = New System.Drawing.Point(369, 92)
+        Me.GroupBox25.Location = New System.Drawing.Point(4, 132)
         Me.GroupBox25.Name = "GroupBox25"
-        Me.GroupBox25.Size = New System.Drawing.Size(284, 196)
+        Me.GroupBox25.Size = New System.Drawing.Size(551, 421)
         Me.GroupBox25.TabIndex = 4
         Me.GroupBox25.Text = "Scales"
         'GroupBox18
@@ -5498,55 +5498,55 @@ Partial Class MainForm
         Me.GroupBox18.Controls.Add(Me.SLabel60)
         Me.GroupBox18.Location = New System.Drawing.Point(6, 18)
         Me.GroupBox18.Name = "GroupBox18"
-        Me.GroupBox18.Size = New System.Drawing.Size(266, 62)
+        Me.GroupBox18.Size = New System.Drawing.Size(533, 62)
         Me.GroupBox18.TabIndex = 0
         Me.GroupBox18.Text = "S"
         'SLabel1
         Me.SLabel1.Location = New System.Drawing.Point(6, 18)
         Me.SLabel1.Name = "SLabel1"
-        Me.SLabel1.Size = New System.Drawing.Size(24, 20)
+        Me.SLabel1.Size = New System.Drawing.Size(60, 20)
         Me.SLabel1.TabIndex = 0
         Me.SLabel1.Text = "S1"
         'SLabel3
-        Me.SLabel3.Location = New System.Drawing.Point(35, 18)
+        Me.SLabel3.Location = New System.Drawing.Point(71, 18)
         Me.SLabel3.Name = "SLabel3"
-        Me.SLabel3.Size = New System.Drawing.Size(24, 20)
+        Me.SLabel3.Size = New System.Drawing.Size(60, 20)
         Me.SLabel3.TabIndex = 1
         Me.SLabel3.Text = "S3"
         'SLabel5
-        Me.SLabel5.Location = New System.Drawing.Point(64, 18)
+        Me.SLabel5.Location = New System.Drawing.Point(136, 18)
         Me.SLabel5.Name = "SLabel5"
-        Me.SLabel5.Size = New System.Drawing.Size(24, 20)
+        Me.SLabel5.Size = New System.Drawing.Size(60, 20)
         Me.SLabel5.TabIndex = 2
         Me.SLabel5.Text = "S5"
         'SLabel7
-        Me.SLabel7.Location = New System.Drawing.Point(93, 18)
+        Me.SLabel7.Location = New System.Drawing.Point(201, 18)
         Me.SLabel7.Name = "SLabel7"
-        Me.SLabel7.Size = New System.Drawing.Size(24, 20)
+        Me.SLabel7.Size = New System.Drawing.Size(60, 20)
         Me.SLabel7.TabIndex = 3
         Me.SLabel7.Text = "S7"
         'SLabel9
-        Me.SLabel9.Location = New System.Drawing.Point(122, 18)
+        Me.SLabel9.Location = New System.Drawing.Point(266, 18)
         Me.SLabel9.Name = "SLabel9"
-        Me.SLabel9.Size = New System.Drawing.Size(24, 20)
+        Me.SLabel9.Size = New System.Drawing.Size(60, 20)
         Me.SLabel9.TabIndex = 4
         Me.SLabel9.Text = "S9"
         'SLabel20
-        Me.SLabel20.Location = New System.Drawing.Point(151, 18)
+        Me.SLabel20.Location = New System.Drawing.Point(331, 18)
         Me.SLabel20.Name = "SLabel20"
-        Me.SLabel20.Size = New System.Drawing.Size(31, 20)
+        Me.SLabel20.Size = New System.Drawing.Size(60, 20)
         Me.SLabel20.TabIndex = 5
         Me.SLabel20.Text = "+20"
         'SLabel40
-        Me.SLabel40.Location = New System.Drawing.Point(187, 18)
+        Me.SLabel40.Location = New System.Drawing.Point(396, 18)
         Me.SLabel40.Name = "SLabel40"
-        Me.SLabel40.Size = New System.Drawing.Size(31, 20)
+        Me.SLabel40.Size = New System.Drawing.Size(60, 20)
         Me.SLabel40.TabIndex = 6
         Me.SLabel40.Text = "+40"
         'SLabel60
-        Me.SLabel60.Location = New System.Drawing.Point(223, 18)
+        Me.SLabel60.Location = New System.Drawing.Point(461, 18)
         Me.SLabel60.Name = "SLabel60"
-        Me.SLabel60.Size = New System.Drawing.Size(31, 20)
+        Me.SLabel60.Size = New System.Drawing.Size(60, 20)
         Me.SLabel60.TabIndex = 7
         Me.SLabel60.Text = "+60"
         'PoGroupBox
@@ -5563,79 +5563,79 @@ Partial Class MainForm
         Me.PoGroupBox.Controls.Add(Me.Plabel11)
         Me.PoGroupBox.Location = New System.Drawing.Point(6, 85)
         Me.PoGroupBox.Name = "PoGroupBox"
-        Me.PoGroupBox.Size = New System.Drawing.Size(253, 87)
+        Me.PoGroupBox.Size = New System.Drawing.Size(78, 312)
         Me.PoGroupBox.TabIndex = 1
         Me.PoGroupBox.Text = "PO"
         'Plabel1
         Me.Plabel1.Location = New System.Drawing.Point(6, 18)
         Me.Plabel1.Name = "Plabel1"
-        Me.Plabel1.Size = New System.Drawing.Size(20, 20)
+        Me.Plabel1.Size = New System.Drawing.Size(60, 20)
         Me.Plabel1.TabIndex = 0
-        Me.Plabel1.Text = "0"
+        Me.Plabel1.Text = "W"
         'Plabel2
-        Me.Plabel2.Location = New System.Drawing.Point(31, 18)
+        Me.Plabel2.Location = New System.Drawing.Point(6, 43)
         Me.Plabel2.Name = "Plabel2"
-        Me.Plabel2.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel2.Size = New System.Drawing.Size(60, 20)
         Me.Plabel2.TabIndex = 1
         Me.Plabel2.Text = "200-"
         'Plabel3
-        Me.Plabel3.Location = New System.Drawing.Point(74, 18)
+        Me.Plabel3.Location = New System.Drawing.Point(6, 68)
         Me.Plabel3.Name = "Plabel3"
-        Me.Plabel3.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel3.Size = New System.Drawing.Size(60, 20)
         Me.Plabel3.TabIndex = 2
         Me.Plabel3.Text = "140-"
         'Plabel4
-        Me.Plabel4.Location = New System.Drawing.Point(117, 18)
+        Me.Plabel4.Location = New System.Drawing.Point(6, 93)
         Me.Plabel4.Name = "Plabel4"
-        Me.Plabel4.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel4.Size = New System.Drawing.Size(60, 20)
         Me.Plabel4.TabIndex = 3
         Me.Plabel4.Text = "100-"
         'Plabel5
-        Me.Plabel5.Location = New System.Drawing.Point(160, 18)
+        Me.Plabel5.Location = New System.Drawing.Point(6, 118)
         Me.Plabel5.Name = "Plabel5"
-        Me.Plabel5.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel5.Size = New System.Drawing.Size(60, 20)
         Me.Plabel5.TabIndex = 4
         Me.Plabel5.Text = " 80-"
         'Plabel6
-        Me.Plabel6.Location = New System.Drawing.Point(203, 18)
+        Me.Plabel6.Location = New System.Drawing.Point(6, 143)
         Me.Plabel6.Name = "Plabel6"
-        Me.Plabel6.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel6.Size = New System.Drawing.Size(60, 20)
         Me.Plabel6.TabIndex = 5
         Me.Plabel6.Text = " 50-"
         'Plabel7
-        Me.Plabel7.Location = New System.Drawing.Point(6, 43)
+        Me.Plabel7.Location = New System.Drawing.Point(6, 168)
         Me.Plabel7.Name = "Plabel7"
-        Me.Plabel7.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel7.Size = New System.Drawing.Size(60, 20)
         Me.Plabel7.TabIndex = 6
         Me.Plabel7.Text = " 40-"
         'Plabel8
-        Me.Plabel8.Location = New System.Drawing.Point(49, 43)
+        Me.Plabel8.Location = New System.Drawing.Point(6, 193)
         Me.Plabel8.Name = "Plabel8"
-        Me.Plabel8.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel8.Size = New System.Drawing.Size(60, 20)
         Me.Plabel8.TabIndex = 7
         Me.Plabel8.Text = " 20-"
         'Plabel9
-        Me.Plabel9.Location = New System.Drawing.Point(92, 43)
+        Me.Plabel9.Location = New System.Drawing.Point(6, 218)
         Me.Plabel9.Name = "Plabel9"
-        Me.Plabel9.Size = New System.Drawing.Size(38, 20)
+        Me.Plabel9.Size = New System.Drawing.Size(60, 20)
         Me.Plabel9.TabIndex = 8
         Me.Plabel9.Text = " 10-"
         'Plabel10
-        Me.Plabel10.Location = New System.Drawing.Point(135, 43)
+        Me.Plabel10.Location = New System.Drawing.Point(6, 243)
         Me.Plabel10.Name = "Plabel10"
-        Me.Plabel10.Size = New System.Drawing.Size(31, 20)
+        Me.Plabel10.Size = New System.Drawing.Size(60, 20)
         Me.Plabel10.TabIndex = 9
         Me.Plabel10.Text = " 5-"
         'Plabel11
-        Me.Plabel11.Location = New System.Drawing.Point(171, 43)
+        Me.Plabel11.Location = New System.Drawing.Point(6, 268)
         Me.Plabel11.Name = "Plabel11"
-        Me.Plabel11.Size = New System.Drawing.Size(20, 20)
+        Me.Plabel11.Size = New System.Drawing.Size(60, 20)
         Me.Plabel11.TabIndex = 10
-        Me.Plabel11.Text = "W"
+        Me.Plabel11.Text = "0"
         'KryptonHeaderGroup14
         Me.KryptonHeaderGroup14.Panel.Controls.Add(Me.ValueDisplayButton)
         Me.KryptonHeaderGroup14.Panel.Controls.Add(Me.PercDisplayButton)
-        Me.KryptonHeaderGroup14.Location = New System.Drawing.Point(1016, 4)
+        Me.KryptonHeaderGroup14.Location = New System.Drawing.Point(1053, 4)
         Me.KryptonHeaderGroup14.Name = "KryptonHeaderGroup14"
         Me.KryptonHeaderGroup14.Size = New System.Drawing.Size(141, 63)
         Me.KryptonHeaderGroup14.TabIndex = 5
@@ -5655,7 +5655,7 @@ Partial Class MainForm
         'AnalogInstrumentGroupBox
         Me.AnalogInstrumentGroupBox.Panel.Controls.Add(Me.AnalogMeter1)
         Me.AnalogInstrumentGroupBox.Panel.Controls.Add(Me.AnalogMeter2)
-        Me.AnalogInstrumentGroupBox.Location = New System.Drawing.Point(658, 192)
+        Me.AnalogInstrumentGroupBox.Location = New System.Drawing.Point(560, 192)
         Me.AnalogInstrumentGroupBox.Name = "AnalogInstrumentGroupBox"
         Me.AnalogInstrumentGroupBox.Size = New System.Drawing.Size(407, 208)
         Me.AnalogInstrumentGroupBox.TabIndex = 6
@@ -5673,7 +5673,7 @@ Partial Class MainForm
         'AnalogTypeGroupBox
         Me.AnalogTypeGroupBox.Panel.Controls.Add(Me.MeterTypeButton1)
         Me.AnalogTypeGroupBox.Panel.Controls.Add(Me.MeterTypeButton2)
-        Me.AnalogTypeGroupBox.Location = New System.Drawing.Point(4, 121)
+        Me.AnalogTypeGroupBox.Location = New System.Drawing.Point(1053, 72)
         Me.AnalogTypeGroupBox.Name = "AnalogTypeGroupBox"
         Me.AnalogTypeGroupBox.Size = New System.Drawing.Size(116, 63)
         Me.AnalogTypeGroupBox.TabIndex = 7
@@ -5692,7 +5692,7 @@ Partial Class MainForm
         Me.MeterTypeButton2.Text = "VU"
         'PeakHoldGroupBox
         Me.PeakHoldGroupBox.Panel.Controls.Add(Me.HoldRadioButton)
-        Me.PeakHoldGroupBox.Location = New System.Drawing.Point(1070, 72)
+        Me.PeakHoldGroupBox.Location = New System.Drawing.Point(1053, 140)
         Me.PeakHoldGroupBox.Name = "PeakHoldGroupBox"
         Me.PeakHoldGroupBox.Size = New System.Drawing.Size(93, 63)
         Me.PeakHoldGroupBox.TabIndex = 8
@@ -5706,7 +5706,7 @@ Partial Class MainForm
         'PeakMsGroupBox
         Me.PeakMsGroupBox.Panel.Controls.Add(Me.PeakMsTrackBar)
         Me.PeakMsGroupBox.Panel.Controls.Add(Me.PeakMsLabel)
-        Me.PeakMsGroupBox.Location = New System.Drawing.Point(125, 132)
+        Me.PeakMsGroupBox.Location = New System.Drawing.Point(560, 405)
         Me.PeakMsGroupBox.Name = "PeakMsGroupBox"
         Me.PeakMsGroupBox.Size = New System.Drawing.Size(237, 70)
         Me.PeakMsGroupBox.TabIndex = 9
@@ -5725,7 +5725,7 @@ Partial Class MainForm
         Me.PeakMsLabel.Text = "0"
         'SuperimposeGroupBox
         Me.SuperimposeGroupBox.Panel.Controls.Add(Me.PushGraph1)
-        Me.SuperimposeGroupBox.Location = New System.Drawing.Point(4, 293)
+        Me.SuperimposeGroupBox.Location = New System.Drawing.Point(560, 480)
         Me.SuperimposeGroupBox.Name = "SuperimposeGroupBox"
         Me.SuperimposeGroupBox.Size = New System.Drawing.Size(452, 208)
         Me.SuperimposeGroupBox.TabIndex = 10
@@ -5744,7 +5744,7 @@ Partial Class MainForm
         Me.MainSignalGroupBox.Panel.Controls.Add(Me.CmpRadioButton)
         Me.MainSignalGroupBox.Panel.Controls.Add(Me.IdRadioButton)
         Me.MainSignalGroupBox.Panel.Controls.Add(Me.VdRadioButton)
-        Me.MainSignalGroupBox.Location = New System.Drawing.Point(461, 405)
+        Me.MainSignalGroupBox.Location = New System.Drawing.Point(4, 558)
         Me.MainSignalGroupBox.Name = "MainSignalGroupBox"
         Me.MainSignalGroupBox.Size = New System.Drawing.Size(232, 93)
         Me.MainSignalGroupBox.TabIndex = 11
@@ -5780,19 +5780,19 @@ Partial Class MainForm
         Me.AlcRadioButton.TabIndex = 4
         Me.AlcRadioButton.Text = "ALC"
         'CmpRadioButton
-        Me.CmpRadioButton.Location = New System.Drawing.Point(53, 34)
+        Me.CmpRadioButton.Location = New System.Drawing.Point(71, 34)
         Me.CmpRadioButton.Name = "CmpRadioButton"
         Me.CmpRadioButton.Size = New System.Drawing.Size(48, 25)
         Me.CmpRadioButton.TabIndex = 5
         Me.CmpRadioButton.Text = "COMP"
         'IdRadioButton
-        Me.IdRadioButton.Location = New System.Drawing.Point(106, 34)
+        Me.IdRadioButton.Location = New System.Drawing.Point(131, 34)
         Me.IdRadioButton.Name = "IdRadioButton"
         Me.IdRadioButton.Size = New System.Drawing.Size(44, 25)
         Me.IdRadioButton.TabIndex = 6
         Me.IdRadioButton.Text = "ID"
         'VdRadioButton
-        Me.VdRadioButton.Location = New System.Drawing.Point(155, 34)
+        Me.VdRadioButton.Location = New System.Drawing.Point(180, 34)
         Me.VdRadioButton.Name = "VdRadioButton"
         Me.VdRadioButton.Size = New System.Drawing.Size(44, 25)
         Me.VdRadioButton.TabIndex = 7
@@ -5801,7 +5801,7 @@ Partial Class MainForm
         Me.TimeBaseGroupBox.Panel.Controls.Add(Me.TimeBaseSlowButton)
         Me.TimeBaseGroupBox.Panel.Controls.Add(Me.TimebaseMidButton)
         Me.TimeBaseGroupBox.Panel.Controls.Add(Me.TimeBaseFastButton)
-        Me.TimeBaseGroupBox.Location = New System.Drawing.Point(698, 405)
+        Me.TimeBaseGroupBox.Location = New System.Drawing.Point(1017, 208)
         Me.TimeBaseGroupBox.Name = "TimeBaseGroupBox"
         Me.TimeBaseGroupBox.Size = New System.Drawing.Size(162, 63)
         Me.TimeBaseGroupBox.TabIndex = 12
@@ -5828,7 +5828,7 @@ Partial Class MainForm
         Me.ZoomGroupBox.Panel.Controls.Add(Me.ZoomButton1)
         Me.ZoomGroupBox.Panel.Controls.Add(Me.ZoomButton2)
         Me.ZoomGroupBox.Panel.Controls.Add(Me.ZoomButton3)
-        Me.ZoomGroupBox.Location = New System.Drawing.Point(865, 405)
+        Me.ZoomGroupBox.Location = New System.Drawing.Point(1017, 276)
         Me.ZoomGroupBox.Name = "ZoomGroupBox"
         Me.ZoomGroupBox.Size = New System.Drawing.Size(154, 63)
         Me.ZoomGroupBox.TabIndex = 13
@@ -5856,7 +5856,7 @@ Partial Class MainForm
         Me.ApparenceGroupBox.Panel.Controls.Add(Me.GridRadioButton)
         Me.ApparenceGroupBox.Panel.Controls.Add(Me.GridSizeRadioButton)
         Me.ApparenceGroupBox.Panel.Controls.Add(Me.FillRadioButton)
-        Me.ApparenceGroupBox.Location = New System.Drawing.Point(698, 473)
+        Me.ApparenceGroupBox.Location = New System.Drawing.Point(1017, 344)
         Me.ApparenceGroupBox.Name = "ApparenceGroupBox"
         Me.ApparenceGroupBox.Size = New System.Drawing.Size(169, 93)
         Me.ApparenceGroupBox.TabIndex = 14
@@ -5880,7 +5880,7 @@ Partial Class MainForm
         Me.GridSizeRadioButton.TabIndex = 2
         Me.GridSizeRadioButton.Text = "Grid size"
         'FillRadioButton
-        Me.FillRadioButton.Location = New System.Drawing.Point(92, 34)
+        Me.FillRadioButton.Location = New System.Drawing.Point(113, 34)
         Me.FillRadioButton.Name = "FillRadioButton"
         Me.FillRadioButton.Size = New System.Drawing.Size(48, 25)
         Me.FillRadioButton.TabIndex = 3
@@ -5888,7 +5888,7 @@ Partial Class MainForm
         'KryptonHeaderGroup15
         Me.KryptonHeaderGroup15.Panel.Controls.Add(Me.PictureBox1)
         Me.KryptonHeaderGroup15.Panel.Controls.Add(Me.PictureBox2)
-        Me.KryptonHeaderGroup15.Location = New System.Drawing.Point(872, 473)
+        Me.KryptonHeaderGroup15.Location = New System.Drawing.Point(1017, 442)
         Me.KryptonHeaderGroup15.Name = "KryptonHeaderGroup15"
         Me.KryptonHeaderGroup15.Size = New System.Drawing.Size(145, 86)
         Me.KryptonHeaderGroup15.TabIndex = 15
@@ -6099,11 +6099,10 @@ Partial Class MainForm
         Me.CustomBandGroupBox.Panel.Controls.Add(Me.CustBandKhzStart)
         Me.CustomBandGroupBox.Panel.Controls.Add(Me.CustomKhzStopLabel)
         Me.CustomBandGroupBox.Panel.Controls.Add(Me.CustBandKhzStop)
-        Me.CustomBandGroupBox.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustBandMhzDown, Me.CustBandMhzUp, Me.CustBandMhzGrab, Me.CustBandKhzStartDown, Me.CustBandKhzStartUp, Me.CustBandKhzStartGrab, Me.CustBandKhzStopDown, Me.CustBandKhzStopUp, Me.CustBandKhzStopGrab})
         Me.CustomBandGroupBox.Enabled = False
-        Me.CustomBandGroupBox.Location = New System.Drawing.Point(4, 409)
+        Me.CustomBandGroupBox.Location = New System.Drawing.Point(769, 200)
         Me.CustomBandGroupBox.Name = "CustomBandGroupBox"
-        Me.CustomBandGroupBox.Size = New System.Drawing.Size(611, 114)
+        Me.CustomBandGroupBox.Size = New System.Drawing.Size(260, 120)
         Me.CustomBandGroupBox.TabIndex = 4
         Me.CustomBandGroupBox.ValuesPrimary.Heading = "Custom band"
         'CustomMhzLabel
@@ -6113,36 +6112,39 @@ Partial Class MainForm
         Me.CustomMhzLabel.TabIndex = 0
         Me.CustomMhzLabel.Text = "MHz"
         'CustBandMhz
-        Me.CustBandMhz.Location = New System.Drawing.Point(40, 4)
+        Me.CustBandMhz.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustBandMhzDown, Me.CustBandMhzUp, Me.CustBandMhzGrab})
+        Me.CustBandMhz.Location = New System.Drawing.Point(82, 4)
         Me.CustBandMhz.Name = "CustBandMhz"
-        Me.CustBandMhz.Size = New System.Drawing.Size(150, 22)
+        Me.CustBandMhz.Size = New System.Drawing.Size(170, 24)
         Me.CustBandMhz.TabIndex = 1
         'CustomKhzStartLabel
-        Me.CustomKhzStartLabel.Location = New System.Drawing.Point(4, 31)
+        Me.CustomKhzStartLabel.Location = New System.Drawing.Point(4, 33)
         Me.CustomKhzStartLabel.Name = "CustomKhzStartLabel"
         Me.CustomKhzStartLabel.Size = New System.Drawing.Size(73, 20)
         Me.CustomKhzStartLabel.TabIndex = 2
         Me.CustomKhzStartLabel.Text = "Start kHz"
         'CustBandKhzStart
-        Me.CustBandKhzStart.Location = New System.Drawing.Point(82, 31)
+        Me.CustBandKhzStart.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustBandKhzStartDown, Me.CustBandKhzStartUp, Me.CustBandKhzStartGrab})
+        Me.CustBandKhzStart.Location = New System.Drawing.Point(82, 33)
         Me.CustBandKhzStart.Name = "CustBandKhzStart"
-        Me.CustBandKhzStart.Size = New System.Drawing.Size(150, 22)
+        Me.CustBandKhzStart.Size = New System.Drawing.Size(170, 24)
         Me.CustBandKhzStart.TabIndex = 3
         'CustomKhzStopLabel
-        Me.CustomKhzStopLabel.Location = New System.Drawing.Point(4, 58)
+        Me.CustomKhzStopLabel.Location = New System.Drawing.Point(4, 62)
         Me.CustomKhzStopLabel.Name = "CustomKhzStopLabel"
         Me.CustomKhzStopLabel.Size = New System.Drawing.Size(66, 20)
         Me.CustomKhzStopLabel.TabIndex = 4
         Me.CustomKhzStopLabel.Text = "Stop kHz"
         'CustBandKhzStop
-        Me.CustBandKhzStop.Location = New System.Drawing.Point(75, 58)
+        Me.CustBandKhzStop.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustBandKhzStopDown, Me.CustBandKhzStopUp, Me.CustBandKhzStopGrab})
+        Me.CustBandKhzStop.Location = New System.Drawing.Point(82, 62)
         Me.CustBandKhzStop.Name = "CustBandKhzStop"
-        Me.CustBandKhzStop.Size = New System.Drawing.Size(150, 22)
+        Me.CustBandKhzStop.Size = New System.Drawing.Size(170, 24)
         Me.CustBandKhzStop.TabIndex = 5
         'ScanApparenceGroupBox
         Me.ScanApparenceGroupBox.Panel.Controls.Add(Me.FastScanButton)
         Me.ScanApparenceGroupBox.Panel.Controls.Add(Me.BlindScanButton)
-        Me.ScanApparenceGroupBox.Location = New System.Drawing.Point(769, 200)
+        Me.ScanApparenceGroupBox.Location = New System.Drawing.Point(1034, 200)
         Me.ScanApparenceGroupBox.Name = "ScanApparenceGroupBox"
         Me.ScanApparenceGroupBox.Size = New System.Drawing.Size(120, 63)
         Me.ScanApparenceGroupBox.TabIndex = 5
@@ -6163,7 +6165,7 @@ Partial Class MainForm
         Me.RxScanGroupBox.Panel.Controls.Add(Me.ScanA)
         Me.RxScanGroupBox.Panel.Controls.Add(Me.ScanB)
         Me.RxScanGroupBox.Panel.Controls.Add(Me.AfollowB)
-        Me.RxScanGroupBox.Location = New System.Drawing.Point(894, 200)
+        Me.RxScanGroupBox.Location = New System.Drawing.Point(1034, 268)
         Me.RxScanGroupBox.Name = "RxScanGroupBox"
         Me.RxScanGroupBox.Size = New System.Drawing.Size(127, 93)
         Me.RxScanGroupBox.TabIndex = 6
@@ -6198,7 +6200,7 @@ Partial Class MainForm
         Me.SelectedFreqGroupBox.Controls.Add(Me.TrackSubRadioButton)
         Me.SelectedFreqGroupBox.Controls.Add(Me.CopyAtoBbutton)
         Me.SelectedFreqGroupBox.Controls.Add(Me.CopyBtoAButton)
-        Me.SelectedFreqGroupBox.Location = New System.Drawing.Point(769, 298)
+        Me.SelectedFreqGroupBox.Location = New System.Drawing.Point(769, 325)
         Me.SelectedFreqGroupBox.Name = "SelectedFreqGroupBox"
         Me.SelectedFreqGroupBox.Size = New System.Drawing.Size(203, 199)
         Me.SelectedFreqGroupBox.TabIndex = 7
@@ -6206,37 +6208,37 @@ Partial Class MainForm
         'Label11
         Me.Label11.Location = New System.Drawing.Point(6, 18)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(52, 20)
+        Me.Label11.Size = New System.Drawing.Size(60, 20)
         Me.Label11.TabIndex = 0
         Me.Label11.Text = "Band A"
         'BandSelLabel
-        Me.BandSelLabel.Location = New System.Drawing.Point(63, 18)
+        Me.BandSelLabel.Location = New System.Drawing.Point(71, 18)
         Me.BandSelLabel.Name = "BandSelLabel"
-        Me.BandSelLabel.Size = New System.Drawing.Size(52, 20)
+        Me.BandSelLabel.Size = New System.Drawing.Size(60, 20)
         Me.BandSelLabel.TabIndex = 1
         Me.BandSelLabel.Text = "14 MHz"
         'Label12
         Me.Label12.Location = New System.Drawing.Point(6, 43)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(52, 20)
+        Me.Label12.Size = New System.Drawing.Size(60, 20)
         Me.Label12.TabIndex = 2
         Me.Label12.Text = "Band B"
         'Band2SelLabel
-        Me.Band2SelLabel.Location = New System.Drawing.Point(63, 43)
+        Me.Band2SelLabel.Location = New System.Drawing.Point(71, 43)
         Me.Band2SelLabel.Name = "Band2SelLabel"
-        Me.Band2SelLabel.Size = New System.Drawing.Size(52, 20)
+        Me.Band2SelLabel.Size = New System.Drawing.Size(60, 20)
         Me.Band2SelLabel.TabIndex = 3
         Me.Band2SelLabel.Text = "14 MHz"
         'Label13
         Me.Label13.Location = New System.Drawing.Point(6, 68)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(31, 20)
+        Me.Label13.Size = New System.Drawing.Size(60, 20)
         Me.Label13.TabIndex = 4
         Me.Label13.Text = "kHz"
         'KhzSelLabel
-        Me.KhzSelLabel.Location = New System.Drawing.Point(42, 68)
+        Me.KhzSelLabel.Location = New System.Drawing.Point(71, 68)
         Me.KhzSelLabel.Name = "KhzSelLabel"
-        Me.KhzSelLabel.Size = New System.Drawing.Size(20, 20)
+        Me.KhzSelLabel.Size = New System.Drawing.Size(60, 20)
         Me.KhzSelLabel.TabIndex = 5
         Me.KhzSelLabel.Text = "0"
         'TrackEnableRadioButton
@@ -6280,7 +6282,7 @@ Partial Class MainForm
         Me.PanoramicMemoriesGroup.Panel.Controls.Add(Me.OnFlyLoadButton3)
         Me.PanoramicMemoriesGroup.Panel.Controls.Add(Me.OnFlyLoadButton4)
         Me.PanoramicMemoriesGroup.Panel.Controls.Add(Me.LoadVfoLabel)
-        Me.PanoramicMemoriesGroup.Location = New System.Drawing.Point(620, 502)
+        Me.PanoramicMemoriesGroup.Location = New System.Drawing.Point(4, 409)
         Me.PanoramicMemoriesGroup.Name = "PanoramicMemoriesGroup"
         Me.PanoramicMemoriesGroup.Size = New System.Drawing.Size(335, 118)
         Me.PanoramicMemoriesGroup.TabIndex = 8
@@ -6433,13 +6435,13 @@ Partial Class MainForm
         Me.DimLabel2.TabIndex = 4
         Me.DimLabel2.Text = "Meter"
         'DimMeterTrackBar
-        Me.DimMeterTrackBar.Location = New System.Drawing.Point(54, 71)
+        Me.DimMeterTrackBar.Location = New System.Drawing.Point(68, 71)
         Me.DimMeterTrackBar.Maximum = 15
         Me.DimMeterTrackBar.Name = "DimMeterTrackBar"
         Me.DimMeterTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.DimMeterTrackBar.TabIndex = 5
         'MeterLvlLabel
-        Me.MeterLvlLabel.Location = New System.Drawing.Point(259, 71)
+        Me.MeterLvlLabel.Location = New System.Drawing.Point(273, 71)
         Me.MeterLvlLabel.Name = "MeterLvlLabel"
         Me.MeterLvlLabel.Size = New System.Drawing.Size(20, 20)
         Me.MeterLvlLabel.TabIndex = 6
@@ -6502,7 +6504,7 @@ Partial Class MainForm
         Me.TuneIndicatorGroupBox.Panel.Controls.Add(Me.TuneIndicator0)
         Me.TuneIndicatorGroupBox.Panel.Controls.Add(Me.TuneIndicator1)
         Me.TuneIndicatorGroupBox.Panel.Controls.Add(Me.TuneIndicator2)
-        Me.TuneIndicatorGroupBox.Location = New System.Drawing.Point(748, 72)
+        Me.TuneIndicatorGroupBox.Location = New System.Drawing.Point(926, 4)
         Me.TuneIndicatorGroupBox.Name = "TuneIndicatorGroupBox"
         Me.TuneIndicatorGroupBox.Size = New System.Drawing.Size(243, 63)
         Me.TuneIndicatorGroupBox.TabIndex = 4
@@ -6530,7 +6532,7 @@ Partial Class MainForm
         Me.MaxOutPwrGroupBox.Panel.Controls.Add(Me.PowerButton2)
         Me.MaxOutPwrGroupBox.Panel.Controls.Add(Me.PowerButton3)
         Me.MaxOutPwrGroupBox.Panel.Controls.Add(Me.PowerButton4)
-        Me.MaxOutPwrGroupBox.Location = New System.Drawing.Point(463, 140)
+        Me.MaxOutPwrGroupBox.Location = New System.Drawing.Point(748, 72)
         Me.MaxOutPwrGroupBox.Name = "MaxOutPwrGroupBox"
         Me.MaxOutPwrGroupBox.Size = New System.Drawing.Size(317, 63)
         Me.MaxOutPwrGroupBox.TabIndex = 5
@@ -6564,7 +6566,7 @@ Partial Class MainForm
         Me.TunerMaxPwrGroupBox.Panel.Controls.Add(Me.TunerButton2)
         Me.TunerMaxPwrGroupBox.Panel.Controls.Add(Me.TunerButton3)
         Me.TunerMaxPwrGroupBox.Panel.Controls.Add(Me.TunerButton4)
-        Me.TunerMaxPwrGroupBox.Location = New System.Drawing.Point(785, 140)
+        Me.TunerMaxPwrGroupBox.Location = New System.Drawing.Point(463, 140)
         Me.TunerMaxPwrGroupBox.Name = "TunerMaxPwrGroupBox"
         Me.TunerMaxPwrGroupBox.Size = New System.Drawing.Size(317, 63)
         Me.TunerMaxPwrGroupBox.TabIndex = 6
@@ -6621,7 +6623,7 @@ Partial Class MainForm
         Me.TimeOutGroupBox.Panel.Controls.Add(Me.TimeOutT4)
         Me.TimeOutGroupBox.Panel.Controls.Add(Me.TimeOutT5)
         Me.TimeOutGroupBox.Panel.Controls.Add(Me.TimeOutT6)
-        Me.TimeOutGroupBox.Location = New System.Drawing.Point(4, 146)
+        Me.TimeOutGroupBox.Location = New System.Drawing.Point(785, 140)
         Me.TimeOutGroupBox.Name = "TimeOutGroupBox"
         Me.TimeOutGroupBox.Size = New System.Drawing.Size(268, 93)
         Me.TimeOutGroupBox.TabIndex = 8
@@ -6673,7 +6675,7 @@ Partial Class MainForm
         Me.RtxDigSmetrGroupBox.Panel.Controls.Add(Me.RtxSmeterHold1)
         Me.RtxDigSmetrGroupBox.Panel.Controls.Add(Me.RtxSmeterHold2)
         Me.RtxDigSmetrGroupBox.Panel.Controls.Add(Me.RtxSmeterHold3)
-        Me.RtxDigSmetrGroupBox.Location = New System.Drawing.Point(277, 208)
+        Me.RtxDigSmetrGroupBox.Location = New System.Drawing.Point(4, 146)
         Me.RtxDigSmetrGroupBox.Name = "RtxDigSmetrGroupBox"
         Me.RtxDigSmetrGroupBox.Size = New System.Drawing.Size(214, 63)
         Me.RtxDigSmetrGroupBox.TabIndex = 9
@@ -6706,7 +6708,7 @@ Partial Class MainForm
         Me.HeadPhonesGroupBox.Panel.Controls.Add(Me.HeadphoneButton0)
         Me.HeadPhonesGroupBox.Panel.Controls.Add(Me.HeadphoneButton1)
         Me.HeadPhonesGroupBox.Panel.Controls.Add(Me.HeadphoneButton2)
-        Me.HeadPhonesGroupBox.Location = New System.Drawing.Point(496, 208)
+        Me.HeadPhonesGroupBox.Location = New System.Drawing.Point(223, 208)
         Me.HeadPhonesGroupBox.Name = "HeadPhonesGroupBox"
         Me.HeadPhonesGroupBox.Size = New System.Drawing.Size(264, 63)
         Me.HeadPhonesGroupBox.TabIndex = 10
@@ -6738,7 +6740,7 @@ Partial Class MainForm
         Me.DMUGroupBox.Panel.Controls.Add(Me.DmuDisp5)
         Me.DMUGroupBox.Panel.Controls.Add(Me.DmuDisp6)
         Me.DMUGroupBox.Panel.Controls.Add(Me.QmbMarkerButton)
-        Me.DMUGroupBox.Location = New System.Drawing.Point(765, 208)
+        Me.DMUGroupBox.Location = New System.Drawing.Point(492, 208)
         Me.DMUGroupBox.Name = "DMUGroupBox"
         Me.DMUGroupBox.Size = New System.Drawing.Size(247, 123)
         Me.DMUGroupBox.TabIndex = 11
@@ -6797,7 +6799,7 @@ Partial Class MainForm
         Me.DmuColorGroupBox.Panel.Controls.Add(Me.DmuColor2)
         Me.DmuColorGroupBox.Panel.Controls.Add(Me.DmuColor3)
         Me.DmuColorGroupBox.Panel.Controls.Add(Me.DmuColor4)
-        Me.DmuColorGroupBox.Location = New System.Drawing.Point(4, 276)
+        Me.DmuColorGroupBox.Location = New System.Drawing.Point(744, 238)
         Me.DmuColorGroupBox.Name = "DmuColorGroupBox"
         Me.DmuColorGroupBox.Size = New System.Drawing.Size(313, 93)
         Me.DmuColorGroupBox.TabIndex = 12
@@ -6839,7 +6841,7 @@ Partial Class MainForm
         Me.RtMeterSwitchGroup.Panel.Controls.Add(Me.RtxMeter3)
         Me.RtMeterSwitchGroup.Panel.Controls.Add(Me.RtxMeter4)
         Me.RtMeterSwitchGroup.Panel.Controls.Add(Me.RtxMeter5)
-        Me.RtMeterSwitchGroup.Location = New System.Drawing.Point(322, 276)
+        Me.RtMeterSwitchGroup.Location = New System.Drawing.Point(4, 214)
         Me.RtMeterSwitchGroup.Name = "RtMeterSwitchGroup"
         Me.RtMeterSwitchGroup.Size = New System.Drawing.Size(154, 93)
         Me.RtMeterSwitchGroup.TabIndex = 13
@@ -6923,13 +6925,13 @@ Partial Class MainForm
         Me.InpLvlLbl.TabIndex = 0
         Me.InpLvlLbl.Text = "In"
         'DataLevelInTrackBar
-        Me.DataLevelInTrackBar.Location = New System.Drawing.Point(33, 4)
+        Me.DataLevelInTrackBar.Location = New System.Drawing.Point(40, 4)
         Me.DataLevelInTrackBar.Maximum = 100
         Me.DataLevelInTrackBar.Name = "DataLevelInTrackBar"
         Me.DataLevelInTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.DataLevelInTrackBar.TabIndex = 1
         'DataInLabel
-        Me.DataInLabel.Location = New System.Drawing.Point(238, 4)
+        Me.DataInLabel.Location = New System.Drawing.Point(245, 4)
         Me.DataInLabel.Name = "DataInLabel"
         Me.DataInLabel.Size = New System.Drawing.Size(20, 20)
         Me.DataInLabel.TabIndex = 2
@@ -6971,13 +6973,13 @@ Partial Class MainForm
         Me.AfskGainLbl.TabIndex = 0
         Me.AfskGainLbl.Text = "Gain"
         'DataVoxGainTrackBar
-        Me.DataVoxGainTrackBar.Location = New System.Drawing.Point(47, 4)
+        Me.DataVoxGainTrackBar.Location = New System.Drawing.Point(54, 4)
         Me.DataVoxGainTrackBar.Maximum = 100
         Me.DataVoxGainTrackBar.Name = "DataVoxGainTrackBar"
         Me.DataVoxGainTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.DataVoxGainTrackBar.TabIndex = 1
         'DataVoxGainLabel
-        Me.DataVoxGainLabel.Location = New System.Drawing.Point(252, 4)
+        Me.DataVoxGainLabel.Location = New System.Drawing.Point(259, 4)
         Me.DataVoxGainLabel.Name = "DataVoxGainLabel"
         Me.DataVoxGainLabel.Size = New System.Drawing.Size(20, 20)
         Me.DataVoxGainLabel.TabIndex = 2
@@ -7060,7 +7062,7 @@ Partial Class MainForm
         Me.BfOutGroupBox.Panel.Controls.Add(Me.AfskBfOutLabel)
         Me.BfOutGroupBox.Panel.Controls.Add(Me.RxAOutBf)
         Me.BfOutGroupBox.Panel.Controls.Add(Me.RxBOutBf)
-        Me.BfOutGroupBox.Location = New System.Drawing.Point(260, 116)
+        Me.BfOutGroupBox.Location = New System.Drawing.Point(282, 116)
         Me.BfOutGroupBox.Name = "BfOutGroupBox"
         Me.BfOutGroupBox.Size = New System.Drawing.Size(138, 63)
         Me.BfOutGroupBox.TabIndex = 3
@@ -7102,14 +7104,14 @@ Partial Class MainForm
         Me.OffsetLbl.TabIndex = 0
         Me.OffsetLbl.Text = "Offset"
         'DataDisplayOffsetTrackBar
-        Me.DataDisplayOffsetTrackBar.Location = New System.Drawing.Point(61, 4)
+        Me.DataDisplayOffsetTrackBar.Location = New System.Drawing.Point(68, 4)
         Me.DataDisplayOffsetTrackBar.Maximum = 300
         Me.DataDisplayOffsetTrackBar.Minimum = -300
         Me.DataDisplayOffsetTrackBar.Name = "DataDisplayOffsetTrackBar"
         Me.DataDisplayOffsetTrackBar.Size = New System.Drawing.Size(200, 32)
         Me.DataDisplayOffsetTrackBar.TabIndex = 1
         'DataOffsetLabel
-        Me.DataOffsetLabel.Location = New System.Drawing.Point(266, 4)
+        Me.DataOffsetLabel.Location = New System.Drawing.Point(273, 4)
         Me.DataOffsetLabel.Name = "DataOffsetLabel"
         Me.DataOffsetLabel.Size = New System.Drawing.Size(38, 20)
         Me.DataOffsetLabel.TabIndex = 2
@@ -7137,7 +7139,7 @@ Partial Class MainForm
         Me.RttyGroup.Panel.Controls.Add(Me.RttyFskGroup)
         Me.RttyGroup.Panel.Controls.Add(Me.RttyRxDspGroupBox)
         Me.RttyGroup.Panel.Controls.Add(Me.RttyOutGroupBox)
-        Me.RttyGroup.Location = New System.Drawing.Point(4, 364)
+        Me.RttyGroup.Location = New System.Drawing.Point(610, 4)
         Me.RttyGroup.Name = "RttyGroup"
         Me.RttyGroup.Size = New System.Drawing.Size(561, 314)
         Me.RttyGroup.TabIndex = 1
@@ -7175,7 +7177,7 @@ Partial Class MainForm
         'GroupBox22
         Me.GroupBox22.Controls.Add(Me.RttyRxNorRadioButton)
         Me.GroupBox22.Controls.Add(Me.RttyRxRevRadioButton)
-        Me.GroupBox22.Location = New System.Drawing.Point(134, 4)
+        Me.GroupBox22.Location = New System.Drawing.Point(190, 4)
         Me.GroupBox22.Name = "GroupBox22"
         Me.GroupBox22.Size = New System.Drawing.Size(125, 64)
         Me.GroupBox22.TabIndex = 1
@@ -7351,7 +7353,7 @@ Partial Class MainForm
         Me.RttyRxBOutBf.Text = "Sub"
         'DigitalConnectorsGroup
         Me.DigitalConnectorsGroup.Panel.Controls.Add(Me.VoxSourceGroup)
-        Me.DigitalConnectorsGroup.Location = New System.Drawing.Point(610, 4)
+        Me.DigitalConnectorsGroup.Location = New System.Drawing.Point(610, 323)
         Me.DigitalConnectorsGroup.Name = "DigitalConnectorsGroup"
         Me.DigitalConnectorsGroup.Size = New System.Drawing.Size(127, 101)
         Me.DigitalConnectorsGroup.TabIndex = 2
@@ -7414,61 +7416,61 @@ Partial Class MainForm
         Me.FmStatusGroupBox.Panel.Controls.Add(Me.FmLabel8)
         Me.FmStatusGroupBox.Location = New System.Drawing.Point(4, 4)
         Me.FmStatusGroupBox.Name = "FmStatusGroupBox"
-        Me.FmStatusGroupBox.Size = New System.Drawing.Size(142, 133)
+        Me.FmStatusGroupBox.Size = New System.Drawing.Size(202, 233)
         Me.FmStatusGroupBox.TabIndex = 0
         Me.FmStatusGroupBox.ValuesPrimary.Heading = "Status"
         'FmLabel1
         Me.FmLabel1.Location = New System.Drawing.Point(4, 4)
         Me.FmLabel1.Name = "FmLabel1"
-        Me.FmLabel1.Size = New System.Drawing.Size(38, 20)
+        Me.FmLabel1.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel1.TabIndex = 0
         Me.FmLabel1.Text = "RX :"
         'FmLabel2
-        Me.FmLabel2.Location = New System.Drawing.Point(47, 4)
+        Me.FmLabel2.Location = New System.Drawing.Point(4, 29)
         Me.FmLabel2.Name = "FmLabel2"
-        Me.FmLabel2.Size = New System.Drawing.Size(38, 20)
+        Me.FmLabel2.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel2.TabIndex = 1
         Me.FmLabel2.Text = "TX :"
         'FmLabel3
-        Me.FmLabel3.Location = New System.Drawing.Point(4, 29)
+        Me.FmLabel3.Location = New System.Drawing.Point(4, 54)
         Me.FmLabel3.Name = "FmLabel3"
-        Me.FmLabel3.Size = New System.Drawing.Size(66, 20)
+        Me.FmLabel3.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel3.TabIndex = 2
         Me.FmLabel3.Text = "OFFSET :"
         'FmLabel4
-        Me.FmLabel4.Location = New System.Drawing.Point(75, 29)
+        Me.FmLabel4.Location = New System.Drawing.Point(4, 79)
         Me.FmLabel4.Name = "FmLabel4"
-        Me.FmLabel4.Size = New System.Drawing.Size(59, 20)
+        Me.FmLabel4.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel4.TabIndex = 3
         Me.FmLabel4.Text = "SHIFT :"
         'FmLabel5
-        Me.FmLabel5.Location = New System.Drawing.Point(4, 54)
+        Me.FmLabel5.Location = New System.Drawing.Point(4, 104)
         Me.FmLabel5.Name = "FmLabel5"
-        Me.FmLabel5.Size = New System.Drawing.Size(52, 20)
+        Me.FmLabel5.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel5.TabIndex = 4
         Me.FmLabel5.Text = "TONE :"
         'FmLabel6
-        Me.FmLabel6.Location = New System.Drawing.Point(61, 54)
+        Me.FmLabel6.Location = New System.Drawing.Point(4, 129)
         Me.FmLabel6.Name = "FmLabel6"
-        Me.FmLabel6.Size = New System.Drawing.Size(59, 20)
+        Me.FmLabel6.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel6.TabIndex = 5
         Me.FmLabel6.Text = "CTCSS :"
         'FmLabel7
-        Me.FmLabel7.Location = New System.Drawing.Point(4, 79)
+        Me.FmLabel7.Location = New System.Drawing.Point(4, 154)
         Me.FmLabel7.Name = "FmLabel7"
-        Me.FmLabel7.Size = New System.Drawing.Size(45, 20)
+        Me.FmLabel7.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel7.TabIndex = 6
         Me.FmLabel7.Text = "DEV :"
         'FmLabel8
-        Me.FmLabel8.Location = New System.Drawing.Point(54, 79)
+        Me.FmLabel8.Location = New System.Drawing.Point(4, 179)
         Me.FmLabel8.Name = "FmLabel8"
-        Me.FmLabel8.Size = New System.Drawing.Size(45, 20)
+        Me.FmLabel8.Size = New System.Drawing.Size(190, 20)
         Me.FmLabel8.TabIndex = 7
         Me.FmLabel8.Text = "SQL :"
         'FmModeGroupBox
         Me.FmModeGroupBox.Panel.Controls.Add(Me.Fm0)
         Me.FmModeGroupBox.Panel.Controls.Add(Me.Fm1)
-        Me.FmModeGroupBox.Location = New System.Drawing.Point(151, 4)
+        Me.FmModeGroupBox.Location = New System.Drawing.Point(211, 4)
         Me.FmModeGroupBox.Name = "FmModeGroupBox"
         Me.FmModeGroupBox.Size = New System.Drawing.Size(109, 63)
         Me.FmModeGroupBox.TabIndex = 1
@@ -7487,7 +7489,7 @@ Partial Class MainForm
         Me.Fm1.Text = "FM-N"
         'FmChGroupBox
         Me.FmChGroupBox.Panel.Controls.Add(Me.FmKnob)
-        Me.FmChGroupBox.Location = New System.Drawing.Point(265, 4)
+        Me.FmChGroupBox.Location = New System.Drawing.Point(325, 4)
         Me.FmChGroupBox.Name = "FmChGroupBox"
         Me.FmChGroupBox.Size = New System.Drawing.Size(114, 118)
         Me.FmChGroupBox.TabIndex = 2
@@ -7495,7 +7497,6 @@ Partial Class MainForm
         'FmKnob
         Me.FmKnob.Location = New System.Drawing.Point(4, 4)
         Me.FmKnob.Maximum = 19
-        Me.FmKnob.Minimum = 1
         Me.FmKnob.Name = "FmKnob"
         Me.FmKnob.Size = New System.Drawing.Size(80, 80)
         Me.FmKnob.TabIndex = 0
@@ -7509,7 +7510,7 @@ Partial Class MainForm
         Me.SimplexGroupBox.Panel.Controls.Add(Me.FmButton7)
         Me.SimplexGroupBox.Panel.Controls.Add(Me.FmButton8)
         Me.SimplexGroupBox.Panel.Controls.Add(Me.FmButton9)
-        Me.SimplexGroupBox.Location = New System.Drawing.Point(384, 4)
+        Me.SimplexGroupBox.Location = New System.Drawing.Point(444, 4)
         Me.SimplexGroupBox.Name = "SimplexGroupBox"
         Me.SimplexGroupBox.Size = New System.Drawing.Size(342, 93)
         Me.SimplexGroupBox.TabIndex = 3
@@ -7570,7 +7571,7 @@ Partial Class MainForm
         Me.FmButton9.Text = "29.650"
         'FmCallingGroupBox
         Me.FmCallingGroupBox.Panel.Controls.Add(Me.FmButton0)
-        Me.FmCallingGroupBox.Location = New System.Drawing.Point(731, 4)
+        Me.FmCallingGroupBox.Location = New System.Drawing.Point(791, 4)
         Me.FmCallingGroupBox.Name = "FmCallingGroupBox"
         Me.FmCallingGroupBox.Size = New System.Drawing.Size(79, 63)
         Me.FmCallingGroupBox.TabIndex = 4
@@ -7587,7 +7588,7 @@ Partial Class MainForm
         Me.RptGroupBox.Panel.Controls.Add(Me.FmPrpButton3)
         Me.RptGroupBox.Panel.Controls.Add(Me.FmPrpButton4)
         Me.RptGroupBox.Panel.Controls.Add(Me.RptRevButton)
-        Me.RptGroupBox.Location = New System.Drawing.Point(815, 4)
+        Me.RptGroupBox.Location = New System.Drawing.Point(875, 4)
         Me.RptGroupBox.Name = "RptGroupBox"
         Me.RptGroupBox.Size = New System.Drawing.Size(275, 93)
         Me.RptGroupBox.TabIndex = 5
@@ -7631,7 +7632,7 @@ Partial Class MainForm
         Me.RptGroupBox2.Panel.Controls.Add(Me.FmRptButton12a)
         Me.RptGroupBox2.Panel.Controls.Add(Me.FmRptButton13a)
         Me.RptGroupBox2.Panel.Controls.Add(Me.FmRptButton14a)
-        Me.RptGroupBox2.Location = New System.Drawing.Point(384, 102)
+        Me.RptGroupBox2.Location = New System.Drawing.Point(444, 102)
         Me.RptGroupBox2.Name = "RptGroupBox2"
         Me.RptGroupBox2.Size = New System.Drawing.Size(275, 93)
         Me.RptGroupBox2.TabIndex = 6
@@ -7688,7 +7689,7 @@ Partial Class MainForm
         Me.RptDirGroup.Panel.Controls.Add(Me.NorShfCheckBox)
         Me.RptDirGroup.Panel.Controls.Add(Me.RevShfCheckBox)
         Me.RptDirGroup.Panel.Controls.Add(Me.SimShfCheckBox)
-        Me.RptDirGroup.Location = New System.Drawing.Point(664, 102)
+        Me.RptDirGroup.Location = New System.Drawing.Point(724, 102)
         Me.RptDirGroup.Name = "RptDirGroup"
         Me.RptDirGroup.Size = New System.Drawing.Size(194, 63)
         Me.RptDirGroup.TabIndex = 7
@@ -7714,7 +7715,7 @@ Partial Class MainForm
         'ShiftGroupBox
         Me.ShiftGroupBox.Panel.Controls.Add(Me.ShiftHzTrackBar)
         Me.ShiftGroupBox.Panel.Controls.Add(Me.ShiftHzLabel)
-        Me.ShiftGroupBox.Location = New System.Drawing.Point(863, 102)
+        Me.ShiftGroupBox.Location = New System.Drawing.Point(923, 102)
         Me.ShiftGroupBox.Name = "ShiftGroupBox"
         Me.ShiftGroupBox.Size = New System.Drawing.Size(276, 70)
         Me.ShiftGroupBox.TabIndex = 8
@@ -7735,7 +7736,7 @@ Partial Class MainForm
         'SixShiftGroupBox
         Me.SixShiftGroupBox.Panel.Controls.Add(Me.SixShiftHzTrackBar)
         Me.SixShiftGroupBox.Panel.Controls.Add(Me.SixShiftHzLabel)
-        Me.SixShiftGroupBox.Location = New System.Drawing.Point(4, 142)
+        Me.SixShiftGroupBox.Location = New System.Drawing.Point(724, 177)
         Me.SixShiftGroupBox.Name = "SixShiftGroupBox"
         Me.SixShiftGroupBox.Size = New System.Drawing.Size(276, 70)
         Me.SixShiftGroupBox.TabIndex = 9
@@ -7758,7 +7759,7 @@ Partial Class MainForm
         Me.CtcssGroupBox.Panel.Controls.Add(Me.ToneEncDecRadioButton)
         Me.CtcssGroupBox.Panel.Controls.Add(Me.ToneOffRadioButton)
         Me.CtcssGroupBox.Panel.Controls.Add(Me.ToneEncRadioButton)
-        Me.CtcssGroupBox.Location = New System.Drawing.Point(664, 177)
+        Me.CtcssGroupBox.Location = New System.Drawing.Point(211, 200)
         Me.CtcssGroupBox.Name = "CtcssGroupBox"
         Me.CtcssGroupBox.Size = New System.Drawing.Size(274, 188)
         Me.CtcssGroupBox.TabIndex = 10
@@ -7789,7 +7790,7 @@ Partial Class MainForm
         Me.ToneEncRadioButton.Text = "Enc"
         'SquelchGroupBox
         Me.SquelchGroupBox.Panel.Controls.Add(Me.SquelchTrackBar)
-        Me.SquelchGroupBox.Location = New System.Drawing.Point(943, 177)
+        Me.SquelchGroupBox.Location = New System.Drawing.Point(490, 200)
         Me.SquelchGroupBox.Name = "SquelchGroupBox"
         Me.SquelchGroupBox.Size = New System.Drawing.Size(212, 70)
         Me.SquelchGroupBox.TabIndex = 11
@@ -7802,7 +7803,7 @@ Partial Class MainForm
         Me.SquelchTrackBar.TabIndex = 0
         'FmDevGroupBox
         Me.FmDevGroupBox.Panel.Controls.Add(Me.FmDevTrackBar)
-        Me.FmDevGroupBox.Location = New System.Drawing.Point(285, 200)
+        Me.FmDevGroupBox.Location = New System.Drawing.Point(707, 252)
         Me.FmDevGroupBox.Name = "FmDevGroupBox"
         Me.FmDevGroupBox.Size = New System.Drawing.Size(212, 70)
         Me.FmDevGroupBox.TabIndex = 12
@@ -7819,7 +7820,7 @@ Partial Class MainForm
         Me.FmScanGroupBox.Panel.Controls.Add(Me.ScanProgressBar)
         Me.FmScanGroupBox.Panel.Controls.Add(Me.GroupBox20)
         Me.FmScanGroupBox.Panel.Controls.Add(Me.ScanRateGroupBox)
-        Me.FmScanGroupBox.Location = New System.Drawing.Point(4, 275)
+        Me.FmScanGroupBox.Location = New System.Drawing.Point(490, 327)
         Me.FmScanGroupBox.Name = "FmScanGroupBox"
         Me.FmScanGroupBox.Size = New System.Drawing.Size(377, 158)
         Me.FmScanGroupBox.TabIndex = 13
@@ -7903,9 +7904,9 @@ Partial Class MainForm
         Me.KryptonHeaderGroup20.Panel.Controls.Add(Me.SixR4)
         Me.KryptonHeaderGroup20.Panel.Controls.Add(Me.SixR5)
         Me.KryptonHeaderGroup20.Panel.Controls.Add(Me.SixR6)
-        Me.KryptonHeaderGroup20.Location = New System.Drawing.Point(943, 252)
+        Me.KryptonHeaderGroup20.Location = New System.Drawing.Point(1005, 177)
         Me.KryptonHeaderGroup20.Name = "KryptonHeaderGroup20"
-        Me.KryptonHeaderGroup20.Size = New System.Drawing.Size(180, 93)
+        Me.KryptonHeaderGroup20.Size = New System.Drawing.Size(187, 93)
         Me.KryptonHeaderGroup20.TabIndex = 14
         Me.KryptonHeaderGroup20.ValuesPrimary.Heading = "6 m region"
         'SixR1
@@ -7915,13 +7916,13 @@ Partial Class MainForm
         Me.SixR1.TabIndex = 0
         Me.SixR1.Text = "ITA"
         'SixR2
-        Me.SixR2.Location = New System.Drawing.Point(53, 4)
+        Me.SixR2.Location = New System.Drawing.Point(64, 4)
         Me.SixR2.Name = "SixR2"
         Me.SixR2.Size = New System.Drawing.Size(44, 25)
         Me.SixR2.TabIndex = 1
         Me.SixR2.Text = "UK"
         'SixR3
-        Me.SixR3.Location = New System.Drawing.Point(102, 4)
+        Me.SixR3.Location = New System.Drawing.Point(124, 4)
         Me.SixR3.Name = "SixR3"
         Me.SixR3.Size = New System.Drawing.Size(55, 25)
         Me.SixR3.TabIndex = 2
@@ -7955,7 +7956,7 @@ Partial Class MainForm
         Me.SixGroup1.Panel.Controls.Add(Me.Fm50Rpt8)
         Me.SixGroup1.Panel.Controls.Add(Me.Fm50Rpt9)
         Me.SixGroup1.Panel.Controls.Add(Me.Fm50Rpt10)
-        Me.SixGroup1.Location = New System.Drawing.Point(386, 370)
+        Me.SixGroup1.Location = New System.Drawing.Point(872, 327)
         Me.SixGroup1.Name = "SixGroup1"
         Me.SixGroup1.Size = New System.Drawing.Size(314, 93)
         Me.SixGroup1.TabIndex = 15
@@ -8035,7 +8036,7 @@ Partial Class MainForm
         Me.SixGroup2.Panel.Controls.Add(Me.Fm50Rpt22)
         Me.SixGroup2.Panel.Controls.Add(Me.Fm50Rpt23)
         Me.SixGroup2.Panel.Controls.Add(Me.Fm50Rpt24)
-        Me.SixGroup2.Location = New System.Drawing.Point(705, 370)
+        Me.SixGroup2.Location = New System.Drawing.Point(4, 393)
         Me.SixGroup2.Name = "SixGroup2"
         Me.SixGroup2.Size = New System.Drawing.Size(342, 123)
         Me.SixGroup2.TabIndex = 16
@@ -8183,19 +8184,19 @@ Partial Class MainForm
         Me.SwrFreqGroupBox.Panel.Controls.Add(Me.SwrBandLabel)
         Me.SwrFreqGroupBox.Location = New System.Drawing.Point(906, 4)
         Me.SwrFreqGroupBox.Name = "SwrFreqGroupBox"
-        Me.SwrFreqGroupBox.Size = New System.Drawing.Size(107, 58)
+        Me.SwrFreqGroupBox.Size = New System.Drawing.Size(137, 58)
         Me.SwrFreqGroupBox.TabIndex = 2
         Me.SwrFreqGroupBox.ValuesPrimary.Heading = "Band"
         'Label14
         Me.Label14.Location = New System.Drawing.Point(4, 4)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(38, 20)
+        Me.Label14.Size = New System.Drawing.Size(60, 20)
         Me.Label14.TabIndex = 0
         Me.Label14.Text = "Band"
         'SwrBandLabel
-        Me.SwrBandLabel.Location = New System.Drawing.Point(47, 4)
+        Me.SwrBandLabel.Location = New System.Drawing.Point(69, 4)
         Me.SwrBandLabel.Name = "SwrBandLabel"
-        Me.SwrBandLabel.Size = New System.Drawing.Size(52, 20)
+        Me.SwrBandLabel.Size = New System.Drawing.Size(60, 20)
         Me.SwrBandLabel.TabIndex = 1
         Me.SwrBandLabel.Text = "14 MHz"
         'SwrGotoGroupBox
@@ -8359,7 +8360,7 @@ Partial Class MainForm
         Me.TraceBGroupBox.Panel.Controls.Add(Me.TraceBpo)
         Me.TraceBGroupBox.Panel.Controls.Add(Me.TraceBid)
         Me.TraceBGroupBox.Panel.Controls.Add(Me.TraceBvd)
-        Me.TraceBGroupBox.Location = New System.Drawing.Point(781, 339)
+        Me.TraceBGroupBox.Location = New System.Drawing.Point(989, 271)
         Me.TraceBGroupBox.Name = "TraceBGroupBox"
         Me.TraceBGroupBox.Size = New System.Drawing.Size(203, 63)
         Me.TraceBGroupBox.TabIndex = 9
@@ -8402,7 +8403,7 @@ Partial Class MainForm
         Me.SwrBandsGroupBox.Panel.Controls.Add(Me.SwrBandButton11)
         Me.SwrBandsGroupBox.Panel.Controls.Add(Me.SwrBandButton12)
         Me.SwrBandsGroupBox.Panel.Controls.Add(Me.SwrBandButton13)
-        Me.SwrBandsGroupBox.Location = New System.Drawing.Point(781, 407)
+        Me.SwrBandsGroupBox.Location = New System.Drawing.Point(781, 339)
         Me.SwrBandsGroupBox.Name = "SwrBandsGroupBox"
         Me.SwrBandsGroupBox.Size = New System.Drawing.Size(350, 93)
         Me.SwrBandsGroupBox.TabIndex = 10
@@ -8492,11 +8493,10 @@ Partial Class MainForm
         Me.SwrCustomGroup.Panel.Controls.Add(Me.CustSwrKhzStart)
         Me.SwrCustomGroup.Panel.Controls.Add(Me.KryptonLabel6)
         Me.SwrCustomGroup.Panel.Controls.Add(Me.CustSwrKhzStop)
-        Me.SwrCustomGroup.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustSwrMhzDown, Me.CustSwrMhzUp, Me.CustSwrMhzGrab, Me.CustSwrKhzStartDown, Me.CustSwrKhzStartUp, Me.CustSwrKhzStartGrab, Me.CustSwrKhzStopDown, Me.CustSwrKhzStopUp, Me.CustSwrKhzStopGrab})
         Me.SwrCustomGroup.Enabled = False
-        Me.SwrCustomGroup.Location = New System.Drawing.Point(4, 447)
+        Me.SwrCustomGroup.Location = New System.Drawing.Point(781, 437)
         Me.SwrCustomGroup.Name = "SwrCustomGroup"
-        Me.SwrCustomGroup.Size = New System.Drawing.Size(611, 114)
+        Me.SwrCustomGroup.Size = New System.Drawing.Size(260, 120)
         Me.SwrCustomGroup.TabIndex = 11
         Me.SwrCustomGroup.ValuesPrimary.Heading = "Custom band"
         'KryptonLabel4
@@ -8506,31 +8506,34 @@ Partial Class MainForm
         Me.KryptonLabel4.TabIndex = 0
         Me.KryptonLabel4.Text = "MHz"
         'CustSwrMhz
-        Me.CustSwrMhz.Location = New System.Drawing.Point(40, 4)
+        Me.CustSwrMhz.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustSwrMhzDown, Me.CustSwrMhzUp, Me.CustSwrMhzGrab})
+        Me.CustSwrMhz.Location = New System.Drawing.Point(82, 4)
         Me.CustSwrMhz.Name = "CustSwrMhz"
-        Me.CustSwrMhz.Size = New System.Drawing.Size(150, 22)
+        Me.CustSwrMhz.Size = New System.Drawing.Size(170, 24)
         Me.CustSwrMhz.TabIndex = 1
         'KryptonLabel5
-        Me.KryptonLabel5.Location = New System.Drawing.Point(4, 31)
+        Me.KryptonLabel5.Location = New System.Drawing.Point(4, 33)
         Me.KryptonLabel5.Name = "KryptonLabel5"
         Me.KryptonLabel5.Size = New System.Drawing.Size(73, 20)
         Me.KryptonLabel5.TabIndex = 2
         Me.KryptonLabel5.Text = "Start kHz"
         'CustSwrKhzStart
-        Me.CustSwrKhzStart.Location = New System.Drawing.Point(82, 31)
+        Me.CustSwrKhzStart.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustSwrKhzStartDown, Me.CustSwrKhzStartUp, Me.CustSwrKhzStartGrab})
+        Me.CustSwrKhzStart.Location = New System.Drawing.Point(82, 33)
         Me.CustSwrKhzStart.Name = "CustSwrKhzStart"
-        Me.CustSwrKhzStart.Size = New System.Drawing.Size(150, 22)
+        Me.CustSwrKhzStart.Size = New System.Drawing.Size(170, 24)
         Me.CustSwrKhzStart.TabIndex = 3
         'KryptonLabel6
-        Me.KryptonLabel6.Location = New System.Drawing.Point(4, 58)
+        Me.KryptonLabel6.Location = New System.Drawing.Point(4, 62)
         Me.KryptonLabel6.Name = "KryptonLabel6"
         Me.KryptonLabel6.Size = New System.Drawing.Size(66, 20)
         Me.KryptonLabel6.TabIndex = 4
         Me.KryptonLabel6.Text = "Stop kHz"
         'CustSwrKhzStop
-        Me.CustSwrKhzStop.Location = New System.Drawing.Point(75, 58)
+        Me.CustSwrKhzStop.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecAny() {Me.CustSwrKhzStopDown, Me.CustSwrKhzStopUp, Me.CustSwrKhzStopGrab})
+        Me.CustSwrKhzStop.Location = New System.Drawing.Point(82, 62)
         Me.CustSwrKhzStop.Name = "CustSwrKhzStop"
-        Me.CustSwrKhzStop.Size = New System.Drawing.Size(150, 22)
+        Me.CustSwrKhzStop.Size = New System.Drawing.Size(170, 24)
         Me.CustSwrKhzStop.TabIndex = 5
         'MenuReadTabPage
         Me.MenuReadTabPage.Controls.Add(Me.KryptonPanel8)
@@ -8605,7 +8608,7 @@ Partial Class MainForm
         Me.chkFitColumns.TabIndex = 2
         Me.chkFitColumns.Text = "Fit columns"
         'chkSelectedRows
-        Me.chkSelectedRows.Location = New System.Drawing.Point(116, 34)
+        Me.chkSelectedRows.Location = New System.Drawing.Point(172, 34)
         Me.chkSelectedRows.Name = "chkSelectedRows"
         Me.chkSelectedRows.Size = New System.Drawing.Size(121, 22)
         Me.chkSelectedRows.TabIndex = 3
@@ -8739,7 +8742,7 @@ Partial Class MainForm
         Me.AboutButton2.TabIndex = 5
         Me.AboutButton2.Text = "About"
         'PdfButton
-        Me.PdfButton.Location = New System.Drawing.Point(64, 94)
+        Me.PdfButton.Location = New System.Drawing.Point(85, 94)
         Me.PdfButton.Name = "PdfButton"
         Me.PdfButton.Size = New System.Drawing.Size(104, 25)
         Me.PdfButton.TabIndex = 6
@@ -8760,7 +8763,7 @@ Partial Class MainForm
         'CurrentDateLabel
         Me.CurrentDateLabel.Location = New System.Drawing.Point(4, 189)
         Me.CurrentDateLabel.Name = "CurrentDateLabel"
-        Me.CurrentDateLabel.Size = New System.Drawing.Size(38, 20)
+        Me.CurrentDateLabel.Size = New System.Drawing.Size(140, 20)
         Me.CurrentDateLabel.TabIndex = 1
         Me.CurrentDateLabel.Text = "Date"
         'SpeechEngineGroup
@@ -8821,7 +8824,7 @@ Partial Class MainForm
         Me.SayModeButton.TabIndex = 6
         Me.SayModeButton.Text = "Say mode"
         'SayTestButton
-        Me.SayTestButton.Location = New System.Drawing.Point(85, 101)
+        Me.SayTestButton.Location = New System.Drawing.Point(120, 101)
         Me.SayTestButton.Name = "SayTestButton"
         Me.SayTestButton.Size = New System.Drawing.Size(90, 25)
         Me.SayTestButton.TabIndex = 7
@@ -8834,7 +8837,7 @@ Partial Class MainForm
         Me.FrequencyReadoutGroup.Panel.Controls.Add(Me.CharType1Button)
         Me.FrequencyReadoutGroup.Location = New System.Drawing.Point(677, 4)
         Me.FrequencyReadoutGroup.Name = "FrequencyReadoutGroup"
-        Me.FrequencyReadoutGroup.Size = New System.Drawing.Size(290, 188)
+        Me.FrequencyReadoutGroup.Size = New System.Drawing.Size(437, 188)
         Me.FrequencyReadoutGroup.TabIndex = 3
         Me.FrequencyReadoutGroup.ValuesPrimary.Heading = "VFO font"
         'FontListBox
@@ -8845,7 +8848,7 @@ Partial Class MainForm
         'SampleFontLabel
         Me.SampleFontLabel.Location = New System.Drawing.Point(209, 4)
         Me.SampleFontLabel.Name = "SampleFontLabel"
-        Me.SampleFontLabel.Size = New System.Drawing.Size(73, 20)
+        Me.SampleFontLabel.Size = New System.Drawing.Size(220, 40)
         Me.SampleFontLabel.TabIndex = 1
         Me.SampleFontLabel.Text = "14.200.00"
         'ApplyFontButton
@@ -8960,7 +8963,7 @@ Partial Class MainForm
         Me.RtxSettingGroup.Panel.Controls.Add(Me.DownloadButton)
         Me.RtxSettingGroup.Panel.Controls.Add(Me.UploadButton)
         Me.RtxSettingGroup.Panel.Controls.Add(Me.MenuProgressBar)
-        Me.RtxSettingGroup.Location = New System.Drawing.Point(4, 252)
+        Me.RtxSettingGroup.Location = New System.Drawing.Point(952, 197)
         Me.RtxSettingGroup.Name = "RtxSettingGroup"
         Me.RtxSettingGroup.Size = New System.Drawing.Size(232, 86)
         Me.RtxSettingGroup.TabIndex = 6
@@ -8986,7 +8989,7 @@ Partial Class MainForm
         Me.RtxMemoriesGroup.Panel.Controls.Add(Me.MemReadButton)
         Me.RtxMemoriesGroup.Panel.Controls.Add(Me.MemWriteButton)
         Me.RtxMemoriesGroup.Panel.Controls.Add(Me.MemProgressBar)
-        Me.RtxMemoriesGroup.Location = New System.Drawing.Point(697, 265)
+        Me.RtxMemoriesGroup.Location = New System.Drawing.Point(4, 252)
         Me.RtxMemoriesGroup.Name = "RtxMemoriesGroup"
         Me.RtxMemoriesGroup.Size = New System.Drawing.Size(232, 86)
         Me.RtxMemoriesGroup.TabIndex = 7
@@ -9013,7 +9016,7 @@ Partial Class MainForm
         Me.RtxSnapshotGroup.Panel.Controls.Add(Me.SaveSnapButton)
         Me.RtxSnapshotGroup.Panel.Controls.Add(Me.LoadSnapButton)
         Me.RtxSnapshotGroup.Panel.Controls.Add(Me.SnapshotProgressBar)
-        Me.RtxSnapshotGroup.Location = New System.Drawing.Point(241, 295)
+        Me.RtxSnapshotGroup.Location = New System.Drawing.Point(697, 265)
         Me.RtxSnapshotGroup.Name = "RtxSnapshotGroup"
         Me.RtxSnapshotGroup.Size = New System.Drawing.Size(232, 86)
         Me.RtxSnapshotGroup.TabIndex = 8
@@ -9040,7 +9043,7 @@ Partial Class MainForm
         Me.StackGroup.Panel.Controls.Add(Me.StackSaveButton)
         Me.StackGroup.Panel.Controls.Add(Me.StackLoadButton)
         Me.StackGroup.Panel.Controls.Add(Me.StackProgressBar)
-        Me.StackGroup.Location = New System.Drawing.Point(4, 343)
+        Me.StackGroup.Location = New System.Drawing.Point(934, 288)
         Me.StackGroup.Name = "StackGroup"
         Me.StackGroup.Size = New System.Drawing.Size(232, 86)
         Me.StackGroup.TabIndex = 9
@@ -9067,7 +9070,7 @@ Partial Class MainForm
         Me.CwBackupGroup.Panel.Controls.Add(Me.SaveKeyerButton)
         Me.CwBackupGroup.Panel.Controls.Add(Me.LoadKeyerButton)
         Me.CwBackupGroup.Panel.Controls.Add(Me.CwKeyerProgressBar)
-        Me.CwBackupGroup.Location = New System.Drawing.Point(478, 356)
+        Me.CwBackupGroup.Location = New System.Drawing.Point(241, 295)
         Me.CwBackupGroup.Name = "CwBackupGroup"
         Me.CwBackupGroup.Size = New System.Drawing.Size(232, 86)
         Me.CwBackupGroup.TabIndex = 10
@@ -9095,7 +9098,7 @@ Partial Class MainForm
         Me.RtxBackupRestoreGroup.Panel.Controls.Add(Me.FullRtxRestore)
         Me.RtxBackupRestoreGroup.Panel.Controls.Add(Me.HelpRtxBackup)
         Me.RtxBackupRestoreGroup.Panel.Controls.Add(Me.FullBkupProgress)
-        Me.RtxBackupRestoreGroup.Location = New System.Drawing.Point(715, 356)
+        Me.RtxBackupRestoreGroup.Location = New System.Drawing.Point(4, 343)
         Me.RtxBackupRestoreGroup.Name = "RtxBackupRestoreGroup"
         Me.RtxBackupRestoreGroup.Size = New System.Drawing.Size(232, 86)
         Me.RtxBackupRestoreGroup.TabIndex = 11
@@ -9126,7 +9129,7 @@ Partial Class MainForm
         'RestoreFactoryDefaultGroup
         Me.RestoreFactoryDefaultGroup.Panel.Controls.Add(Me.LostButton)
         Me.RestoreFactoryDefaultGroup.Panel.Controls.Add(Me.LostProgressBar)
-        Me.RestoreFactoryDefaultGroup.Location = New System.Drawing.Point(241, 386)
+        Me.RestoreFactoryDefaultGroup.Location = New System.Drawing.Point(478, 356)
         Me.RestoreFactoryDefaultGroup.Name = "RestoreFactoryDefaultGroup"
         Me.RestoreFactoryDefaultGroup.Size = New System.Drawing.Size(232, 86)
         Me.RestoreFactoryDefaultGroup.TabIndex = 12
@@ -9146,7 +9149,7 @@ Partial Class MainForm
         'EqualizerToDiskGroup
         Me.EqualizerToDiskGroup.Panel.Controls.Add(Me.ExportButton)
         Me.EqualizerToDiskGroup.Panel.Controls.Add(Me.ImportButton)
-        Me.EqualizerToDiskGroup.Location = New System.Drawing.Point(972, 4)
+        Me.EqualizerToDiskGroup.Location = New System.Drawing.Point(715, 356)
         Me.EqualizerToDiskGroup.Name = "EqualizerToDiskGroup"
         Me.EqualizerToDiskGroup.Size = New System.Drawing.Size(149, 63)
         Me.EqualizerToDiskGroup.TabIndex = 13
@@ -9166,7 +9169,7 @@ Partial Class MainForm
         'RxPresetToDiskGroup
         Me.RxPresetToDiskGroup.Panel.Controls.Add(Me.RxExportButton)
         Me.RxPresetToDiskGroup.Panel.Controls.Add(Me.RxImportButton)
-        Me.RxPresetToDiskGroup.Location = New System.Drawing.Point(972, 72)
+        Me.RxPresetToDiskGroup.Location = New System.Drawing.Point(869, 379)
         Me.RxPresetToDiskGroup.Name = "RxPresetToDiskGroup"
         Me.RxPresetToDiskGroup.Size = New System.Drawing.Size(156, 63)
         Me.RxPresetToDiskGroup.TabIndex = 14
@@ -9185,7 +9188,7 @@ Partial Class MainForm
         Me.RxImportButton.Text = "Import"
         'EqualizerToHrdGroup
         Me.EqualizerToHrdGroup.Panel.Controls.Add(Me.HrdButton)
-        Me.EqualizerToHrdGroup.Location = New System.Drawing.Point(972, 140)
+        Me.EqualizerToHrdGroup.Location = New System.Drawing.Point(1030, 379)
         Me.EqualizerToHrdGroup.Name = "EqualizerToHrdGroup"
         Me.EqualizerToHrdGroup.Size = New System.Drawing.Size(142, 63)
         Me.EqualizerToHrdGroup.TabIndex = 15
@@ -9198,7 +9201,7 @@ Partial Class MainForm
         Me.HrdButton.Text = "HRD export"
         'ContourToHrdGroup
         Me.ContourToHrdGroup.Panel.Controls.Add(Me.ContourToHrdButton)
-        Me.ContourToHrdGroup.Location = New System.Drawing.Point(952, 208)
+        Me.ContourToHrdGroup.Location = New System.Drawing.Point(241, 386)
         Me.ContourToHrdGroup.Name = "ContourToHrdGroup"
         Me.ContourToHrdGroup.Size = New System.Drawing.Size(128, 63)
         Me.ContourToHrdGroup.TabIndex = 16
@@ -9211,7 +9214,7 @@ Partial Class MainForm
         Me.ContourToHrdButton.Text = "HRD export"
         'EqualizerToEmailGroup
         Me.EqualizerToEmailGroup.Panel.Controls.Add(Me.EmailButton)
-        Me.EqualizerToEmailGroup.Location = New System.Drawing.Point(952, 276)
+        Me.EqualizerToEmailGroup.Location = New System.Drawing.Point(4, 434)
         Me.EqualizerToEmailGroup.Name = "EqualizerToEmailGroup"
         Me.EqualizerToEmailGroup.Size = New System.Drawing.Size(163, 63)
         Me.EqualizerToEmailGroup.TabIndex = 17
@@ -9224,7 +9227,7 @@ Partial Class MainForm
         Me.EmailButton.Text = "E-mail"
         'SignalProcessingGroup
         Me.SignalProcessingGroup.Panel.Controls.Add(Me.DspButton)
-        Me.SignalProcessingGroup.Location = New System.Drawing.Point(952, 344)
+        Me.SignalProcessingGroup.Location = New System.Drawing.Point(374, 386)
         Me.SignalProcessingGroup.Name = "SignalProcessingGroup"
         Me.SignalProcessingGroup.Size = New System.Drawing.Size(56, 63)
         Me.SignalProcessingGroup.TabIndex = 18
@@ -9237,7 +9240,7 @@ Partial Class MainForm
         Me.DspButton.Text = "DSP"
         'McResetGroup
         Me.McResetGroup.Panel.Controls.Add(Me.ResetMCbutton)
-        Me.McResetGroup.Location = New System.Drawing.Point(1013, 344)
+        Me.McResetGroup.Location = New System.Drawing.Point(715, 424)
         Me.McResetGroup.Name = "McResetGroup"
         Me.McResetGroup.Size = New System.Drawing.Size(121, 63)
         Me.McResetGroup.TabIndex = 19
@@ -9250,7 +9253,7 @@ Partial Class MainForm
         Me.ResetMCbutton.Text = "Reset"
         'ShortcutMemoGroup
         Me.ShortcutMemoGroup.Panel.Controls.Add(Me.Label2)
-        Me.ShortcutMemoGroup.Location = New System.Drawing.Point(478, 447)
+        Me.ShortcutMemoGroup.Location = New System.Drawing.Point(841, 447)
         Me.ShortcutMemoGroup.Name = "ShortcutMemoGroup"
         Me.ShortcutMemoGroup.Size = New System.Drawing.Size(342, 58)
         Me.ShortcutMemoGroup.TabIndex = 20
@@ -9275,7 +9278,7 @@ Partial Class MainForm
         Me.RotatorGroup.Panel.Controls.Add(Me.Pos3)
         Me.RotatorGroup.Panel.Controls.Add(Me.KryptonGroup2)
         Me.RotatorGroup.ButtonSpecs.AddRange(New ComponentFactory.Krypton.Toolkit.ButtonSpecHeaderGroup() {Me.RotOnOff})
-        Me.RotatorGroup.Location = New System.Drawing.Point(825, 447)
+        Me.RotatorGroup.Location = New System.Drawing.Point(435, 447)
         Me.RotatorGroup.Name = "RotatorGroup"
         Me.RotatorGroup.Size = New System.Drawing.Size(271, 414)
         Me.RotatorGroup.TabIndex = 21
@@ -9638,7 +9641,7 @@ Partial Class MainForm
         Me.KryptonLabel22.TabIndex = 0
         Me.KryptonLabel22.Text = "Callsign"
         'FormCallsign
-        Me.FormCallsign.Location = New System.Drawing.Point(75, 4)
+        Me.FormCallsign.Location = New System.Drawing.Point(103, 4)
         Me.FormCallsign.Name = "FormCallsign"
         Me.FormCallsign.Size = New System.Drawing.Size(200, 22)
         Me.FormCallsign.TabIndex = 1
@@ -9660,7 +9663,7 @@ Partial Class MainForm
         Me.KryptonLabel24.TabIndex = 4
         Me.KryptonLabel24.Text = "RTX serial"
         'FormRtxSn
-        Me.FormRtxSn.Location = New System.Drawing.Point(89, 58)
+        Me.FormRtxSn.Location = New System.Drawing.Point(103, 58)
         Me.FormRtxSn.Name = "FormRtxSn"
         Me.FormRtxSn.Size = New System.Drawing.Size(200, 22)
         Me.FormRtxSn.TabIndex = 5
@@ -9686,7 +9689,7 @@ Partial Class MainForm
         'FormFirmware
         Me.FormFirmware.Items.AddRange(New Object() {"Standard", "PEP"})
         Me.FormFirmware.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.FormFirmware.Location = New System.Drawing.Point(75, 111)
+        Me.FormFirmware.Location = New System.Drawing.Point(89, 111)
         Me.FormFirmware.Name = "FormFirmware"
         Me.FormFirmware.Size = New System.Drawing.Size(130, 21)
         Me.FormFirmware.TabIndex = 9
@@ -9699,7 +9702,7 @@ Partial Class MainForm
         'FormEdsp
         Me.FormEdsp.Items.AddRange(New Object() {"Off", "On"})
         Me.FormEdsp.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.FormEdsp.Location = New System.Drawing.Point(47, 137)
+        Me.FormEdsp.Location = New System.Drawing.Point(89, 137)
         Me.FormEdsp.Name = "FormEdsp"
         Me.FormEdsp.Size = New System.Drawing.Size(130, 21)
         Me.FormEdsp.TabIndex = 11
@@ -9873,6 +9876,7 @@ Partial Class MainForm
         Me.SWHKinfo.Name = "SWHKinfo"
         Me.SWHKinfo.Size = New System.Drawing.Size(700, 60)
         Me.SWHKinfo.TabIndex = 3
+        Me.SWHKinfo.Text = "Tick Assign hot keys, pick Ctrl / Alt / Win and a key for each action, then press Register."
         'HotKeysGroup
         Me.HotKeysGroup.Panel.Controls.Add(Me.KryptonGroup3)
         Me.HotKeysGroup.Panel.Controls.Add(Me.KryptonGroup4)
@@ -10735,7 +10739,7 @@ Partial Class MainForm
         Me.KryptonPanel9.Controls.Add(Me.KryptonBorderEdge1)
         Me.KryptonPanel9.Location = New System.Drawing.Point(4, 4)
         Me.KryptonPanel9.Name = "KryptonPanel9"
-        Me.KryptonPanel9.Size = New System.Drawing.Size(608, 175)
+        Me.KryptonPanel9.Size = New System.Drawing.Size(638, 175)
         Me.KryptonPanel9.TabIndex = 1
         'MicEqTitleLabel
         Me.MicEqTitleLabel.Location = New System.Drawing.Point(4, 4)
@@ -10746,13 +10750,13 @@ Partial Class MainForm
         'ZenmeFenVersionLabel
         Me.ZenmeFenVersionLabel.Location = New System.Drawing.Point(369, 4)
         Me.ZenmeFenVersionLabel.Name = "ZenmeFenVersionLabel"
-        Me.ZenmeFenVersionLabel.Size = New System.Drawing.Size(59, 20)
+        Me.ZenmeFenVersionLabel.Size = New System.Drawing.Size(200, 20)
         Me.ZenmeFenVersionLabel.TabIndex = 1
         Me.ZenmeFenVersionLabel.Text = "Version"
         'PepLabel
-        Me.PepLabel.Location = New System.Drawing.Point(433, 4)
+        Me.PepLabel.Location = New System.Drawing.Point(574, 4)
         Me.PepLabel.Name = "PepLabel"
-        Me.PepLabel.Size = New System.Drawing.Size(31, 20)
+        Me.PepLabel.Size = New System.Drawing.Size(60, 20)
         Me.PepLabel.TabIndex = 2
         Me.PepLabel.Text = "PEP"
         'IntroLabel
@@ -10810,7 +10814,7 @@ Partial Class MainForm
         Me.PortSetupGroup.Panel.Controls.Add(Me.BaudRateLabel)
         Me.PortSetupGroup.Panel.Controls.Add(Me.BaudRateListBox)
         Me.PortSetupGroup.Panel.Controls.Add(Me.BaudRateLabel2)
-        Me.PortSetupGroup.Location = New System.Drawing.Point(617, 4)
+        Me.PortSetupGroup.Location = New System.Drawing.Point(647, 4)
         Me.PortSetupGroup.Name = "PortSetupGroup"
         Me.PortSetupGroup.Size = New System.Drawing.Size(260, 238)
         Me.PortSetupGroup.TabIndex = 2
@@ -10822,7 +10826,7 @@ Partial Class MainForm
         Me.ComPortLabel.TabIndex = 0
         Me.ComPortLabel.Text = "COM port"
         'ComPortListBox
-        Me.ComPortListBox.Location = New System.Drawing.Point(75, 4)
+        Me.ComPortListBox.Location = New System.Drawing.Point(82, 4)
         Me.ComPortListBox.Name = "ComPortListBox"
         Me.ComPortListBox.Size = New System.Drawing.Size(130, 90)
         Me.ComPortListBox.TabIndex = 1
@@ -10847,7 +10851,7 @@ Partial Class MainForm
         'SerialProtocolGroup
         Me.SerialProtocolGroup.Panel.Controls.Add(Me.HandShakePanel)
         Me.SerialProtocolGroup.Panel.Controls.Add(Me.RtsDtrPanel)
-        Me.SerialProtocolGroup.Location = New System.Drawing.Point(4, 184)
+        Me.SerialProtocolGroup.Location = New System.Drawing.Point(912, 4)
         Me.SerialProtocolGroup.Name = "SerialProtocolGroup"
         Me.SerialProtocolGroup.Size = New System.Drawing.Size(288, 103)
         Me.SerialProtocolGroup.TabIndex = 3
@@ -10894,7 +10898,7 @@ Partial Class MainForm
         'RtxSelectionGroup
         Me.RtxSelectionGroup.Panel.Controls.Add(Me.RtxList)
         Me.RtxSelectionGroup.Panel.Controls.Add(Me.ChangeRtxButton)
-        Me.RtxSelectionGroup.Location = New System.Drawing.Point(882, 4)
+        Me.RtxSelectionGroup.Location = New System.Drawing.Point(912, 112)
         Me.RtxSelectionGroup.Name = "RtxSelectionGroup"
         Me.RtxSelectionGroup.Size = New System.Drawing.Size(142, 178)
         Me.RtxSelectionGroup.TabIndex = 4
@@ -10914,7 +10918,7 @@ Partial Class MainForm
         'PowerRtxGroup
         Me.PowerRtxGroup.Panel.Controls.Add(Me.PowerButton)
         Me.PowerRtxGroup.Panel.Controls.Add(Me.A_Connect)
-        Me.PowerRtxGroup.Location = New System.Drawing.Point(1029, 4)
+        Me.PowerRtxGroup.Location = New System.Drawing.Point(1059, 112)
         Me.PowerRtxGroup.Name = "PowerRtxGroup"
         Me.PowerRtxGroup.Size = New System.Drawing.Size(135, 93)
         Me.PowerRtxGroup.TabIndex = 5
@@ -10935,7 +10939,7 @@ Partial Class MainForm
         Me.SafeSettingGroupBox.Panel.Controls.Add(Me.SafeSettingCheckBox)
         Me.SafeSettingGroupBox.Panel.Controls.Add(Me.PowerDownCheckBox)
         Me.SafeSettingGroupBox.Enabled = False
-        Me.SafeSettingGroupBox.Location = New System.Drawing.Point(297, 184)
+        Me.SafeSettingGroupBox.Location = New System.Drawing.Point(4, 184)
         Me.SafeSettingGroupBox.Name = "SafeSettingGroupBox"
         Me.SafeSettingGroupBox.Size = New System.Drawing.Size(238, 87)
         Me.SafeSettingGroupBox.TabIndex = 6
@@ -10957,7 +10961,7 @@ Partial Class MainForm
         Me.InitGroupBox.Controls.Add(Me.ConnectProgressBar)
         Me.InitGroupBox.Controls.Add(Me.ProgressBar1)
         Me.InitGroupBox.Controls.Add(Me.Button3)
-        Me.InitGroupBox.Location = New System.Drawing.Point(540, 247)
+        Me.InitGroupBox.Location = New System.Drawing.Point(247, 247)
         Me.InitGroupBox.Name = "InitGroupBox"
         Me.InitGroupBox.Size = New System.Drawing.Size(458, 315)
         Me.InitGroupBox.TabIndex = 7
@@ -10987,7 +10991,7 @@ Partial Class MainForm
         Me.Button3.Text = "Button3"
         Me.Button3.Visible = False
         'LoadingLabel
-        Me.LoadingLabel.Location = New System.Drawing.Point(4, 292)
+        Me.LoadingLabel.Location = New System.Drawing.Point(710, 295)
         Me.LoadingLabel.Name = "LoadingLabel"
         Me.LoadingLabel.Size = New System.Drawing.Size(300, 20)
         Me.LoadingLabel.TabIndex = 8
@@ -11103,10 +11107,10 @@ Partial Class MainForm
         Me.ButtonSpecMultDivB.Text = "B"
         Me.ButtonSpecMultDivB.UniqueName = "ButtonSpecMultDivB"
         'CustBandKhzStartUp
-        Me.CustBandKhzStartUp.Text = "Start+"
+        Me.CustBandKhzStartUp.Text = "+"
         Me.CustBandKhzStartUp.UniqueName = "CustBandKhzStartUp"
         'CustBandKhzStartDown
-        Me.CustBandKhzStartDown.Text = "Start-"
+        Me.CustBandKhzStartDown.Text = "-"
         Me.CustBandKhzStartDown.UniqueName = "CustBandKhzStartDown"
         'BandScanSet
         Me.BandScanSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.ScanBand160, Me.ScanBand80, Me.ScanBand40, Me.ScanBand30, Me.ScanBand20, Me.ScanBand17, Me.ScanBand15, Me.ScanBand12, Me.ScanBand10a, Me.ScanBand10b, Me.ScanBand10c, Me.ScanBand6, Me.ScanBandCust})
@@ -11117,25 +11121,25 @@ Partial Class MainForm
         'ZoomCheckSet
         Me.ZoomCheckSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.ZoomButton1, Me.ZoomButton2, Me.ZoomButton3})
         'CustBandMhzUp
-        Me.CustBandMhzUp.Text = "MHz+"
+        Me.CustBandMhzUp.Text = "+"
         Me.CustBandMhzUp.UniqueName = "CustBandMhzUp"
         'CustBandMhzDown
-        Me.CustBandMhzDown.Text = "MHz-"
+        Me.CustBandMhzDown.Text = "-"
         Me.CustBandMhzDown.UniqueName = "CustBandMhzDown"
         'CustBandKhzStopUp
-        Me.CustBandKhzStopUp.Text = "Stop+"
+        Me.CustBandKhzStopUp.Text = "+"
         Me.CustBandKhzStopUp.UniqueName = "CustBandKhzStopUp"
         'CustBandKhzStopDown
-        Me.CustBandKhzStopDown.Text = "Stop-"
+        Me.CustBandKhzStopDown.Text = "-"
         Me.CustBandKhzStopDown.UniqueName = "CustBandKhzStopDown"
         'CustBandKhzStopGrab
-        Me.CustBandKhzStopGrab.Text = "Stop<VFO"
+        Me.CustBandKhzStopGrab.Text = "VFO"
         Me.CustBandKhzStopGrab.UniqueName = "CustBandKhzStopGrab"
         'CustBandKhzStartGrab
-        Me.CustBandKhzStartGrab.Text = "Start<VFO"
+        Me.CustBandKhzStartGrab.Text = "VFO"
         Me.CustBandKhzStartGrab.UniqueName = "CustBandKhzStartGrab"
         'CustBandMhzGrab
-        Me.CustBandMhzGrab.Text = "MHz<VFO"
+        Me.CustBandMhzGrab.Text = "VFO"
         Me.CustBandMhzGrab.UniqueName = "CustBandMhzGrab"
         'ScanStepSet
         Me.ScanStepSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.BandSpeed0, Me.BandSpeed1, Me.BandSpeed2, Me.BandSpeed3, Me.BandSpeed4})
@@ -11297,31 +11301,31 @@ Partial Class MainForm
         'CbVfoSet
         Me.CbVfoSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.CbVfoA, Me.CbVfoB})
         'CustSwrMhzUp
-        Me.CustSwrMhzUp.Text = "MHz+"
+        Me.CustSwrMhzUp.Text = "+"
         Me.CustSwrMhzUp.UniqueName = "CustSwrMhzUp"
         'CustSwrMhzDown
-        Me.CustSwrMhzDown.Text = "MHz-"
+        Me.CustSwrMhzDown.Text = "-"
         Me.CustSwrMhzDown.UniqueName = "CustSwrMhzDown"
         'CustSwrMhzGrab
-        Me.CustSwrMhzGrab.Text = "MHz<VFO"
+        Me.CustSwrMhzGrab.Text = "VFO"
         Me.CustSwrMhzGrab.UniqueName = "CustSwrMhzGrab"
         'CustSwrKhzStopUp
-        Me.CustSwrKhzStopUp.Text = "Stop+"
+        Me.CustSwrKhzStopUp.Text = "+"
         Me.CustSwrKhzStopUp.UniqueName = "CustSwrKhzStopUp"
         'CustSwrKhzStopDown
-        Me.CustSwrKhzStopDown.Text = "Stop-"
+        Me.CustSwrKhzStopDown.Text = "-"
         Me.CustSwrKhzStopDown.UniqueName = "CustSwrKhzStopDown"
         'CustSwrKhzStopGrab
-        Me.CustSwrKhzStopGrab.Text = "Stop<VFO"
+        Me.CustSwrKhzStopGrab.Text = "VFO"
         Me.CustSwrKhzStopGrab.UniqueName = "CustSwrKhzStopGrab"
         'CustSwrKhzStartUp
-        Me.CustSwrKhzStartUp.Text = "Start+"
+        Me.CustSwrKhzStartUp.Text = "+"
         Me.CustSwrKhzStartUp.UniqueName = "CustSwrKhzStartUp"
         'CustSwrKhzStartDown
-        Me.CustSwrKhzStartDown.Text = "Start-"
+        Me.CustSwrKhzStartDown.Text = "-"
         Me.CustSwrKhzStartDown.UniqueName = "CustSwrKhzStartDown"
         'CustSwrKhzStartGrab
-        Me.CustSwrKhzStartGrab.Text = "Start<VFO"
+        Me.CustSwrKhzStartGrab.Text = "VFO"
         Me.CustSwrKhzStartGrab.UniqueName = "CustSwrKhzStartGrab"
         'SwrSpeedSet
         Me.SwrSpeedSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.SwrFastButton, Me.SwrMidButton, Me.SwrSlowButton})
@@ -11421,7 +11425,7 @@ Partial Class MainForm
         Me.D21.HeaderText = "PE2 gain"
         Me.D21.Name = "D21"
         'MainForm
-        Me.ClientSize = New System.Drawing.Size(1200, 800)
+        Me.ClientSize = New System.Drawing.Size(1240, 860)
         Me.Controls.Add(Me.A_TabControl)
         Me.Controls.Add(Me.KryptonPanel9)
         Me.Controls.Add(Me.PortSetupGroup)
