@@ -126,9 +126,6 @@ Partial Class MainForm
         Me.QSbutton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.QRutton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.PowerGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
-        Me.RfTrackBar2 = New XComponent.SliderBar.MACTrackBar()
-        Me.RfLabel2 = New System.Windows.Forms.Label()
-        Me.KryptonHeaderGroup2 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.AfTrackBar2 = New XComponent.SliderBar.MACTrackBar()
         Me.AfLabel2 = New System.Windows.Forms.Label()
         Me.KryptonHeaderGroup3 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
@@ -268,14 +265,9 @@ Partial Class MainForm
         Me.AntitripLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.VoxAntiTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.VoxAntiLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.AntennaGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
-        Me.AntButton1 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.AntButton2 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.AntButton3 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.AntButton4 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.AntButtonRx = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.AtuCheckButton = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.TuneButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
+        Me.VoxSourceGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.VoxOnMic = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.VoxOnData = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.VoicePlaybackGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.DvMem1Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.DvMem2Button = New ComponentFactory.Krypton.Toolkit.KryptonButton()
@@ -415,6 +407,17 @@ Partial Class MainForm
         Me.RxLoadDButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.KryptonHeaderGroup9 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.IncludeAFrecall = New ComponentFactory.Krypton.Toolkit.KryptonCheckBox()
+        Me.KryptonHeaderGroup2 = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.RfTrackBar2 = New XComponent.SliderBar.MACTrackBar()
+        Me.RfLabel2 = New System.Windows.Forms.Label()
+        Me.AntennaGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.AntButton1 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AntButton2 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AntButton3 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AntButton4 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AntButtonRx = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AtuCheckButton = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.TuneButton = New ComponentFactory.Krypton.Toolkit.KryptonButton()
         Me.CwTabPage = New System.Windows.Forms.TabPage()
         Me.KryptonPanel2 = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.KeyerGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
@@ -773,7 +776,7 @@ Partial Class MainForm
         Me.RtxMeter5 = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.DigSetTabPage = New System.Windows.Forms.TabPage()
         Me.KryptonPanel6 = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
-        Me.AfskGroup = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
+        Me.DigitalConnectorsGroup = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
         Me.AfskGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.InpLvlLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.DataLevelInTrackBar = New XComponent.SliderBar.MACTrackBar()
@@ -781,6 +784,11 @@ Partial Class MainForm
         Me.OuLvlLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.DataLevelOutTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.DataOutLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.BfOutGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
+        Me.AfskBfOutLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.RxAOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.RxBOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
+        Me.AfskGroup = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
         Me.DataVoxGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.AfskGainLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.DataVoxGainTrackBar = New XComponent.SliderBar.MACTrackBar()
@@ -796,10 +804,6 @@ Partial Class MainForm
         Me.AfskDspSteep = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.AfskDspMedium = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.AfskDspGentle = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.BfOutGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
-        Me.AfskBfOutLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.RxAOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.RxBOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.PktOffsetCarrierGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
         Me.OffsetLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.DataDisplayOffsetTrackBar = New XComponent.SliderBar.MACTrackBar()
@@ -838,10 +842,6 @@ Partial Class MainForm
         Me.RttyBfOutLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.RttyRxAOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.RttyRxBOutBf = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.DigitalConnectorsGroup = New ComponentFactory.Krypton.Toolkit.KryptonGroupBox()
-        Me.VoxSourceGroup = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
-        Me.VoxOnMic = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
-        Me.VoxOnData = New ComponentFactory.Krypton.Toolkit.KryptonCheckButton()
         Me.FmTabPage = New System.Windows.Forms.TabPage()
         Me.KryptonPanel7 = New ComponentFactory.Krypton.Toolkit.KryptonPanel()
         Me.FmStatusGroupBox = New ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup()
@@ -1585,7 +1585,6 @@ Partial Class MainForm
         Me.KrypTabDial.Controls.Add(Me.MemoryGroupBox)
         Me.KrypTabDial.Controls.Add(Me.VfoMemoryGroupBox)
         Me.KrypTabDial.Controls.Add(Me.PowerGroup)
-        Me.KrypTabDial.Controls.Add(Me.KryptonHeaderGroup2)
         Me.KrypTabDial.Controls.Add(Me.KryptonHeaderGroup3)
         Me.KrypTabDial.Controls.Add(Me.KryptonHeaderGroup16)
         Me.KrypTabDial.Controls.Add(Me.SixtyMeterGroupBox)
@@ -2379,34 +2378,13 @@ Partial Class MainForm
         Me.QRutton.TabIndex = 5
         Me.QRutton.Text = "QMB recall"
         'PowerGroup
-        Me.PowerGroup.Panel.Controls.Add(Me.RfTrackBar2)
-        Me.PowerGroup.Panel.Controls.Add(Me.RfLabel2)
+        Me.PowerGroup.Panel.Controls.Add(Me.AfTrackBar2)
+        Me.PowerGroup.Panel.Controls.Add(Me.AfLabel2)
         Me.PowerGroup.Location = New System.Drawing.Point(567, 365)
         Me.PowerGroup.Name = "PowerGroup"
         Me.PowerGroup.Size = New System.Drawing.Size(277, 70)
         Me.PowerGroup.TabIndex = 16
-        Me.PowerGroup.ValuesPrimary.Heading = "RF power"
-        'RfTrackBar2
-        Me.RfTrackBar2.Location = New System.Drawing.Point(4, 4)
-        Me.RfTrackBar2.Maximum = 200
-        Me.RfTrackBar2.Minimum = 5
-        Me.RfTrackBar2.Name = "RfTrackBar2"
-        Me.RfTrackBar2.Size = New System.Drawing.Size(200, 32)
-        Me.RfTrackBar2.TabIndex = 0
-        'RfLabel2
-        Me.RfLabel2.Location = New System.Drawing.Point(209, 4)
-        Me.RfLabel2.Name = "RfLabel2"
-        Me.RfLabel2.Size = New System.Drawing.Size(60, 20)
-        Me.RfLabel2.TabIndex = 1
-        Me.RfLabel2.Text = "0 %"
-        'KryptonHeaderGroup2
-        Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.AfTrackBar2)
-        Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.AfLabel2)
-        Me.KryptonHeaderGroup2.Location = New System.Drawing.Point(321, 440)
-        Me.KryptonHeaderGroup2.Name = "KryptonHeaderGroup2"
-        Me.KryptonHeaderGroup2.Size = New System.Drawing.Size(277, 70)
-        Me.KryptonHeaderGroup2.TabIndex = 17
-        Me.KryptonHeaderGroup2.ValuesPrimary.Heading = "Main AF gain"
+        Me.PowerGroup.ValuesPrimary.Heading = "Main AF gain"
         'AfTrackBar2
         Me.AfTrackBar2.Location = New System.Drawing.Point(4, 4)
         Me.AfTrackBar2.Maximum = 255
@@ -2422,10 +2400,10 @@ Partial Class MainForm
         'KryptonHeaderGroup3
         Me.KryptonHeaderGroup3.Panel.Controls.Add(Me.AfTrackBar3)
         Me.KryptonHeaderGroup3.Panel.Controls.Add(Me.AfLabel3)
-        Me.KryptonHeaderGroup3.Location = New System.Drawing.Point(603, 440)
+        Me.KryptonHeaderGroup3.Location = New System.Drawing.Point(321, 440)
         Me.KryptonHeaderGroup3.Name = "KryptonHeaderGroup3"
         Me.KryptonHeaderGroup3.Size = New System.Drawing.Size(277, 70)
-        Me.KryptonHeaderGroup3.TabIndex = 18
+        Me.KryptonHeaderGroup3.TabIndex = 17
         Me.KryptonHeaderGroup3.ValuesPrimary.Heading = "Sub AF gain"
         'AfTrackBar3
         Me.AfTrackBar3.Location = New System.Drawing.Point(4, 4)
@@ -2442,10 +2420,10 @@ Partial Class MainForm
         'KryptonHeaderGroup16
         Me.KryptonHeaderGroup16.Panel.Controls.Add(Me.SpecialTune)
         Me.KryptonHeaderGroup16.Panel.Controls.Add(Me.BKINRadioButton)
-        Me.KryptonHeaderGroup16.Location = New System.Drawing.Point(4, 469)
+        Me.KryptonHeaderGroup16.Location = New System.Drawing.Point(603, 440)
         Me.KryptonHeaderGroup16.Name = "KryptonHeaderGroup16"
         Me.KryptonHeaderGroup16.Size = New System.Drawing.Size(162, 63)
-        Me.KryptonHeaderGroup16.TabIndex = 19
+        Me.KryptonHeaderGroup16.TabIndex = 18
         Me.KryptonHeaderGroup16.ValuesPrimary.Heading = "Tune / break-in"
         'SpecialTune
         Me.SpecialTune.KryptonContextMenu = Me.TuneContext
@@ -2465,10 +2443,10 @@ Partial Class MainForm
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyNumericUpDown)
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyFreqTextBox)
         Me.SixtyMeterGroupBox.Panel.Controls.Add(Me.SixtyDescriptionTextBox)
-        Me.SixtyMeterGroupBox.Location = New System.Drawing.Point(885, 473)
+        Me.SixtyMeterGroupBox.Location = New System.Drawing.Point(4, 469)
         Me.SixtyMeterGroupBox.Name = "SixtyMeterGroupBox"
         Me.SixtyMeterGroupBox.Size = New System.Drawing.Size(272, 113)
-        Me.SixtyMeterGroupBox.TabIndex = 20
+        Me.SixtyMeterGroupBox.TabIndex = 19
         Me.SixtyMeterGroupBox.ValuesPrimary.Heading = "60 m channels"
         'SixtyEnableButton
         Me.SixtyEnableButton.Location = New System.Drawing.Point(4, 4)
@@ -2497,10 +2475,10 @@ Partial Class MainForm
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.BclGroupBox)
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.AmCbButton)
         Me.AmSwlGroupBox.Panel.Controls.Add(Me.CbGroupBox)
-        Me.AmSwlGroupBox.Location = New System.Drawing.Point(171, 515)
+        Me.AmSwlGroupBox.Location = New System.Drawing.Point(770, 473)
         Me.AmSwlGroupBox.Name = "AmSwlGroupBox"
         Me.AmSwlGroupBox.Size = New System.Drawing.Size(313, 222)
-        Me.AmSwlGroupBox.TabIndex = 21
+        Me.AmSwlGroupBox.TabIndex = 20
         Me.AmSwlGroupBox.ValuesPrimary.Heading = "AM / SWL / CB"
         'AmSwlButton
         Me.AmSwlButton.Location = New System.Drawing.Point(4, 4)
@@ -2613,10 +2591,10 @@ Partial Class MainForm
         Me.VfoBtrackgroup.Panel.Controls.Add(Me.TuneTrackBar)
         Me.VfoBtrackgroup.Panel.Controls.Add(Me.FineLabel)
         Me.VfoBtrackgroup.Panel.Controls.Add(Me.TuningTrackBar)
-        Me.VfoBtrackgroup.Location = New System.Drawing.Point(4, 742)
+        Me.VfoBtrackgroup.Location = New System.Drawing.Point(4, 700)
         Me.VfoBtrackgroup.Name = "VfoBtrackgroup"
         Me.VfoBtrackgroup.Size = New System.Drawing.Size(1077, 137)
-        Me.VfoBtrackgroup.TabIndex = 22
+        Me.VfoBtrackgroup.TabIndex = 21
         Me.VfoBtrackgroup.ValuesPrimary.Heading = "Tuning sliders"
         'VfoAsliderButton
         Me.VfoAsliderButton.Location = New System.Drawing.Point(4, 4)
@@ -2675,7 +2653,7 @@ Partial Class MainForm
         Me.KrypTabTx.Controls.Add(Me.RFgroup)
         Me.KrypTabTx.Controls.Add(Me.TxGroup)
         Me.KrypTabTx.Controls.Add(Me.VoxGroupBox)
-        Me.KrypTabTx.Controls.Add(Me.AntennaGroup)
+        Me.KrypTabTx.Controls.Add(Me.VoxSourceGroup)
         Me.KrypTabTx.Controls.Add(Me.VoicePlaybackGroup)
         Me.KrypTabTx.AutoScroll = True
         Me.KrypTabTx.Dock = System.Windows.Forms.DockStyle.Fill
@@ -3379,61 +3357,26 @@ Partial Class MainForm
         Me.VoxAntiLabel.Size = New System.Drawing.Size(20, 20)
         Me.VoxAntiLabel.TabIndex = 10
         Me.VoxAntiLabel.Text = "0"
-        'AntennaGroup
-        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton1)
-        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton2)
-        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton3)
-        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton4)
-        Me.AntennaGroup.Panel.Controls.Add(Me.AntButtonRx)
-        Me.AntennaGroup.Panel.Controls.Add(Me.AtuCheckButton)
-        Me.AntennaGroup.Panel.Controls.Add(Me.TuneButton)
-        Me.AntennaGroup.Location = New System.Drawing.Point(286, 638)
-        Me.AntennaGroup.Name = "AntennaGroup"
-        Me.AntennaGroup.Size = New System.Drawing.Size(247, 93)
-        Me.AntennaGroup.TabIndex = 16
-        Me.AntennaGroup.ValuesPrimary.Heading = "Antenna / tuner"
-        'AntButton1
-        Me.AntButton1.Location = New System.Drawing.Point(4, 4)
-        Me.AntButton1.Name = "AntButton1"
-        Me.AntButton1.Size = New System.Drawing.Size(55, 25)
-        Me.AntButton1.TabIndex = 0
-        Me.AntButton1.Text = "ANT 1"
-        'AntButton2
-        Me.AntButton2.Location = New System.Drawing.Point(64, 4)
-        Me.AntButton2.Name = "AntButton2"
-        Me.AntButton2.Size = New System.Drawing.Size(55, 25)
-        Me.AntButton2.TabIndex = 1
-        Me.AntButton2.Text = "ANT 2"
-        'AntButton3
-        Me.AntButton3.Location = New System.Drawing.Point(124, 4)
-        Me.AntButton3.Name = "AntButton3"
-        Me.AntButton3.Size = New System.Drawing.Size(55, 25)
-        Me.AntButton3.TabIndex = 2
-        Me.AntButton3.Text = "ANT 3"
-        'AntButton4
-        Me.AntButton4.Location = New System.Drawing.Point(184, 4)
-        Me.AntButton4.Name = "AntButton4"
-        Me.AntButton4.Size = New System.Drawing.Size(55, 25)
-        Me.AntButton4.TabIndex = 3
-        Me.AntButton4.Text = "ANT 4"
-        'AntButtonRx
-        Me.AntButtonRx.Location = New System.Drawing.Point(4, 34)
-        Me.AntButtonRx.Name = "AntButtonRx"
-        Me.AntButtonRx.Size = New System.Drawing.Size(62, 25)
-        Me.AntButtonRx.TabIndex = 4
-        Me.AntButtonRx.Text = "RX ANT"
-        'AtuCheckButton
-        Me.AtuCheckButton.Location = New System.Drawing.Point(71, 34)
-        Me.AtuCheckButton.Name = "AtuCheckButton"
-        Me.AtuCheckButton.Size = New System.Drawing.Size(44, 25)
-        Me.AtuCheckButton.TabIndex = 5
-        Me.AtuCheckButton.Text = "ATU"
-        'TuneButton
-        Me.TuneButton.Location = New System.Drawing.Point(120, 34)
-        Me.TuneButton.Name = "TuneButton"
-        Me.TuneButton.Size = New System.Drawing.Size(76, 25)
-        Me.TuneButton.TabIndex = 6
-        Me.TuneButton.Text = "Tune ATU"
+        'VoxSourceGroup
+        Me.VoxSourceGroup.Panel.Controls.Add(Me.VoxOnMic)
+        Me.VoxSourceGroup.Panel.Controls.Add(Me.VoxOnData)
+        Me.VoxSourceGroup.Location = New System.Drawing.Point(286, 638)
+        Me.VoxSourceGroup.Name = "VoxSourceGroup"
+        Me.VoxSourceGroup.Size = New System.Drawing.Size(109, 63)
+        Me.VoxSourceGroup.TabIndex = 16
+        Me.VoxSourceGroup.ValuesPrimary.Heading = "VOX source"
+        'VoxOnMic
+        Me.VoxOnMic.Location = New System.Drawing.Point(4, 4)
+        Me.VoxOnMic.Name = "VoxOnMic"
+        Me.VoxOnMic.Size = New System.Drawing.Size(44, 25)
+        Me.VoxOnMic.TabIndex = 0
+        Me.VoxOnMic.Text = "Mic"
+        'VoxOnData
+        Me.VoxOnData.Location = New System.Drawing.Point(53, 4)
+        Me.VoxOnData.Name = "VoxOnData"
+        Me.VoxOnData.Size = New System.Drawing.Size(48, 25)
+        Me.VoxOnData.TabIndex = 1
+        Me.VoxOnData.Text = "Data"
         'VoicePlaybackGroup
         Me.VoicePlaybackGroup.Panel.Controls.Add(Me.DvMem1Button)
         Me.VoicePlaybackGroup.Panel.Controls.Add(Me.DvMem2Button)
@@ -3455,7 +3398,7 @@ Partial Class MainForm
         Me.VoicePlaybackGroup.Panel.Controls.Add(Me.DvkTxLvlTrackBar)
         Me.VoicePlaybackGroup.Panel.Controls.Add(Me.DvkMonLabel)
         Me.VoicePlaybackGroup.Panel.Controls.Add(Me.DvkMonLvlTrackBar)
-        Me.VoicePlaybackGroup.Location = New System.Drawing.Point(4, 736)
+        Me.VoicePlaybackGroup.Location = New System.Drawing.Point(4, 706)
         Me.VoicePlaybackGroup.Name = "VoicePlaybackGroup"
         Me.VoicePlaybackGroup.Size = New System.Drawing.Size(318, 247)
         Me.VoicePlaybackGroup.TabIndex = 17
@@ -3605,6 +3548,8 @@ Partial Class MainForm
         Me.KryptonPanel1.Controls.Add(Me.ContourGroup)
         Me.KryptonPanel1.Controls.Add(Me.RxSetMemGroup)
         Me.KryptonPanel1.Controls.Add(Me.KryptonHeaderGroup9)
+        Me.KryptonPanel1.Controls.Add(Me.KryptonHeaderGroup2)
+        Me.KryptonPanel1.Controls.Add(Me.AntennaGroup)
         Me.KryptonPanel1.AutoScroll = True
         Me.KryptonPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.KryptonPanel1.Name = "KryptonPanel1"
@@ -4274,7 +4219,6 @@ Partial Class MainForm
         'TrackBarContourFreq
         Me.TrackBarContourFreq.Location = New System.Drawing.Point(69, 34)
         Me.TrackBarContourFreq.Maximum = 40
-        Me.TrackBarContourFreq.Minimum = 1
         Me.TrackBarContourFreq.Name = "TrackBarContourFreq"
         Me.TrackBarContourFreq.Size = New System.Drawing.Size(200, 32)
         Me.TrackBarContourFreq.TabIndex = 3
@@ -4410,6 +4354,82 @@ Partial Class MainForm
         Me.IncludeAFrecall.Size = New System.Drawing.Size(156, 22)
         Me.IncludeAFrecall.TabIndex = 0
         Me.IncludeAFrecall.Text = "Recall AF gain too"
+        'KryptonHeaderGroup2
+        Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.RfTrackBar2)
+        Me.KryptonHeaderGroup2.Panel.Controls.Add(Me.RfLabel2)
+        Me.KryptonHeaderGroup2.Location = New System.Drawing.Point(363, 618)
+        Me.KryptonHeaderGroup2.Name = "KryptonHeaderGroup2"
+        Me.KryptonHeaderGroup2.Size = New System.Drawing.Size(277, 70)
+        Me.KryptonHeaderGroup2.TabIndex = 18
+        Me.KryptonHeaderGroup2.ValuesPrimary.Heading = "RF power"
+        'RfTrackBar2
+        Me.RfTrackBar2.Location = New System.Drawing.Point(4, 4)
+        Me.RfTrackBar2.Maximum = 200
+        Me.RfTrackBar2.Minimum = 5
+        Me.RfTrackBar2.Name = "RfTrackBar2"
+        Me.RfTrackBar2.Size = New System.Drawing.Size(200, 32)
+        Me.RfTrackBar2.TabIndex = 0
+        'RfLabel2
+        Me.RfLabel2.Location = New System.Drawing.Point(209, 4)
+        Me.RfLabel2.Name = "RfLabel2"
+        Me.RfLabel2.Size = New System.Drawing.Size(60, 20)
+        Me.RfLabel2.TabIndex = 1
+        Me.RfLabel2.Text = "0 %"
+        'AntennaGroup
+        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton1)
+        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton2)
+        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton3)
+        Me.AntennaGroup.Panel.Controls.Add(Me.AntButton4)
+        Me.AntennaGroup.Panel.Controls.Add(Me.AntButtonRx)
+        Me.AntennaGroup.Panel.Controls.Add(Me.AtuCheckButton)
+        Me.AntennaGroup.Panel.Controls.Add(Me.TuneButton)
+        Me.AntennaGroup.Location = New System.Drawing.Point(645, 640)
+        Me.AntennaGroup.Name = "AntennaGroup"
+        Me.AntennaGroup.Size = New System.Drawing.Size(247, 93)
+        Me.AntennaGroup.TabIndex = 19
+        Me.AntennaGroup.ValuesPrimary.Heading = "Antenna / tuner"
+        'AntButton1
+        Me.AntButton1.Location = New System.Drawing.Point(4, 4)
+        Me.AntButton1.Name = "AntButton1"
+        Me.AntButton1.Size = New System.Drawing.Size(55, 25)
+        Me.AntButton1.TabIndex = 0
+        Me.AntButton1.Text = "ANT 1"
+        'AntButton2
+        Me.AntButton2.Location = New System.Drawing.Point(64, 4)
+        Me.AntButton2.Name = "AntButton2"
+        Me.AntButton2.Size = New System.Drawing.Size(55, 25)
+        Me.AntButton2.TabIndex = 1
+        Me.AntButton2.Text = "ANT 2"
+        'AntButton3
+        Me.AntButton3.Location = New System.Drawing.Point(124, 4)
+        Me.AntButton3.Name = "AntButton3"
+        Me.AntButton3.Size = New System.Drawing.Size(55, 25)
+        Me.AntButton3.TabIndex = 2
+        Me.AntButton3.Text = "ANT 3"
+        'AntButton4
+        Me.AntButton4.Location = New System.Drawing.Point(184, 4)
+        Me.AntButton4.Name = "AntButton4"
+        Me.AntButton4.Size = New System.Drawing.Size(55, 25)
+        Me.AntButton4.TabIndex = 3
+        Me.AntButton4.Text = "ANT 4"
+        'AntButtonRx
+        Me.AntButtonRx.Location = New System.Drawing.Point(4, 34)
+        Me.AntButtonRx.Name = "AntButtonRx"
+        Me.AntButtonRx.Size = New System.Drawing.Size(62, 25)
+        Me.AntButtonRx.TabIndex = 4
+        Me.AntButtonRx.Text = "RX ANT"
+        'AtuCheckButton
+        Me.AtuCheckButton.Location = New System.Drawing.Point(71, 34)
+        Me.AtuCheckButton.Name = "AtuCheckButton"
+        Me.AtuCheckButton.Size = New System.Drawing.Size(44, 25)
+        Me.AtuCheckButton.TabIndex = 5
+        Me.AtuCheckButton.Text = "ATU"
+        'TuneButton
+        Me.TuneButton.Location = New System.Drawing.Point(120, 34)
+        Me.TuneButton.Name = "TuneButton"
+        Me.TuneButton.Size = New System.Drawing.Size(76, 25)
+        Me.TuneButton.TabIndex = 6
+        Me.TuneButton.Text = "Tune ATU"
         'CwTabPage
         Me.CwTabPage.Controls.Add(Me.KryptonPanel2)
         Me.CwTabPage.Name = "CwTabPage"
@@ -6888,24 +6908,21 @@ Partial Class MainForm
         Me.DigSetTabPage.TabIndex = 7
         Me.DigSetTabPage.Text = "Digital"
         'KryptonPanel6
+        Me.KryptonPanel6.Controls.Add(Me.DigitalConnectorsGroup)
         Me.KryptonPanel6.Controls.Add(Me.AfskGroup)
         Me.KryptonPanel6.Controls.Add(Me.RttyGroup)
-        Me.KryptonPanel6.Controls.Add(Me.DigitalConnectorsGroup)
         Me.KryptonPanel6.AutoScroll = True
         Me.KryptonPanel6.Dock = System.Windows.Forms.DockStyle.Fill
         Me.KryptonPanel6.Name = "KryptonPanel6"
         Me.KryptonPanel6.TabIndex = 0
-        'AfskGroup
-        Me.AfskGroup.Panel.Controls.Add(Me.AfskGroupBox)
-        Me.AfskGroup.Panel.Controls.Add(Me.DataVoxGroupBox)
-        Me.AfskGroup.Panel.Controls.Add(Me.AfskRxDspGroupBox)
-        Me.AfskGroup.Panel.Controls.Add(Me.BfOutGroupBox)
-        Me.AfskGroup.Panel.Controls.Add(Me.PktOffsetCarrierGroupBox)
-        Me.AfskGroup.Location = New System.Drawing.Point(4, 4)
-        Me.AfskGroup.Name = "AfskGroup"
-        Me.AfskGroup.Size = New System.Drawing.Size(601, 355)
-        Me.AfskGroup.TabIndex = 0
-        Me.AfskGroup.Text = "AFSK / data"
+        'DigitalConnectorsGroup
+        Me.DigitalConnectorsGroup.Panel.Controls.Add(Me.AfskGroupBox)
+        Me.DigitalConnectorsGroup.Panel.Controls.Add(Me.BfOutGroupBox)
+        Me.DigitalConnectorsGroup.Location = New System.Drawing.Point(4, 4)
+        Me.DigitalConnectorsGroup.Name = "DigitalConnectorsGroup"
+        Me.DigitalConnectorsGroup.Size = New System.Drawing.Size(291, 213)
+        Me.DigitalConnectorsGroup.TabIndex = 0
+        Me.DigitalConnectorsGroup.Text = "Connectors"
         'AfskGroupBox
         Me.AfskGroupBox.Panel.Controls.Add(Me.InpLvlLbl)
         Me.AfskGroupBox.Panel.Controls.Add(Me.DataLevelInTrackBar)
@@ -6954,6 +6971,42 @@ Partial Class MainForm
         Me.DataOutLabel.Size = New System.Drawing.Size(20, 20)
         Me.DataOutLabel.TabIndex = 5
         Me.DataOutLabel.Text = "0"
+        'BfOutGroupBox
+        Me.BfOutGroupBox.Panel.Controls.Add(Me.AfskBfOutLabel)
+        Me.BfOutGroupBox.Panel.Controls.Add(Me.RxAOutBf)
+        Me.BfOutGroupBox.Panel.Controls.Add(Me.RxBOutBf)
+        Me.BfOutGroupBox.Location = New System.Drawing.Point(4, 116)
+        Me.BfOutGroupBox.Name = "BfOutGroupBox"
+        Me.BfOutGroupBox.Size = New System.Drawing.Size(138, 63)
+        Me.BfOutGroupBox.TabIndex = 1
+        Me.BfOutGroupBox.ValuesPrimary.Heading = "Data out"
+        'AfskBfOutLabel
+        Me.AfskBfOutLabel.Location = New System.Drawing.Point(4, 4)
+        Me.AfskBfOutLabel.Name = "AfskBfOutLabel"
+        Me.AfskBfOutLabel.Size = New System.Drawing.Size(24, 20)
+        Me.AfskBfOutLabel.TabIndex = 0
+        Me.AfskBfOutLabel.Text = "RX"
+        'RxAOutBf
+        Me.RxAOutBf.Location = New System.Drawing.Point(33, 4)
+        Me.RxAOutBf.Name = "RxAOutBf"
+        Me.RxAOutBf.Size = New System.Drawing.Size(48, 25)
+        Me.RxAOutBf.TabIndex = 1
+        Me.RxAOutBf.Text = "Main"
+        'RxBOutBf
+        Me.RxBOutBf.Location = New System.Drawing.Point(86, 4)
+        Me.RxBOutBf.Name = "RxBOutBf"
+        Me.RxBOutBf.Size = New System.Drawing.Size(44, 25)
+        Me.RxBOutBf.TabIndex = 2
+        Me.RxBOutBf.Text = "Sub"
+        'AfskGroup
+        Me.AfskGroup.Panel.Controls.Add(Me.DataVoxGroupBox)
+        Me.AfskGroup.Panel.Controls.Add(Me.AfskRxDspGroupBox)
+        Me.AfskGroup.Panel.Controls.Add(Me.PktOffsetCarrierGroupBox)
+        Me.AfskGroup.Location = New System.Drawing.Point(300, 4)
+        Me.AfskGroup.Name = "AfskGroup"
+        Me.AfskGroup.Size = New System.Drawing.Size(337, 355)
+        Me.AfskGroup.TabIndex = 1
+        Me.AfskGroup.Text = "AFSK / data"
         'DataVoxGroupBox
         Me.DataVoxGroupBox.Panel.Controls.Add(Me.AfskGainLbl)
         Me.DataVoxGroupBox.Panel.Controls.Add(Me.DataVoxGainTrackBar)
@@ -6961,10 +7014,10 @@ Partial Class MainForm
         Me.DataVoxGroupBox.Panel.Controls.Add(Me.AfskDelayLbl)
         Me.DataVoxGroupBox.Panel.Controls.Add(Me.DataVoxDelayTrackBar)
         Me.DataVoxGroupBox.Panel.Controls.Add(Me.DataVoxDelayLabel)
-        Me.DataVoxGroupBox.Location = New System.Drawing.Point(282, 4)
+        Me.DataVoxGroupBox.Location = New System.Drawing.Point(4, 4)
         Me.DataVoxGroupBox.Name = "DataVoxGroupBox"
         Me.DataVoxGroupBox.Size = New System.Drawing.Size(305, 107)
-        Me.DataVoxGroupBox.TabIndex = 1
+        Me.DataVoxGroupBox.TabIndex = 0
         Me.DataVoxGroupBox.ValuesPrimary.Heading = "Data VOX"
         'AfskGainLbl
         Me.AfskGainLbl.Location = New System.Drawing.Point(4, 4)
@@ -7014,7 +7067,7 @@ Partial Class MainForm
         Me.AfskRxDspGroupBox.Location = New System.Drawing.Point(4, 116)
         Me.AfskRxDspGroupBox.Name = "AfskRxDspGroupBox"
         Me.AfskRxDspGroupBox.Size = New System.Drawing.Size(251, 93)
-        Me.AfskRxDspGroupBox.TabIndex = 2
+        Me.AfskRxDspGroupBox.TabIndex = 1
         Me.AfskRxDspGroupBox.ValuesPrimary.Heading = "Data RX DSP"
         'AfskShapeLabel
         Me.AfskShapeLabel.Location = New System.Drawing.Point(4, 4)
@@ -7058,33 +7111,6 @@ Partial Class MainForm
         Me.AfskDspGentle.Size = New System.Drawing.Size(62, 25)
         Me.AfskDspGentle.TabIndex = 6
         Me.AfskDspGentle.Text = "Gentle"
-        'BfOutGroupBox
-        Me.BfOutGroupBox.Panel.Controls.Add(Me.AfskBfOutLabel)
-        Me.BfOutGroupBox.Panel.Controls.Add(Me.RxAOutBf)
-        Me.BfOutGroupBox.Panel.Controls.Add(Me.RxBOutBf)
-        Me.BfOutGroupBox.Location = New System.Drawing.Point(282, 116)
-        Me.BfOutGroupBox.Name = "BfOutGroupBox"
-        Me.BfOutGroupBox.Size = New System.Drawing.Size(138, 63)
-        Me.BfOutGroupBox.TabIndex = 3
-        Me.BfOutGroupBox.ValuesPrimary.Heading = "Data out"
-        'AfskBfOutLabel
-        Me.AfskBfOutLabel.Location = New System.Drawing.Point(4, 4)
-        Me.AfskBfOutLabel.Name = "AfskBfOutLabel"
-        Me.AfskBfOutLabel.Size = New System.Drawing.Size(24, 20)
-        Me.AfskBfOutLabel.TabIndex = 0
-        Me.AfskBfOutLabel.Text = "RX"
-        'RxAOutBf
-        Me.RxAOutBf.Location = New System.Drawing.Point(33, 4)
-        Me.RxAOutBf.Name = "RxAOutBf"
-        Me.RxAOutBf.Size = New System.Drawing.Size(48, 25)
-        Me.RxAOutBf.TabIndex = 1
-        Me.RxAOutBf.Text = "Main"
-        'RxBOutBf
-        Me.RxBOutBf.Location = New System.Drawing.Point(86, 4)
-        Me.RxBOutBf.Name = "RxBOutBf"
-        Me.RxBOutBf.Size = New System.Drawing.Size(44, 25)
-        Me.RxBOutBf.TabIndex = 2
-        Me.RxBOutBf.Text = "Sub"
         'PktOffsetCarrierGroupBox
         Me.PktOffsetCarrierGroupBox.Panel.Controls.Add(Me.OffsetLbl)
         Me.PktOffsetCarrierGroupBox.Panel.Controls.Add(Me.DataDisplayOffsetTrackBar)
@@ -7095,7 +7121,7 @@ Partial Class MainForm
         Me.PktOffsetCarrierGroupBox.Location = New System.Drawing.Point(4, 214)
         Me.PktOffsetCarrierGroupBox.Name = "PktOffsetCarrierGroupBox"
         Me.PktOffsetCarrierGroupBox.Size = New System.Drawing.Size(319, 107)
-        Me.PktOffsetCarrierGroupBox.TabIndex = 4
+        Me.PktOffsetCarrierGroupBox.TabIndex = 2
         Me.PktOffsetCarrierGroupBox.ValuesPrimary.Heading = "Packet"
         'OffsetLbl
         Me.OffsetLbl.Location = New System.Drawing.Point(4, 4)
@@ -7139,10 +7165,10 @@ Partial Class MainForm
         Me.RttyGroup.Panel.Controls.Add(Me.RttyFskGroup)
         Me.RttyGroup.Panel.Controls.Add(Me.RttyRxDspGroupBox)
         Me.RttyGroup.Panel.Controls.Add(Me.RttyOutGroupBox)
-        Me.RttyGroup.Location = New System.Drawing.Point(610, 4)
+        Me.RttyGroup.Location = New System.Drawing.Point(642, 4)
         Me.RttyGroup.Name = "RttyGroup"
         Me.RttyGroup.Size = New System.Drawing.Size(561, 314)
-        Me.RttyGroup.TabIndex = 1
+        Me.RttyGroup.TabIndex = 2
         Me.RttyGroup.Text = "RTTY"
         'RttyFskGroup
         Me.RttyFskGroup.Panel.Controls.Add(Me.GroupBox21)
@@ -7351,33 +7377,6 @@ Partial Class MainForm
         Me.RttyRxBOutBf.Size = New System.Drawing.Size(44, 25)
         Me.RttyRxBOutBf.TabIndex = 5
         Me.RttyRxBOutBf.Text = "Sub"
-        'DigitalConnectorsGroup
-        Me.DigitalConnectorsGroup.Panel.Controls.Add(Me.VoxSourceGroup)
-        Me.DigitalConnectorsGroup.Location = New System.Drawing.Point(610, 323)
-        Me.DigitalConnectorsGroup.Name = "DigitalConnectorsGroup"
-        Me.DigitalConnectorsGroup.Size = New System.Drawing.Size(127, 101)
-        Me.DigitalConnectorsGroup.TabIndex = 2
-        Me.DigitalConnectorsGroup.Text = "Connectors"
-        'VoxSourceGroup
-        Me.VoxSourceGroup.Panel.Controls.Add(Me.VoxOnMic)
-        Me.VoxSourceGroup.Panel.Controls.Add(Me.VoxOnData)
-        Me.VoxSourceGroup.Location = New System.Drawing.Point(4, 4)
-        Me.VoxSourceGroup.Name = "VoxSourceGroup"
-        Me.VoxSourceGroup.Size = New System.Drawing.Size(109, 63)
-        Me.VoxSourceGroup.TabIndex = 0
-        Me.VoxSourceGroup.ValuesPrimary.Heading = "VOX source"
-        'VoxOnMic
-        Me.VoxOnMic.Location = New System.Drawing.Point(4, 4)
-        Me.VoxOnMic.Name = "VoxOnMic"
-        Me.VoxOnMic.Size = New System.Drawing.Size(44, 25)
-        Me.VoxOnMic.TabIndex = 0
-        Me.VoxOnMic.Text = "Mic"
-        'VoxOnData
-        Me.VoxOnData.Location = New System.Drawing.Point(53, 4)
-        Me.VoxOnData.Name = "VoxOnData"
-        Me.VoxOnData.Size = New System.Drawing.Size(48, 25)
-        Me.VoxOnData.TabIndex = 1
-        Me.VoxOnData.Text = "Data"
         'FmTabPage
         Me.FmTabPage.Controls.Add(Me.KryptonPanel7)
         Me.FmTabPage.Name = "FmTabPage"
