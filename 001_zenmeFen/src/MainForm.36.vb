@@ -300,11 +300,11 @@ Partial Public Class MainForm
 		Dim Fr As String
 		Dim FreqRx As String
 		' Each ReadLine takes the reply to the query just written, so the queries and reads must
-		' stay paired and in this order. Val keeps only the leading numeric value of the single
-		' mode character.
+		' stay paired and in this order. The single mode character, a digit or the hexadecimal
+		' A, B or C, is resent as it is.
 		RS232.WriteLine("MD1")
 		Mm = RS232.ReadLine
-		Mm = Val(Mid(Mm, 4, 1))
+		Mm = Mid(Mm, 4, 1)
 		RS232.WriteLine("MD0" + Mm)
 		RS232.WriteLine("FB")
 
@@ -499,9 +499,9 @@ Partial Public Class MainForm
 
 		For i = 1 To 4
 
-			' Each preset must split into at least three comma fields: frequency, gain and
-			' bandwidth.
-			TmpStr = RxPreset(i).Split(",")
+			' The first comma field (contour on/off) is skipped, so the next three fields are
+			' frequency, gain and bandwidth.
+			TmpStr = Mid(RxPreset(i), InStr(RxPreset(i), ",") + 1).Split(",")
 			Rx(i) = TmpStr(0)
 			' Values are padded to two digits, so "5" becomes "05".
 			If Val(Rx(i)) < 10 Then
@@ -533,6 +533,10 @@ Partial Public Class MainForm
 
 		If CurrentRtx = "FT 2000" Or CurrentRtx = "FT 2000D" Then
 			SetCatConstantEquFt2000()
+		ElseIf CurrentRtx = "FT 2000 PEP" Or CurrentRtx = "FT 2000D PEP" Then
+			SetCatConstantEquFt2000PEP()
+		ElseIf CurrentRtx = "FT 9000" Then
+			SetCatConstantEquFt9000()
 		Else
 			SetCatConstantEquFt950()
 		End If

@@ -490,7 +490,7 @@ Partial Public Class MainForm
             strSnapshot(Nothing) = sr.ReadLine
             ' The header line is compared by its leading characters only. The model name and time
             ' after it are shown to the user but never checked against CurrentRtx.
-            myrtx = Mid(strSnapshot(Nothing), 1, 22)
+            myrtx = Mid(strSnapshot(Nothing), 1, 24)
             If myrtx = "#ZenmeFen 40 snapshot : " Then
 
                 For MyStep = 1 To 73
@@ -656,7 +656,7 @@ Partial Public Class MainForm
 #End Region
 #Region " ### ########## various ########## ### "
 
-    Private Sub BaudRateListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BaudRateListBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BaudRateListBox.SelectedIndexChanged
         ' The group is enabled by list position, not by the rate text. Reordering or inserting
         ' items in the baud list changes which rate unlocks it.
         If BaudRateListBox.SelectedIndex = 3 Then
@@ -668,7 +668,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SafeSettingCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SafeSettingCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SafeSettingCheckBox.CheckedChanged
         If SafeSettingCheckBox.Checked = True Then
             'option "LOCK" 
             My.Settings.SafeSettingPreset = True
@@ -679,7 +679,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub PowerDownCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PowerDownCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PowerDownCheckBox.CheckedChanged
         If PowerDownCheckBox.Checked = True Then
             My.Settings.PowerDownPreset = True
         Else
@@ -754,7 +754,7 @@ Partial Public Class MainForm
             filename = my_msg.FileName
             Dim sr As New StreamReader(filename)
             Dim myrtx As String
-            myrtx = Mid(sr.ReadLine(), 1, 24)
+            myrtx = Mid(sr.ReadLine(), 1, 26)
             If myrtx = "#ZenmeFen 40 RX setting : " Then
 
                 ' The lines are taken in file order, so presets 1 to 4 must stay in the order
