@@ -7496,6 +7496,7 @@ Partial Class MainForm
         'FmKnob
         Me.FmKnob.Location = New System.Drawing.Point(4, 4)
         Me.FmKnob.Maximum = 19
+        Me.FmKnob.Minimum = 1
         Me.FmKnob.Name = "FmKnob"
         Me.FmKnob.Size = New System.Drawing.Size(80, 80)
         Me.FmKnob.TabIndex = 0
