@@ -8,6 +8,7 @@
 #include <sys/ioctl.h>
 #include <sys/stat.h>
 #include <sys/sysmacros.h>
+#include <termios.h>
 
 static int lines = TIOCM_DTR | TIOCM_RTS | TIOCM_CTS | TIOCM_DSR | TIOCM_CD;
 
@@ -33,4 +34,18 @@ int ioctl(int fd, unsigned long request, ...)
         return 0;
     }
     return real(fd, request, arg);
+}
+
+/* A pseudo-terminal hands each write on at once, as a line sends it: on a slave there is no output queue
+   for tcflush to discard (the kernel would drop what the stand-in has not read yet), so only input goes. */
+int tcflush(int fd, int queue)
+{
+    static int (*real)(int, int);
+    struct stat st;
+
+    if (!real)
+        real = (int (*)(int, int))dlsym(RTLD_NEXT, "tcflush");
+    if (queue != TCIFLUSH && fstat(fd, &st) == 0 && S_ISCHR(st.st_mode) && major(st.st_rdev) >= 136 && major(st.st_rdev) <= 143)
+        return queue == TCOFLUSH ? 0 : real(fd, TCIFLUSH);
+    return real(fd, queue);
 }
