@@ -6087,31 +6087,31 @@ Partial Class MainForm
         Me.BandSpeed0.Name = "BandSpeed0"
         Me.BandSpeed0.Size = New System.Drawing.Size(55, 25)
         Me.BandSpeed0.TabIndex = 0
-        Me.BandSpeed0.Text = "5 kHz"
+        Me.BandSpeed0.Text = "50 Hz"
         'BandSpeed1
         Me.BandSpeed1.Location = New System.Drawing.Point(64, 4)
         Me.BandSpeed1.Name = "BandSpeed1"
         Me.BandSpeed1.Size = New System.Drawing.Size(62, 25)
         Me.BandSpeed1.TabIndex = 1
-        Me.BandSpeed1.Text = "10 kHz"
+        Me.BandSpeed1.Text = "100 Hz"
         'BandSpeed2
         Me.BandSpeed2.Location = New System.Drawing.Point(131, 4)
         Me.BandSpeed2.Name = "BandSpeed2"
         Me.BandSpeed2.Size = New System.Drawing.Size(62, 25)
         Me.BandSpeed2.TabIndex = 2
-        Me.BandSpeed2.Text = "25 kHz"
+        Me.BandSpeed2.Text = "250 Hz"
         'BandSpeed3
         Me.BandSpeed3.Location = New System.Drawing.Point(198, 4)
         Me.BandSpeed3.Name = "BandSpeed3"
         Me.BandSpeed3.Size = New System.Drawing.Size(62, 25)
         Me.BandSpeed3.TabIndex = 3
-        Me.BandSpeed3.Text = "50 kHz"
+        Me.BandSpeed3.Text = "500 Hz"
         'BandSpeed4
         Me.BandSpeed4.Location = New System.Drawing.Point(265, 4)
         Me.BandSpeed4.Name = "BandSpeed4"
         Me.BandSpeed4.Size = New System.Drawing.Size(69, 25)
         Me.BandSpeed4.TabIndex = 4
-        Me.BandSpeed4.Text = "100 kHz"
+        Me.BandSpeed4.Text = "1 kHz"
         'CustomBandGroupBox
         Me.CustomBandGroupBox.Panel.Controls.Add(Me.CustomMhzLabel)
         Me.CustomBandGroupBox.Panel.Controls.Add(Me.CustBandMhz)
