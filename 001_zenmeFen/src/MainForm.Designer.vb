@@ -5056,6 +5056,7 @@ Partial Class MainForm
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton2)
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton3)
         Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.CwMsgStoreButton4)
+        Me.KeyerMessagesGroupBox.Panel.Controls.Add(Me.EndMemButton)
         Me.KeyerMessagesGroupBox.Location = New System.Drawing.Point(822, 245)
         Me.KeyerMessagesGroupBox.Name = "KeyerMessagesGroupBox"
         Me.KeyerMessagesGroupBox.Size = New System.Drawing.Size(307, 93)
@@ -5261,7 +5262,6 @@ Partial Class MainForm
         Me.MessageMemModeButton.Text = "Message"
         'SendCwMemGroupBox
         Me.SendCwMemGroupBox.Panel.Controls.Add(Me.CwStoreAllButton)
-        Me.SendCwMemGroupBox.Panel.Controls.Add(Me.EndMemButton)
         Me.SendCwMemGroupBox.Location = New System.Drawing.Point(614, 411)
         Me.SendCwMemGroupBox.Name = "SendCwMemGroupBox"
         Me.SendCwMemGroupBox.Size = New System.Drawing.Size(144, 63)
@@ -5275,10 +5275,10 @@ Partial Class MainForm
         Me.CwStoreAllButton.Text = "Store all"
         'EndMemButton
         Me.EndMemButton.Enabled = False
-        Me.EndMemButton.Location = New System.Drawing.Point(92, 4)
+        Me.EndMemButton.Location = New System.Drawing.Point(244, 34)
         Me.EndMemButton.Name = "EndMemButton"
-        Me.EndMemButton.Size = New System.Drawing.Size(44, 25)
-        Me.EndMemButton.TabIndex = 1
+        Me.EndMemButton.Size = New System.Drawing.Size(55, 25)
+        Me.EndMemButton.TabIndex = 9
         Me.EndMemButton.Text = "End"
         'KryptonHeaderGroup13
         Me.KryptonHeaderGroup13.Panel.Controls.Add(Me.CwAutoRefreshButton)
