@@ -588,8 +588,9 @@ Partial Public Class MainForm
         ' separator.
         If File.Exists(LogPath & "MC_log.txt") Then
             Dim proc1 As New Process()
-            proc1.StartInfo.FileName = LogPath & "MC_log.txt"
-            ' UseShellExecute opens the file with whatever program Windows associates with .txt.
+            ' Mono shell-executes only executable files, so the desktop's opener is given the log.
+            proc1.StartInfo.FileName = "xdg-open"
+            proc1.StartInfo.Arguments = """" & Path.GetFullPath(LogPath & "MC_log.txt") & """"
             proc1.StartInfo.UseShellExecute = True
             proc1.Start()
         Else
