@@ -8,8 +8,7 @@ Public Class ConnectionTests
     Public Sub PowerButtonSwitchesTheRadioOn()
         Dim mark = Rig.Mark()
         OnSecondForm(False, Nothing, Sub(f) f.PowerButton.PerformClick(), "PS0")
-        Assert.That(Rig.Sent(mark), Has.Some.StartsWith("PS1;"))
-        Assert.That(Rig.Radio("PS"), [Is].EqualTo("1"))
+        Assert.That(Rig.Sent(mark), [Is].EqualTo({"PS0;" & vbTab, "AI0;" & vbTab, "PS1;" & vbTab, "PS;" & vbTab & "PS1;"}))
     End Sub
 
     ''' <summary>The window's close box; OffButton and ExitButton2 run the same steps but end with End.</summary>
