@@ -8,7 +8,7 @@ dotnet build zenmeFen.sln -c Release -nologo -v q || exit 1
 runner=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/nunit.consolerunner/3.16.3/tools/nunit3-console.exe)
 # The stand-ins the program's jobs reach: the radio on a pseudo-terminal, the web site, speech and mail into files.
 out=$(mktemp -d)
-export RADIO_DIR=$out/radio ZENMEFEN_SPEECH_WAV_DIR=$out/speech ZENMEFEN_OUTBOX=$out/outbox ZENMEFEN_WEB_DATA=$out/web
+export XDG_DATA_HOME=$out/data XDG_CONFIG_HOME=$out/config RADIO_DIR=$out/radio ZENMEFEN_SPEECH_WAV_DIR=$out/speech ZENMEFEN_OUTBOX=$out/outbox ZENMEFEN_WEB_DATA=$out/web
 mkdir -p "$ZENMEFEN_SPEECH_WAV_DIR"
 eval "$(stubs/radio/radio.sh start)"
 stubs/web/web.sh start

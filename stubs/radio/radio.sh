@@ -19,7 +19,8 @@ stop() {
     for _ in $(seq 30); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
   fi
   local port; port=$(cat "$dir/port" 2>/dev/null || true)
-  [ ! -L "$port" ] || rm -f "$port"
+  # socat removes its link itself; a link left dangling is removed, one that leads to another radio's pty stays.
+  [ ! -L "$port" ] || [ -e "$port" ] || rm -f "$port"
   rm -f "$dir/pid"
 }
 
