@@ -316,7 +316,12 @@ Partial Public Class MainForm
         chiamata3 = New System.Diagnostics.Process()
         chiamata3.StartInfo.FileName = FileName
         chiamata3.StartInfo.UseShellExecute = True
-        chiamata3.Start()
+        Try
+            chiamata3.Start()
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Where no program opens a .txt file by its type (Mono on Linux), the report's path is shown.
+            MsgBox(FileName)
+        End Try
     End Sub
 
     ''' <summary>
