@@ -7,6 +7,23 @@ Public Class RxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
+    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far.</summary>
+    Private Shared Sub Settle()
+        Dim n = -1
+        Do Until n = Rig.Mark()
+            n = Rig.Mark()
+            Threading.Thread.Sleep(200)
+        Loop
+    End Sub
+
+    ''' <summary>Lets the form run (timers poll the radio) until the condition holds, at most 15 s.</summary>
+    Private Shared Sub PumpUntil(condition As Func(Of Boolean))
+        Dim till = Date.Now.AddSeconds(15)
+        Do Until condition() OrElse Date.Now > till
+            Rig.Pump(100)
+        Loop
+    End Sub
+
     ''' <summary>Moves a slider as the user does: the new value, then its Scroll event.</summary>
     Private Shared Sub Slide(bar As MACTrackBar, v As Integer)
         bar.Value = v
@@ -75,7 +92,7 @@ Public Class RxTests
         Slide(f.BwWidthTrackBar, 1020)
         Slide(f.BwShiftTrackBar, 250)
         Press(f.RoofButton, f.Amp2Button, f.Att12Button, f.AntButton2, f.AtuCheckButton, f.VrfRadioButton, f.VrfAddButton)
-        Rig.Pump(300)
+        Settle()
         Assert.That(Radio("AG0", "RG0", "NR0", "RL0", "BC0", "NB0", "NL0", "BP00", "BP01", "EX092", "GT0"), [Is].EqualTo({"128", "200", "1", "07", "1", "1", "030", "001", "150", "0", "1"}))
         Assert.That(Radio("CO00", "CO01", "EX090", "EX091", "SH0", "IS0", "RF0", "PA0", "RA0", "AN0", "AC", "VF0"), [Is].EqualTo({"01", "15", "-03", "07", "21", "+0250", "3", "2", "2", "20", "001", "1051"}))
         Assert.That({f.NotchFreqLabel.Text, f.NotchWidthRadioButton.Text, f.IFwidthValueLabel.Text, f.DisplayContourFreq.Text, f.DisplayContourGain.Text, f.RoofButton.Text},
@@ -86,23 +103,23 @@ Public Class RxTests
 
         ' Narrow IF with its 200 Hz filter.
         Press(f.IfNar, f.Nar3)
-        Rig.Pump(300)
+        Settle()
         Assert.That(Radio("NA0", "EX104"), [Is].EqualTo({"1", "03"}))
         Assert.That(f.BwWidthTrackBar.Enabled, [Is].False)
 
         ' The poll shows what the radio holds: a slider moved without sending comes back.
         f.AfTrackBar.Value = 10
         f.NotchTrackBar.Value = 20
-        Rig.Pump(2500)
+        PumpUntil(Function() f.AfTrackBar.Value <> 10 AndAlso f.NotchTrackBar.Value <> 20)
         Assert.That({f.AfTrackBar.Value, f.NotchTrackBar.Value, f.Nar3.Checked, f.VrfProgressBar.Value}, [Is].EqualTo({128, 150, True, 51}))
         Assert.That(f.MainVfoDisplay2.Text, [Is].EqualTo(Rig.Radio("FA").Substring(0, 2) & "." & Rig.Radio("FA").Substring(2, 3) & "." & Rig.Radio("FA").Substring(5, 2)))
 
         ' Preset A keeps all of it; loading it after changes sends it back.
         Press(f.RxStoreAButton, f.IfNor, f.Amp1Button, f.SlowAgcButton, f.ContourOnOffButton)
         Slide(f.TrackBarContourFreq, 30)
-        Rig.Pump(300)
         Press(f.RxLoadAButton)
-        Rig.Pump(1500)
+        PumpUntil(Function() f.FastAgcButton.Checked)
+        Settle()
         Assert.That(Radio("CO00", "CO01", "PA0", "GT0", "NA0", "EX104", "RF0", "AN0"), [Is].EqualTo({"01", "15", "2", "1", "1", "03", "3", "20"}))
         Assert.That({f.TrackBarContourFreq.Value, f.Nar3.Checked, f.Amp2Button.Checked, f.FastAgcButton.Checked}, [Is].EqualTo({15, True, True, True}))
     End Sub
@@ -135,7 +152,7 @@ Public Class RxTests
         Assert.That(Rig.Said.Skip(said), [Is].EqualTo({"Wrong RX setting source file"}))
         Rig.ShowTab(f.RxTabPage)
         Press(f.RxLoadAButton)
-        Rig.Pump(300)
+        Settle()
         Assert.That({f.TrackBarContourFreq.Value, f.TrackBarContourGain.Value, f.TrackBarContourQ.Value}, [Is].EqualTo({12, 4, 3}))
         Assert.That(Radio("CO01", "EX090", "EX091"), [Is].EqualTo({"12", "+04", "03"}))
     End Sub
@@ -146,7 +163,7 @@ Public Class RxTests
         StoreContour(f.RxStoreAButton, 15, -3, 7)
         StoreContour(f.RxStoreBButton, 30, 12, 2)
         Press(f.ContourResetButton)
-        Rig.Pump(300)
+        Settle()
         Assert.That({f.DisplayContourFreq.Text, f.DisplayContourGain.Text, f.DisplayContourQ.Text}, [Is].EqualTo({"2000", "+00", "6"}))
         Assert.That(Radio("CO01", "EX090", "EX091", "SH0"), [Is].EqualTo({"20", "+00", "06", "16"}))
 
@@ -156,14 +173,16 @@ Public Class RxTests
         Rig.ShowTab(f.UtilityTabPage)
         Rig.Answer(file)
         Press(f.ContourToHrdButton)
-        Rig.Pump(300)
+        Settle()
         Dim m = Rig.Mark()
         f.UpDown1.Value = 1
         f.UpDown1.Value = 0
+        Settle()
+        Assert.That(Rig.Sent(m).First(Function(l) l.StartsWith("EX")), Does.StartWith("EX125;"))
         rtx.SetValue(f, "FT 2000")
         Rig.Invoke("SetCatConstantEquFt2000")
-        Rig.Pump(300)
-        Assert.That(Rig.Sent(m).First(Function(l) l.StartsWith("EX")), Does.StartWith("EX125;"))
+        f.UpDown1.Value = 1
+        f.UpDown1.Value = 0
         Dim hrd = IO.File.ReadAllText(file)
         Assert.That(hrd, Does.Contain("100 ENABLE CONTOUR PRESET 1" & vbCrLf & "101 CO0115,EX090-03,EX09107,CO0001" & vbCrLf & "102 ENABLE CONTOUR PRESET 1"))
         Assert.That(hrd, Does.Contain("101 CO0130,EX090+12,EX09102,CO0001"))

@@ -8,6 +8,23 @@ Public Class TxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
+    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far.</summary>
+    Private Shared Sub Settle()
+        Dim n = -1
+        Do Until n = Rig.Mark()
+            n = Rig.Mark()
+            Threading.Thread.Sleep(200)
+        Loop
+    End Sub
+
+    ''' <summary>Lets the form run (timers poll the radio) until the condition holds, at most 15 s.</summary>
+    Private Shared Sub PumpUntil(condition As Func(Of Boolean))
+        Dim till = Date.Now.AddSeconds(15)
+        Do Until condition() OrElse Date.Now > till
+            Rig.Pump(100)
+        Loop
+    End Sub
+
     ''' <summary>Moves a slider as the user does: the new value, then its Scroll event.</summary>
     Private Shared Sub Slide(bar As MACTrackBar, v As Integer)
         bar.Value = v
@@ -69,7 +86,7 @@ Public Class TxTests
         Slide(f.TrackBarGainHigh, 100)
         ' The high curve's peak dragged to the right and down.
         Drag(350, 100, 375, -60)
-        Rig.Pump(300)
+        Settle()
         Assert.That({f.DisplayLowFreq.Text, f.DisplayLowGain.Text, f.DisplayLowQ.Text, f.DisplayHighFreq.Text, f.DisplayHighGain.Text}, [Is].EqualTo({"600", "-5", "7", "2800", "-3"}))
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX124"), Rig.Radio("EX125"), Rig.Radio("EX129"), Rig.Radio("EX130")}, [Is].EqualTo({"06", "-05", "07", "14", "-03"}))
 
@@ -89,7 +106,8 @@ Public Class TxTests
         Slide(f.DvkTxLvlTrackBar, 60)
         Slide(f.DvkMonLvlTrackBar, 45)
         f.MoxRadioButton.Checked = True
-        Rig.Pump(600)
+        PumpUntil(Function() f.TxMeter.Level > 0)
+        Settle()
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX124"), Rig.Radio("EX125"), Rig.Radio("EX129"), f.DisplayHighFreq.Text}, [Is].EqualTo({"00", "+00", "05", "00", "0"}))
         Assert.That({Rig.Radio("MG"), Rig.Radio("PL"), Rig.Radio("PR"), Rig.Radio("PC"), Rig.Radio("EX083"), Rig.Radio("EX082")}, [Is].EqualTo({"128", "077", "1", "150", "2", "1"}))
         Assert.That({Rig.Radio("VX"), Rig.Radio("VG"), Rig.Radio("VD"), Rig.Radio("EX040"), Rig.Radio("ML0"), Rig.Radio("ML1"), Rig.Radio("EX016"), Rig.Radio("EX015")},
@@ -99,14 +117,14 @@ Public Class TxTests
 
         ' The poll shows what the radio holds: a slider moved without sending comes back.
         f.MicGainCursor.Value = 10
-        Rig.Pump(3000)
+        PumpUntil(Function() f.MicGainCursor.Value <> 10)
         Assert.That(f.MicGainCursor.Value, [Is].EqualTo(128))
 
         f.MoxRadioButton.Checked = False
         f.VoxButton.Checked = False
         f.MonitorCheckButton.Checked = False
         Slide(f.RfTrackBar, 100)
-        Rig.Pump(300)
+        Settle()
         Assert.That(Rig.Radio("TX") & Rig.Radio("VX") & Rig.Radio("ML0"), [Is].EqualTo("00000"))
     End Sub
 
@@ -118,12 +136,12 @@ Public Class TxTests
         ' Each slider is moved from its lowest to its highest position; the codes sent on the way are kept.
         Dim sweep = Function(bar As MACTrackBar, menu As String)
                         Slide(bar, bar.Minimum)
-                        Rig.Pump(200)
+                        Settle()
                         Dim m = Rig.Mark()
                         For v = bar.Minimum + 1 To bar.Maximum
                             Slide(bar, v)
                         Next
-                        Rig.Pump(200)
+                        Settle()
                         Return String.Join(" ", Rig.Sent(m).Where(Function(l) l.StartsWith(menu)).Select(Function(l) l.Substring(5, l.IndexOf(";"c) - 5)))
                     End Function
         Assert.That(sweep(f.TrackBarFreqLow, "EX123"), [Is].EqualTo("02 03 04 05 06 07"))
@@ -161,7 +179,7 @@ Public Class TxTests
         Slide(f.TrackBarFreqHigh, f.TrackBarFreqHigh.Value)
         Assert.That(f.DisplayHighFreq.Text, [Is].EqualTo("2400"))
         f.SendEquButton.PerformClick()
-        Rig.Pump(300)
+        Settle()
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX129"), Rig.Radio("EX130"), Rig.Radio("MG")}, [Is].EqualTo({"06", "10", "+05", "090"}))
         f.UpDown1.Value = 0
     End Sub
