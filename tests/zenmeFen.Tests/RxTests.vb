@@ -167,24 +167,30 @@ Public Class RxTests
         Assert.That({f.DisplayContourFreq.Text, f.DisplayContourGain.Text, f.DisplayContourQ.Text}, [Is].EqualTo({"2000", "+00", "6"}))
         Assert.That(Radio("CO01", "EX090", "EX091", "SH0"), [Is].EqualTo({"20", "+00", "06", "16"}))
 
-        ' On a PEP rig the export leaves the PEP equalizer menus to the TX tab, which reads them.
+        ' Exported as from a PEP rig (the connected rig's name set in its place), the export leaves the PEP
+        ' equalizer menus to the TX tab, which reads them.
         Dim rtx = GetType(zenmeFen.MainForm).GetField("CurrentRtx", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim asked As String()
         rtx.SetValue(f, "FT 2000 PEP")
-        Rig.ShowTab(f.UtilityTabPage)
-        Rig.Answer(file)
-        Press(f.ContourToHrdButton)
-        Settle()
-        Dim m = Rig.Mark()
-        f.UpDown1.Value = 1
-        f.UpDown1.Value = 0
-        Settle()
-        Assert.That(Rig.Sent(m).First(Function(l) l.StartsWith("EX")), Does.StartWith("EX125;"))
-        rtx.SetValue(f, "FT 2000")
-        Rig.Invoke("SetCatConstantEquFt2000")
-        f.UpDown1.Value = 1
-        f.UpDown1.Value = 0
+        Try
+            Rig.ShowTab(f.UtilityTabPage)
+            Rig.Answer(file)
+            Press(f.ContourToHrdButton)
+            Settle()
+            Dim m = Rig.Mark()
+            f.UpDown1.Value = 1
+            f.UpDown1.Value = 0
+            Settle()
+            asked = Rig.Sent(m)
+        Finally
+            rtx.SetValue(f, "FT 2000")
+            Rig.Invoke("SetCatConstantEquFt2000")
+            f.UpDown1.Value = 1
+            f.UpDown1.Value = 0
+        End Try
         Dim hrd = IO.File.ReadAllText(file)
         Assert.That(hrd, Does.Contain("100 ENABLE CONTOUR PRESET 1" & vbCrLf & "101 CO0115,EX090-03,EX09107,CO0001" & vbCrLf & "102 ENABLE CONTOUR PRESET 1"))
         Assert.That(hrd, Does.Contain("101 CO0130,EX090+12,EX09102,CO0001"))
+        Assert.That(asked.First(Function(l) l.StartsWith("EX")), Does.StartWith("EX125;"))
     End Sub
 End Class
