@@ -7,12 +7,13 @@ Public Class RxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
-    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far.</summary>
+    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far (its log is still for 0.5 s).</summary>
     Private Shared Sub Settle()
-        Dim n = -1
-        Do Until n = Rig.Mark()
+        Dim n = -1, quiet = 0
+        Do Until quiet = 5
+            Threading.Thread.Sleep(100)
+            quiet = If(n = Rig.Mark(), quiet + 1, 0)
             n = Rig.Mark()
-            Threading.Thread.Sleep(200)
         Loop
     End Sub
 

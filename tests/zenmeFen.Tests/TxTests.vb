@@ -8,12 +8,13 @@ Public Class TxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
-    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far.</summary>
+    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far (its log is still for 0.5 s).</summary>
     Private Shared Sub Settle()
-        Dim n = -1
-        Do Until n = Rig.Mark()
+        Dim n = -1, quiet = 0
+        Do Until quiet = 5
+            Threading.Thread.Sleep(100)
+            quiet = If(n = Rig.Mark(), quiet + 1, 0)
             n = Rig.Mark()
-            Threading.Thread.Sleep(200)
         Loop
     End Sub
 
@@ -142,7 +143,7 @@ Public Class TxTests
                             Slide(bar, v)
                         Next
                         Settle()
-                        Return String.Join(" ", Rig.Sent(m).Where(Function(l) l.StartsWith(menu)).Select(Function(l) l.Substring(5, l.IndexOf(";"c) - 5)))
+                        Return String.Join(" ", Rig.Sent(m).Where(Function(l) l.StartsWith(menu) AndAlso l(5) <> ";"c).Select(Function(l) l.Substring(5, l.IndexOf(";"c) - 5)))
                     End Function
         Assert.That(sweep(f.TrackBarFreqLow, "EX123"), [Is].EqualTo("02 03 04 05 06 07"))
         Assert.That(sweep(f.TrackBarFreqMid, "EX126"), [Is].EqualTo("02 03 04 05 06 07 08 09"))
