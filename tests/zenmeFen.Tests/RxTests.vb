@@ -123,6 +123,20 @@ Public Class RxTests
         Settle()
         Assert.That(Radio("CO00", "CO01", "PA0", "GT0", "NA0", "EX104", "RF0", "AN0"), [Is].EqualTo({"01", "15", "2", "1", "1", "03", "3", "20"}))
         Assert.That({f.TrackBarContourFreq.Value, f.Nar3.Checked, f.Amp2Button.Checked, f.FastAgcButton.Checked}, [Is].EqualTo({15, True, True, True}))
+
+        ' In CW the APF takes the contour's place.
+        Rig.ShowTab(f.DialTabPage)
+        Press(f.Cw1Button)
+        Rig.ShowTab(f.RxTabPage)
+        Press(f.APFbutton)
+        Settle()
+        Assert.That({Rig.Radio("MD0"), Rig.Radio("CO00"), f.ContourGroupBox.Enabled.ToString()}, [Is].EqualTo({"3", "02", "False"}))
+        Press(f.APFbutton)
+        Rig.ShowTab(f.DialTabPage)
+        Press(f.USBbutton)
+        Rig.ShowTab(f.RxTabPage)
+        Settle()
+        Assert.That({Rig.Radio("MD0"), Rig.Radio("CO00"), f.ContourGroupBox.Enabled.ToString()}, [Is].EqualTo({"2", "00", "True"}))
     End Sub
 
     <Test>

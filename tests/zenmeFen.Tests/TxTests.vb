@@ -32,6 +32,12 @@ Public Class TxTests
         CType(GetType(MACTrackBar).GetField("Scroll", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(bar), EventHandler)(bar, EventArgs.Empty)
     End Sub
 
+    ''' <summary>Clicks a button as the user does, which first takes the focus.</summary>
+    Private Shared Sub Press(b As Button)
+        b.Focus()
+        b.PerformClick()
+    End Sub
+
     ''' <summary>Drags on the equalizer graph with the left button from one point to another (axis units).</summary>
     Private Shared Sub Drag(x0 As Double, y0 As Double, x1 As Double, y1 As Double)
         Dim g = Rig.Form.EqGraph
@@ -90,6 +96,15 @@ Public Class TxTests
         Settle()
         Assert.That({f.DisplayLowFreq.Text, f.DisplayLowGain.Text, f.DisplayLowQ.Text, f.DisplayHighFreq.Text, f.DisplayHighGain.Text}, [Is].EqualTo({"600", "-5", "7", "2800", "-3"}))
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX124"), Rig.Radio("EX125"), Rig.Radio("EX129"), Rig.Radio("EX130")}, [Is].EqualTo({"06", "-05", "07", "14", "-03"}))
+        ' The same sliders edit the speech processor's equalizer once it is chosen; its reset flattens it.
+        Press(f.ProcEqualizerEngage)
+        Slide(f.TrackBarFreqLow, -20)
+        Settle()
+        Assert.That({Rig.Radio("EX132"), Rig.Radio("EX123"), f.DisplayLowFreq.Text}, [Is].EqualTo({"02", "06", "200"}))
+        f.ProcEqualizerOffButton.PerformClick()
+        Press(f.MicEqualizerEngage)
+        Settle()
+        Assert.That({Rig.Radio("EX132"), Rig.Radio("EX133"), Rig.Radio("EX134"), f.DisplayLowFreq.Text}, [Is].EqualTo({"00", "+00", "05", "600"}))
 
         f.EqualizerOffButton.PerformClick()
         Slide(f.MicGainCursor, 128)
