@@ -139,6 +139,8 @@ Public Class TxTests
         f.MoxRadioButton.Checked = False
         f.VoxButton.Checked = False
         f.MonitorCheckButton.Checked = False
+        f.ProcOnOffButton.Checked = False
+        f.MikeFrontButton.Checked = True
         Slide(f.RfTrackBar, 100)
         Settle()
         Assert.That(Rig.Radio("TX") & Rig.Radio("VX") & Rig.Radio("ML0"), [Is].EqualTo("00000"))
@@ -215,9 +217,11 @@ Public Class TxTests
         Assert.That(lines(9), Does.EndWith(",200,100,1,Bright"))
 
         Rig.ShowTab(f.TxTabPage)
+        Slide(f.TrackBarFreqLow, 30)
         f.UpDown1.Value = 9
         f.MemoryNameTextBox.Text = "Changed"
         f.SaveButton.PerformClick()
+        Assert.That(Settings.Mem09, Does.StartWith("0,600,").And.EndWith(",Changed"))
         Rig.ShowTab(f.UtilityTabPage)
         Rig.Answer(file)
         f.ImportButton.PerformClick()
@@ -246,8 +250,8 @@ Public Class TxTests
         Dim said = Rig.Said.Count
         f.ViewEqSet.PerformClick()
         Rig.Pump(300)
-        Dim report = File.ReadAllText(Rig.Said.Last())
         Assert.That(Rig.Said.Count, [Is].EqualTo(said + 1))
+        Dim report = File.ReadAllText(Rig.Said.Last())
         Assert.That(report, Does.Contain("Equalizer Memory number 9 : Bright"))
         Assert.That(report, Does.Contain("Mic Level                             : 78 %"))
         Assert.That(report, Does.Contain("Mic Equaliz High freq      (menu 129) : 3100"))
