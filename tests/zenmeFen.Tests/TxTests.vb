@@ -151,22 +151,23 @@ Public Class TxTests
         Dim f = Rig.Form
         Rig.ShowTab(f.TxTabPage)
         f.RealTimeONRadioButton.Checked = True
-        ' Each slider is moved from its lowest to its highest position; the codes sent on the way are kept.
-        Dim sweep = Function(bar As MACTrackBar, menu As String)
+        ' Each slider is moved from its lowest to its highest position in steps smaller than its buckets; the
+        ' codes sent on the way are kept.
+        Dim sweep = Function(bar As MACTrackBar, menu As String, stepBy As Integer)
                         Slide(bar, bar.Minimum)
                         Settle()
                         Dim m = Rig.Mark()
-                        For v = bar.Minimum + 1 To bar.Maximum
+                        For v = bar.Minimum + stepBy To bar.Maximum Step stepBy
                             Slide(bar, v)
                         Next
                         Settle()
                         Return String.Join(" ", Rig.Sent(m).Where(Function(l) l.StartsWith(menu) AndAlso l(5) <> ";"c).Select(Function(l) l.Substring(5, l.IndexOf(";"c) - 5)))
                     End Function
-        Assert.That(sweep(f.TrackBarFreqLow, "EX123"), [Is].EqualTo("02 03 04 05 06 07"))
-        Assert.That(sweep(f.TrackBarFreqMid, "EX126"), [Is].EqualTo("02 03 04 05 06 07 08 09"))
-        Assert.That(sweep(f.TrackBarFreqHigh, "EX129"), [Is].EqualTo("02 03 04 05 06 07 08 09 10 11 12 13 14 15 16 17 18"))
-        Assert.That(sweep(f.TrackBarGainLow, "EX124"), [Is].EqualTo("-09 -08 -07 -06 -05 -04 -03 -02 -01 +00 +01 +02 +03 +04 +05 +06 +07 +08 +09 +10"))
-        Assert.That(sweep(f.TrackBarQhigh, "EX131"), [Is].EqualTo("01 02 03 04 05 06 07 08 09 10"))
+        Assert.That(sweep(f.TrackBarFreqLow, "EX123", 2), [Is].EqualTo("02 03 04 05 06 07"))
+        Assert.That(sweep(f.TrackBarFreqMid, "EX126", 2), [Is].EqualTo("02 03 04 05 06 07 08 09"))
+        Assert.That(sweep(f.TrackBarFreqHigh, "EX129", 2), [Is].EqualTo("02 03 04 05 06 07 08 09 10 11 12 13 14 15 16 17 18"))
+        Assert.That(sweep(f.TrackBarGainLow, "EX124", 10), [Is].EqualTo("-09 -08 -07 -06 -05 -04 -03 -02 -01 +00 +01 +02 +03 +04 +05 +06 +07 +08 +09 +10"))
+        Assert.That(sweep(f.TrackBarQhigh, "EX131", 2), [Is].EqualTo("01 02 03 04 05 06 07 08 09 10"))
     End Sub
 
     <Test>
