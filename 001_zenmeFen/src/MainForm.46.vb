@@ -314,14 +314,11 @@ Partial Public Class MainForm
         ' UseShellExecute opens the .txt file with the program associated with that extension, and
         ' this method does not wait for it.
         chiamata3 = New System.Diagnostics.Process()
-        chiamata3.StartInfo.FileName = FileName
+        ' Mono shell-executes only executable files, so the desktop's opener is given the report.
+        chiamata3.StartInfo.FileName = "xdg-open"
+        chiamata3.StartInfo.Arguments = """" & Path.GetFullPath(FileName) & """"
         chiamata3.StartInfo.UseShellExecute = True
-        Try
-            chiamata3.Start()
-        Catch ex As System.ComponentModel.Win32Exception
-            ' Where no program opens a .txt file by its type (Mono on Linux), the report's path is shown.
-            MsgBox(FileName)
-        End Try
+        chiamata3.Start()
     End Sub
 
     ''' <summary>

@@ -92,30 +92,13 @@ Public Class ConnectionTests
 
     <Test>
     Public Sub ConnectWritesTheLogAndViewLogOpensIt()
-        ' A desktop opener that notes the file it was given.
-        Dim opener = Path.Combine(Path.GetTempPath(), "zenmefen-opener-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(opener)
-        File.WriteAllText(opener & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & opener & "/opened""" & vbLf)
-        Process.Start("chmod", "+x " & opener & "/xdg-open").WaitForExit()
-        Dim searchPath = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", opener & ":" & searchPath)
-        Try
-            OnSecondForm(True, Nothing,
-                Sub(f)
-                    f.A_TabControl.SelectedTab = f.UtilityTabPage
-                    f.ViewLogButton.PerformClick()
-                    Dim till = Date.Now.AddSeconds(5)
-                    Do Until File.Exists(opener & "/opened") OrElse Date.Now > till
-                        Rig.Pump(50)
-                    Loop
-                End Sub)
-        Finally
-            Environment.SetEnvironmentVariable("PATH", searchPath)
-        End Try
-        Dim log = File.ReadAllText(File.ReadAllText(opener & "/opened").Trim())
+        Dim log = File.ReadAllText(Rig.Opened(Sub() OnSecondForm(True, Nothing,
+            Sub(f)
+                f.A_TabControl.SelectedTab = f.UtilityTabPage
+                f.ViewLogButton.PerformClick()
+            End Sub)))
         Assert.That(log, Does.Contain("Port Name   : " & Environment.GetEnvironmentVariable("RADIO_PORT")))
         Assert.That(log, Does.Contain("Is Open     : True").And.Contain("Com Port opened").And.Contain("Application running."))
-        Directory.Delete(opener, True)
     End Sub
 
     Private Shared ReadOnly Property Settings As zenmeFen.My.MySettings

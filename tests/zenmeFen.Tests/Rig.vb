@@ -106,6 +106,26 @@ Public Class Rig
         Return File.ReadAllLines(Environment.GetEnvironmentVariable("RADIO_LOG")).Length
     End Function
 
+    ''' <summary>Runs the action with a desktop opener (xdg-open) that notes the file it is given; returns that file.</summary>
+    Public Shared Function Opened(action As Action) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "zenmefen-opener-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(dir & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & dir & "/opened""" & vbLf)
+        Process.Start("chmod", "+x " & dir & "/xdg-open").WaitForExit()
+        Dim searchPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", dir & ":" & searchPath)
+        Try
+            action()
+            Dim till = Date.Now.AddSeconds(5)
+            Do Until File.Exists(dir & "/opened") OrElse Date.Now > till
+                Pump(50)
+            Loop
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Return File.ReadAllText(dir & "/opened").Trim()
+    End Function
+
     ''' <summary>Shows a tab page as a user does, by selecting it.</summary>
     Public Shared Sub ShowTab(page As TabPage)
         Form.A_TabControl.SelectedTab = page

@@ -248,11 +248,7 @@ Public Class TxTests
         Assert.That(hrd, Does.Contain(",#-- PROC GAIN --,PL100,#-- DSP TX --,EX0831" & vbCrLf & "102 Bright from ZenmeFen memory 9"))
 
         Rig.ShowTab(f.TxTabPage)
-        Dim said = Rig.Said.Count
-        f.ViewEqSet.PerformClick()
-        Rig.Pump(300)
-        Assert.That(Rig.Said.Count, [Is].EqualTo(said + 1))
-        Dim report = File.ReadAllText(Rig.Said.Last())
+        Dim report = File.ReadAllText(Rig.Opened(Sub() f.ViewEqSet.PerformClick()))
         Assert.That(report, Does.Contain("Equalizer Memory number 9 : Bright"))
         Assert.That(report, Does.Contain("Mic Level                             : 78 %"))
         Assert.That(report, Does.Contain("Mic Equaliz High freq      (menu 129) : 3100"))
