@@ -27,7 +27,7 @@ case "${1:-}" in
   start)
     stop
     mkdir -p "$dir"
-    [ -f "$preload" ] || gcc -shared -fPIC -O2 -o "$preload" "$here/ptyshim.c" -ldl
+    [ "$preload" -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -O2 -o "$preload" "$here/ptyshim.c" -ldl
     port=${RADIO_PORT:-}
     for n in 0 1 2 3 4 5 6 7 8 9; do [ -n "$port" ] || [ -e "/dev/ttyUSB$n" ] || port=/dev/ttyUSB$n; done
     model=${2:-${RADIO_MODEL:-FT 2000}}
