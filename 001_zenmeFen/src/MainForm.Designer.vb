@@ -11298,8 +11298,10 @@ Partial Class MainForm
         Me.VoxSourceSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.VoxOnMic, Me.VoxOnData})
         'CbBankSet
         Me.CbBankSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.Cb0, Me.Cb1, Me.Cb2, Me.Cb3})
+        Me.CbBankSet.CheckedButton = Me.Cb0
         'CbVfoSet
         Me.CbVfoSet.CheckButtons.AddRange(New ComponentFactory.Krypton.Toolkit.KryptonCheckButton() {Me.CbVfoA, Me.CbVfoB})
+        Me.CbVfoSet.CheckedButton = Me.CbVfoA
         'CustSwrMhzUp
         Me.CustSwrMhzUp.Text = "+"
         Me.CustSwrMhzUp.UniqueName = "CustSwrMhzUp"
