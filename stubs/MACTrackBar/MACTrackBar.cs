@@ -1,4 +1,4 @@
-// Stand-in for XComponent.SliderBar.MACTrackBar (the MACTrackBar slider control): a drawn slider with a thumb the user drags, keys and wheels.
+// Stand-in for XComponent.SliderBar.MACTrackBar (the MACTrackBar slider control): a drawn slider with a thumb the user drags and keys (the wheel only raises MouseWheel: the program's handlers step the value).
 using System;
 using System.Drawing;
 using System.Windows.Forms;
@@ -96,12 +96,6 @@ namespace XComponent.SliderBar
         }
 
         protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); dragging = false; }
-
-        protected override void OnMouseWheel(MouseEventArgs e)
-        {
-            base.OnMouseWheel(e);
-            UserMove(val + Math.Sign(e.Delta) * small);
-        }
 
         protected override bool IsInputKey(Keys keyData)
         {
