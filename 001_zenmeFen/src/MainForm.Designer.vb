@@ -1608,19 +1608,23 @@ Partial Class MainForm
         Me.MainSubVfoGroupBox.TabIndex = 0
         Me.MainSubVfoGroupBox.ValuesPrimary.Heading = "Main / Sub VFO"
         'MainVfoDisplay
+        Me.MainVfoDisplay.BackColor = System.Drawing.Color.Black
         Me.MainVfoDisplay.Location = New System.Drawing.Point(4, 4)
         Me.MainVfoDisplay.Name = "MainVfoDisplay"
-        Me.MainVfoDisplay.Size = New System.Drawing.Size(220, 44)
+        Me.MainVfoDisplay.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
+        Me.MainVfoDisplay.Size = New System.Drawing.Size(262, 60)
         Me.MainVfoDisplay.TabIndex = 0
         'DialSmeter
-        Me.DialSmeter.Location = New System.Drawing.Point(229, 4)
+        Me.DialSmeter.Location = New System.Drawing.Point(270, 4)
         Me.DialSmeter.Name = "DialSmeter"
-        Me.DialSmeter.Size = New System.Drawing.Size(170, 110)
+        Me.DialSmeter.Size = New System.Drawing.Size(129, 110)
         Me.DialSmeter.TabIndex = 1
         'SubVfoDisplay
-        Me.SubVfoDisplay.Location = New System.Drawing.Point(4, 119)
+        Me.SubVfoDisplay.BackColor = System.Drawing.Color.Black
+        Me.SubVfoDisplay.Location = New System.Drawing.Point(4, 68)
         Me.SubVfoDisplay.Name = "SubVfoDisplay"
-        Me.SubVfoDisplay.Size = New System.Drawing.Size(220, 44)
+        Me.SubVfoDisplay.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
+        Me.SubVfoDisplay.Size = New System.Drawing.Size(262, 54)
         Me.SubVfoDisplay.TabIndex = 2
         'FastButton
         Me.FastButton.Location = New System.Drawing.Point(4, 168)
