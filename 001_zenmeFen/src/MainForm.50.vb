@@ -45,6 +45,9 @@ Partial Public Class MainForm
         ' the target, which counts as arrived.
         MySpeed = RotEvaluateSpeed(RotatorGotoPosition)
         If MySpeed > 1 Then
+            ' A goto is no manual turn: clearing Left/Off/Right keeps an Off left checked by an
+            ' earlier manual stop from ending the goto at the end of this tick.
+            RotatorDirSet.CheckedIndex = -1
             SetRotatorSpeed(MySpeed)
             MyCommand = RotEvaluateDirectionTo(RotatorGotoPosition)
             RS232.WriteLine(MyCommand)
