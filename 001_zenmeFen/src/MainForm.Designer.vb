@@ -9313,6 +9313,7 @@ Partial Class MainForm
         Me.CCWlabel.Text = "CCW"
         'RotatorAngle
         Me.RotatorAngle.Location = New System.Drawing.Point(40, 34)
+        Me.RotatorAngle.MaxValue = 360.0!
         Me.RotatorAngle.Name = "RotatorAngle"
         Me.RotatorAngle.Size = New System.Drawing.Size(180, 160)
         Me.RotatorAngle.TabIndex = 4
