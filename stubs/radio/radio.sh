@@ -29,16 +29,20 @@ case "${1:-}" in
     stop
     mkdir -p "$dir"
     [ "$preload" -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -O2 -o "$preload" "$here/ptyshim.c" -ldl
+    # Runs started together take turns to pick a free name and link it.
+    exec 9>/tmp/zenmefen-radio.lock
+    flock 9
     port=${RADIO_PORT:-}
     for n in 0 1 2 3 4 5 6 7 8 9; do [ -n "$port" ] || [ -e "/dev/ttyUSB$n" ] || port=/dev/ttyUSB$n; done
     model=${2:-${RADIO_MODEL:-FT 2000}}
     rm -f "$dir/state.json" "$dir/radio.log"
     RADIO_MODEL=$model RADIO_STATE=$dir/state.json RADIO_LOG=$dir/radio.log \
-      socat PTY,link="$port",rawer,echo=0 EXEC:"python3 $here/radio.py" </dev/null >"$dir/socat.log" 2>&1 &
+      socat PTY,link="$port",rawer,echo=0 EXEC:"python3 $here/radio.py" </dev/null >"$dir/socat.log" 2>&1 9>&- &
     echo $! >"$dir/pid"
     echo "$port" >"$dir/port"
     for _ in $(seq 50); do [ -e "$port" ] && [ -e "$dir/state.json" ] && break; sleep 0.1; done
     [ -e "$dir/state.json" ] || { cat "$dir/socat.log" >&2; exit 1; }
+    exec 9>&-
     echo "export RADIO_PORT=$port RADIO_PRELOAD=$preload RADIO_STATE=$dir/state.json RADIO_LOG=$dir/radio.log"
     ;;
   stop) stop ;;
