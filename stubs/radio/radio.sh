@@ -19,7 +19,8 @@ stop() {
     for _ in $(seq 30); do kill -0 "$pid" 2>/dev/null || break; sleep 0.1; done
   fi
   local port; port=$(cat "$dir/port" 2>/dev/null || true)
-  [ ! -L "$port" ] || rm -f "$port"
+  # socat removes its link itself; a link left dangling is removed, one that leads to another radio's pty stays.
+  [ ! -L "$port" ] || [ -e "$port" ] || rm -f "$port"
   rm -f "$dir/pid"
 }
 
@@ -27,17 +28,21 @@ case "${1:-}" in
   start)
     stop
     mkdir -p "$dir"
-    [ -f "$preload" ] || gcc -shared -fPIC -O2 -o "$preload" "$here/ptyshim.c" -ldl
+    [ "$preload" -nt "$here/ptyshim.c" ] || gcc -shared -fPIC -O2 -o "$preload" "$here/ptyshim.c" -ldl
+    # Runs started together take turns to pick a free name and link it.
+    exec 9>/tmp/zenmefen-radio.lock
+    flock 9
     port=${RADIO_PORT:-}
     for n in 0 1 2 3 4 5 6 7 8 9; do [ -n "$port" ] || [ -e "/dev/ttyUSB$n" ] || port=/dev/ttyUSB$n; done
     model=${2:-${RADIO_MODEL:-FT 2000}}
     rm -f "$dir/state.json" "$dir/radio.log"
     RADIO_MODEL=$model RADIO_STATE=$dir/state.json RADIO_LOG=$dir/radio.log \
-      socat PTY,link="$port",rawer,echo=0 EXEC:"python3 $here/radio.py" </dev/null >"$dir/socat.log" 2>&1 &
+      socat PTY,link="$port",rawer,echo=0 EXEC:"python3 $here/radio.py" </dev/null >"$dir/socat.log" 2>&1 9>&- &
     echo $! >"$dir/pid"
     echo "$port" >"$dir/port"
     for _ in $(seq 50); do [ -e "$port" ] && [ -e "$dir/state.json" ] && break; sleep 0.1; done
     [ -e "$dir/state.json" ] || { cat "$dir/socat.log" >&2; exit 1; }
+    exec 9>&-
     echo "export RADIO_PORT=$port RADIO_PRELOAD=$preload RADIO_STATE=$dir/state.json RADIO_LOG=$dir/radio.log"
     ;;
   stop) stop ;;
