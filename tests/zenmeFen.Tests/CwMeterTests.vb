@@ -3,6 +3,12 @@ Imports System.Reflection
 
 ''' <summary>J13 CW tab and J14 meters tab.</summary>
 Public Class CwMeterTests
+    ''' <summary>The dial tab, as the program shows it after connecting.</summary>
+    <TearDown>
+    Public Sub BackToDial()
+        Rig.ShowTab(Rig.Form.DialTabPage)
+    End Sub
+
     ''' <summary>A user's drag: the slider moves and raises Scroll.</summary>
     Private Shared Sub Slide(bar As XComponent.SliderBar.MACTrackBar, v As Integer)
         bar.Focus()

@@ -3,6 +3,12 @@ Imports ZedGraph
 
 ''' <summary>J15 panoramic band scope and J18 SWR sweep.</summary>
 Public Class ScopeTests
+    ''' <summary>The dial tab, as the program shows it after connecting.</summary>
+    <TearDown>
+    Public Sub BackToDial()
+        Rig.ShowTab(Rig.Form.DialTabPage)
+    End Sub
+
     Private Shared Sub Click(b As Button)
         b.Focus()
         b.PerformClick()

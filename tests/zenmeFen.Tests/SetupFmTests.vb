@@ -2,6 +2,12 @@ Imports System.Reflection
 
 ''' <summary>J16 setup tabs and J17 FM tab.</summary>
 Public Class SetupFmTests
+    ''' <summary>The dial tab, as the program shows it after connecting.</summary>
+    <TearDown>
+    Public Sub BackToDial()
+        Rig.ShowTab(Rig.Form.DialTabPage)
+    End Sub
+
     ''' <summary>A user's click: the button, and so its group, gets focus.</summary>
     Private Shared Sub Click(b As Control)
         b.Focus()
