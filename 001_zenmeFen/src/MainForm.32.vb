@@ -248,7 +248,7 @@ Partial Public Class MainForm
                 If MainSubSignalButton.Text = "Sub RX" Then
 
                     'peak hold display
-                    If HoldRadioButton.Checked = True Then
+                    If HoldRadioButton.Checked = True And MeterTypeButton1.Checked = True Then
                         ' Here the threshold is 8, so the sub reading reaches the analog meter on
                         ' every 10th tick.
                         If PeakHold > 8 And MeterTypeButton1.Checked = True Then
