@@ -119,11 +119,12 @@ Public Class CwMeterTests
     End Sub
 
     <Test>
-    Public Sub SubReceiverDrivesTheVuMeterAndTheFrequency()
+    Public Sub SubReceiverDrivesTheVuMeterWithPeakHold()
         Dim f = Rig.Form
         Rig.ShowTab(f.MetersTabPage)
-        Click(f.MainSubSignalButton)
+        Click(f.HoldRadioButton)
         Click(f.MeterTypeButton2)
+        Click(f.MainSubSignalButton)
         Dim m = Rig.Mark()
         Rig.Pump(500)
         Dim sent = Rig.Sent(m)
@@ -133,5 +134,6 @@ Public Class CwMeterTests
         Assert.That(sent, Has.Some.StartsWith("FB;") And Has.None.StartsWith("FA;"))
         Click(f.MainSubSignalButton)
         Click(f.MeterTypeButton1)
+        Click(f.HoldRadioButton)
     End Sub
 End Class
