@@ -87,7 +87,7 @@ Public Class SetupFmTests
         Rig.Pump(700)
         Assert.That(f.FmLabel1.Text, Does.Match("RX : 29\.[56]\d0 Mhz"))
         Assert.That(f.FmLabel2.Text, [Is].EqualTo("TX : --.--- Mhz"))
-        Assert.That("FA" & Rig.Radio("FA"), Does.StartWith("FA29"))
+        Assert.That(Rig.Radio("FA"), Does.StartWith("29"))
         Click(f.StopScanFmButton)
         Dim till = Date.Now.AddSeconds(10)
         Do While f.BKG_fmscan.IsBusy And Date.Now < till
