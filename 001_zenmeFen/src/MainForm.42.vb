@@ -489,6 +489,8 @@ Partial Public Class MainForm
 
         PrintPreviewDialog.WindowState = FormWindowState.Maximized
         PrintPreviewDialog.ShowDialog(Me)
+        ' Mono's preview leaves its own print controller on the document; Print needs the standard one back.
+        PrintDocument.PrintController = New System.Drawing.Printing.StandardPrintController()
     End Sub
 
     Private Sub DownloadMenuButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadMenuButton.Click
