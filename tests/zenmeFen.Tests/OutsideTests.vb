@@ -1,0 +1,159 @@
+Imports System.IO
+
+''' <summary>J21 voice, J22 global hotkeys, J28 e-mail of an EQ preset, J29 web EQ share.</summary>
+Public Class OutsideTests
+    Private Shared ReadOnly SpeechDir As String = Environment.GetEnvironmentVariable("ZENMEFEN_SPEECH_WAV_DIR")
+
+    Private Shared Function Wavs() As String()
+        Return Directory.GetFiles(SpeechDir).OrderBy(Function(f) f, StringComparer.Ordinal).ToArray()
+    End Function
+
+    ''' <summary>The texts spoken since the WAV list before, in order (a WAV's name is its time, a count and the text).</summary>
+    Private Shared Function Spoken(before As String()) As String()
+        Return Wavs().Except(before).Select(Function(f) Path.GetFileNameWithoutExtension(f).Split({" "c}, 2)(1)).ToArray()
+    End Function
+
+    Private Shared Function Sent(mark As Integer) As String()
+        Return Rig.Sent(mark).Select(Function(l) l.Split(vbTab(0))(0)).ToArray()
+    End Function
+
+    ''' <summary>Sets the radio as on its front panel (a CAT set command, which has no reply).</summary>
+    Private Shared Sub AtRadio(command As String)
+        CType(Rig.Field(Rig.Form, "RS232"), IO.Ports.SerialPort).WriteLine(command)
+    End Sub
+
+    ''' <summary>The S unit of an S-meter reading 0-255: S 1 to S 9 up to 130, then 10 dB steps.</summary>
+    Private Shared Function SUnit(v As Integer) As String
+        Dim tops = {9, 21, 38, 53, 62, 81, 95, 112, 130, 153, 173, 188, 203, 226, 255}
+        Dim i = Array.FindIndex(tops, Function(t) v <= t)
+        Return If(i < 9, CStr(i + 1), "9+" & (i - 8) * 10)
+    End Function
+
+    <Test>
+    Public Sub SayFrequencySpeaksVfoA()
+        Rig.ShowTab(Rig.Form.UtilityTabPage)
+        Dim before = Wavs()
+        Rig.Form.SayFreqButton.PerformClick()
+        Assert.That(Spoken(before), [Is].EqualTo({"Frequency, " & Rig.Radio("FA").Substring(0, 7)}))
+    End Sub
+
+    <Test>
+    Public Sub SpeechFollowsLanguageRateAndVoice()
+        Dim f = Rig.Form
+        Rig.ShowTab(f.UtilityTabPage)
+        Dim before = Wavs()
+        f.SayTestButton.PerformClick()
+        Dim greeting = Spoken(before)
+        Assert.That(greeting, Has.Length.EqualTo(3))
+        Assert.That(greeting(0), [Is].EqualTo("Greetings " & Environment.UserName & " from, Q, R, Z, Master Commander"))
+        f.LanguageButton.PerformClick()
+        Assert.That(f.LanguageButton.Text, [Is].EqualTo("Italiano"))
+        before = Wavs()
+        Dim mark = Rig.Mark()
+        f.SayModeButton.PerformClick()
+        f.SaySignalButton.PerformClick()
+        f.LanguageButton.PerformClick()
+        Assert.That(Spoken(before), [Is].EqualTo({"Modo, U S B", "Segnale, S 4"}))
+        ' The bar shows the radio's S-meter reading (RM1nnn; 39-53 is S 4).
+        Assert.That("RM1" & f.SunitsProgressBar.Value.ToString("000") & ";", [Is].EqualTo(Rig.Sent(mark).Last().Split(vbTab(0))(1)))
+        ' The same text slower and faster, then in another voice.
+        Dim rate = f.RateOfSpeechBar.Value, voice = f.VoxOptions.SelectedIndex
+        Dim sizes As New List(Of Long)
+        For Each r In {-10, 10}
+            f.RateOfSpeechBar.Value = r
+            before = Wavs()
+            f.SayFreqButton.PerformClick()
+            sizes.Add(New FileInfo(Wavs().Except(before).Single()).Length)
+        Next
+        f.VoxOptions.SelectedIndex = f.VoxOptions.Items.IndexOf(f.VoxOptions.Items.Cast(Of String)().First(Function(v) v.Contains("Italian")))
+        before = Wavs()
+        f.SayFreqButton.PerformClick()
+        Dim italian = File.ReadAllBytes(Wavs().Except(before).Single())
+        f.VoxOptions.SelectedIndex = voice
+        f.RateOfSpeechBar.Value = rate
+        Assert.That(sizes(1), [Is].LessThan(sizes(0) * 2 / 3))
+        Assert.That(italian.Length, [Is].Not.EqualTo(sizes(1)))
+    End Sub
+
+    <Test>
+    Public Sub VoiceKeyerPlaysRecordsAndRepeats()
+        Dim f = Rig.Form
+        Rig.ShowTab(f.TxTabPage)
+        Dim mark = Rig.Mark()
+        f.DvMem3Button.PerformClick()
+        f.LMButton2.PerformClick()
+        ' In CW (set at the radio) the keys send nothing.
+        CType(Rig.Field(f, "RS232"), IO.Ports.SerialPort).WriteLine("MD03")
+        f.DvMem1Button.PerformClick()
+        f.LMButton1.PerformClick()
+        CType(Rig.Field(f, "RS232"), IO.Ports.SerialPort).WriteLine("MD02")
+        Assert.That(Sent(mark).Where(Function(c) c.StartsWith("PB") Or c.StartsWith("LM")), [Is].EqualTo({"PB03;", "LM02;"}))
+        f.VoiceSelector.Value = 2
+        f.VoiceDelay.Value = 1
+        mark = Rig.Mark()
+        f.RepeatVoiceKeyerButton.PerformClick()
+        Assert.That(f.DvMem1Button.Enabled Or f.VoiceSelector.Enabled, [Is].False)
+        ' The stand-in plays a message for 3 s; a second after its end the keyer plays it again.
+        Dim till = Date.Now.AddSeconds(10)
+        Do While Sent(mark).Count(Function(c) c = "PB02;") < 2 And Date.Now < till
+            Rig.Pump(100)
+        Loop
+        f.AbortRepeatButton.PerformClick()
+        Dim plays = Sent(mark).Where(Function(c) c <> "PB0;" And c.StartsWith("PB")).ToArray()
+        Assert.That(plays, [Is].EqualTo({"PB02;", "PB02;", "PB02;"}))
+        Assert.That(f.DvMem1Button.Enabled And f.VoiceSelector.Enabled And Not f.RepeatVoiceKeyerButton.Checked)
+    End Sub
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (display As IntPtr, keysym As ULong) As Byte
+    Private Declare Function XFlush Lib "libX11.so.6" (display As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (display As IntPtr) As Integer
+    Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (display As IntPtr, keycode As UInteger, isPress As Boolean, delay As ULong) As Integer
+
+    ''' <summary>Presses and releases the key (an X keysym) with the modifier keys held, on the test's own X connection.</summary>
+    Private Shared Sub Press(ParamArray keysyms() As ULong)
+        Dim d = XOpenDisplay(IntPtr.Zero)
+        For Each k In keysyms
+            XTestFakeKeyEvent(d, XKeysymToKeycode(d, k), True, 0)
+        Next
+        For Each k In keysyms.Reverse()
+            XTestFakeKeyEvent(d, XKeysymToKeycode(d, k), False, 0)
+        Next
+        XFlush(d)
+        XCloseDisplay(d)
+        Rig.Pump(300)
+    End Sub
+
+    <Test>
+    Public Sub RegisteredHotkeysRunTheirActions()
+        Const Ctrl As ULong = &HFFE3, Alt As ULong = &HFFE9
+        Dim f = Rig.Form
+        Rig.ShowTab(f.HotKeysTabPage)
+        Dim enabled = f.EnableHotKeyAssign.Checked
+        f.EnableHotKeyAssign.Checked = True
+        f.VK20.SelectedIndex = 13 ' M: MOX on/off
+        f.M20C.Checked = True
+        f.VK12.SelectedIndex = 12 ' L: LSB
+        f.M12A.Checked = True
+        f.SysHotKeysReg.PerformClick()
+        Try
+            Press(Ctrl, AscW("M"))
+            Assert.That(f.MoxRadioButton.Checked And Rig.Radio("TX") = "1")
+            Press(Alt, AscW("L"))
+            Assert.That(Rig.Radio("MD0"), [Is].EqualTo("1"))
+            Press(Ctrl, AscW("M"))
+            Assert.That(f.MoxRadioButton.Checked Or Rig.Radio("TX") <> "0", [Is].False)
+        Finally
+            f.VK20.SelectedIndex = 0 : f.M20C.Checked = False
+            f.VK12.SelectedIndex = 0 : f.M12A.Checked = False
+            f.SysHotKeysReg.PerformClick()
+            f.EnableHotKeyAssign.Checked = enabled
+            zenmeFen.MainForm.UnregisterHotKey(f.Handle, 20)
+            zenmeFen.MainForm.UnregisterHotKey(f.Handle, 12)
+            AtRadio("MD02")
+        End Try
+        ' Released keys do nothing.
+        Press(Ctrl, AscW("M"))
+        Assert.That(f.MoxRadioButton.Checked, [Is].False)
+    End Sub
+End Class
