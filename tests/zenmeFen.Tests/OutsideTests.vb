@@ -156,4 +156,28 @@ Public Class OutsideTests
         Press(Ctrl, AscW("M"))
         Assert.That(f.MoxRadioButton.Checked, [Is].False)
     End Sub
+
+    <Test>
+    Public Sub EmailedPresetsGoToTheOutboxAsAnAttachment()
+        Dim outbox = Environment.GetEnvironmentVariable("ZENMEFEN_OUTBOX")
+        Dim before = If(Directory.Exists(outbox), Directory.GetFiles(outbox), {})
+        Dim name = "ZenmeFen FT 2000 EQ from " & Environment.GetEnvironmentVariable("USERNAME") & ".txt"
+        Rig.ShowTab(Rig.Form.UtilityTabPage)
+        Rig.Form.EmailButton.PerformClick()
+        Dim till = Date.Now.AddSeconds(10)
+        Do Until (Directory.Exists(outbox) AndAlso Directory.GetFiles(outbox).Length > before.Length) Or Date.Now > till
+            Rig.Pump(100)
+        Loop
+        Rig.Pump(200)
+        Dim mail = File.ReadAllText(Directory.GetFiles(outbox).Except(before).Single())
+        Assert.That(mail, Does.Contain("Subject: ZenmeFen equalizer preset").And.Contain("The file is named " & name))
+        Dim part = Text.RegularExpressions.Regex.Match(mail, "filename=""([^""]*)""\r\nContent-Transfer-Encoding: base64\r\n\r\n([^-]*)")
+        Assert.That(part.Groups(1).Value, [Is].EqualTo(name))
+        ' The 40 presets as the EQ export writes them: a header and one row of 22 numbers and a name each.
+        Dim rows = Text.Encoding.UTF8.GetString(Convert.FromBase64String(part.Groups(2).Value)).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.That(rows(0), Does.StartWith("#ZenmeFen 40,FreqL,FreqM,FreqH,GainL"))
+        Assert.That(rows.Skip(1).Select(Function(r) r.Split(","c).Length), [Is].EqualTo(Enumerable.Repeat(23, 40)))
+        ' The attachment is not left in the log folder.
+        Assert.That(File.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Station_Operator", "ZenmeFen_Log", name)), [Is].False)
+    End Sub
 End Class
