@@ -99,6 +99,7 @@ Public Class OutsideTests
             Rig.Pump(100)
         Loop
         f.AbortRepeatButton.PerformClick()
+        Rig.Pump(200)
         Dim plays = Sent(mark).Where(Function(c) c <> "PB0;" And c.StartsWith("PB")).ToArray()
         Assert.That(plays, [Is].EqualTo({"PB02;", "PB02;", "PB02;"}))
         Assert.That(f.DvMem1Button.Enabled And f.VoiceSelector.Enabled And Not f.RepeatVoiceKeyerButton.Checked)
@@ -179,5 +180,40 @@ Public Class OutsideTests
         Assert.That(rows.Skip(1).Select(Function(r) r.Split(","c).Length), [Is].EqualTo(Enumerable.Repeat(23, 40)))
         ' The attachment is not left in the log folder.
         Assert.That(File.Exists(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Station_Operator", "ZenmeFen_Log", name)), [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub UploadedProfileIsListedAndApplies()
+        Dim f = Rig.Form, name = "T5 " & Date.Now.Ticks
+        Rig.ShowTab(f.FT2KcomTabPage)
+        Rig.Answer(DialogResult.Yes)
+        f.InternetAccess.PerformClick()
+        Assert.That(f.CheckInternetLabel.Text, [Is].EqualTo("Server pinged successfully."), String.Join(vbLf, Rig.Said))
+        Assert.That(f.MicToFt2kGroup.Enabled And f.WebMicListGroup.Enabled)
+        Try
+            ' Upload the radio's own setting under a new name.
+            f.RtxMemCheck.Checked = True
+            f.FormCallsign.Text = "XX0XX"
+            f.FormSettingName.Text = name
+            Dim percent = Int(f.MicGainCursor.Value / f.MicGainCursor.Maximum * 100)
+            Rig.Said.Clear()
+            f.WebExportButton.PerformClick()
+            Assert.That(Rig.Said, Has.Some.StartsWith("You have exported your Microphone EQ settings succesfully"))
+            CType(Rig.Field(f.WebDownList, "Face"), Button).PerformClick()
+            Dim row = f.WebMicSettingGrid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(2).Value) = name)
+            Assert.That({row.Cells(1).Value, row.Cells(27).Value}, [Is].EqualTo({"XX0XX", CStr(percent)}))
+            ' Apply it after the radio's mic gain was turned: the shared percentage comes back.
+            AtRadio("MG200")
+            f.WebMicSettingGrid.CurrentCell = row.Cells(0)
+            Rig.Answer(DialogResult.Yes)
+            GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.WebMicSettingGrid, {New DataGridViewCellEventArgs(0, row.Index)})
+            Assert.That(Rig.Radio("MG"), [Is].EqualTo(Int(percent * 2.55).ToString("000")))
+            Assert.That(f.A_TabControl.SelectedTab, [Is].SameAs(f.TxTabPage))
+        Finally
+            Rig.ShowTab(f.FT2KcomTabPage)
+            Rig.Answer(DialogResult.Yes)
+            f.InternetAccess.PerformClick()
+        End Try
+        Assert.That(f.MicToFt2kGroup.Enabled Or f.WebMicListGroup.Enabled, [Is].False)
     End Sub
 End Class
