@@ -133,6 +133,24 @@ Partial Public Class MainForm
         MyBase.WndProc(m)
     End Sub
 
+    ''' <summary>
+    ''' Mono's window procedure does not move a window pressed on its caption, as Windows does for the
+    ''' panels' WM_NCLBUTTONDOWN (HTCAPTION): here the panel follows the mouse until the button is up.
+    ''' </summary>
+    Protected Overrides Sub DefWndProc(ByRef m As Message)
+        If m.Msg = WM_NCLBUTTONDOWN And m.WParam.ToInt32 = 2 Then
+            Dim Panel As Control = Control.FromHandle(m.HWnd)
+            Dim Grip As New Size(MousePosition.X - Panel.Left, MousePosition.Y - Panel.Top)
+            Do While MouseButtons = MouseButtons.Left
+                Panel.Location = MousePosition - Grip
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            Loop
+        Else
+            MyBase.DefWndProc(m)
+        End If
+    End Sub
+
 
     ''' <summary>
     ''' VB bounds are inclusive: 41 rows by 22 columns, indices 0-40 and 0-21.
