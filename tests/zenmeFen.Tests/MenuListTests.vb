@@ -84,7 +84,7 @@ Public Class MenuListTests
         End Try
     End Sub
 
-    Private Shared Function RadioSh(dir As String, args As String) As String
+    Friend Shared Function RadioSh(dir As String, args As String) As String
         Dim start As New ProcessStartInfo("bash", "stubs/radio/radio.sh " & args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         start.EnvironmentVariables.Remove("RADIO_PORT")
         start.EnvironmentVariables("RADIO_DIR") = dir
