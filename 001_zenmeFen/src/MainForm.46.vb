@@ -314,7 +314,9 @@ Partial Public Class MainForm
         ' UseShellExecute opens the .txt file with the program associated with that extension, and
         ' this method does not wait for it.
         chiamata3 = New System.Diagnostics.Process()
-        chiamata3.StartInfo.FileName = FileName
+        ' Mono shell-executes only executable files, so the desktop's opener is given the report.
+        chiamata3.StartInfo.FileName = "xdg-open"
+        chiamata3.StartInfo.Arguments = """" & Path.GetFullPath(FileName) & """"
         chiamata3.StartInfo.UseShellExecute = True
         chiamata3.Start()
     End Sub
