@@ -188,7 +188,9 @@ Partial Public Class MainForm
         ' missing, nothing happens.
         If File.Exists(MyProgramDir & "Release notes.txt") Then
             Dim NotesProcess As New Process
-            NotesProcess.StartInfo.FileName = MyProgramDir & "Release notes.txt"
+            ' Mono shell-executes only executable files, so the desktop's opener is given the notes.
+            NotesProcess.StartInfo.FileName = "xdg-open"
+            NotesProcess.StartInfo.Arguments = """" & Path.GetFullPath(MyProgramDir & "Release notes.txt") & """"
             NotesProcess.StartInfo.UseShellExecute = True
             NotesProcess.Start()
         End If
