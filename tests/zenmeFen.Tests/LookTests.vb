@@ -94,10 +94,19 @@ Public Class LookTests
         CType(Rig.Field(f.Help, "Face"), Button).PerformClick()
         Assert.That(Rig.Said.Count, [Is].EqualTo(2))
         Assert.That(Rig.Said(1), Does.StartWith("On Screen Equalizer Editing"))
-        ' The release notes live in MyProgramDir (Program Files\ZenmeFen); with no notes installed the button does nothing.
+        ' The release notes are opened from the program's folder, MyProgramDir (here one the test makes).
         Rig.ShowTab(f.UtilityTabPage)
-        f.ReleaseNotesButton.PerformClick()
-        Assert.That(Rig.Said.Count, [Is].EqualTo(2))
+        Dim programDir = GetType(zenmeFen.MainForm).GetField("MyProgramDir", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim installed = programDir.GetValue(f), notes = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "Release notes.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(notes))
+        File.WriteAllText(notes, "1.0.0")
+        programDir.SetValue(f, Path.GetDirectoryName(notes) & "\")
+        Try
+            Assert.That(Rig.Opened(Sub() f.ReleaseNotesButton.PerformClick()), [Is].EqualTo(notes))
+        Finally
+            programDir.SetValue(f, installed)
+            Directory.Delete(Path.GetDirectoryName(notes), True)
+        End Try
     End Sub
 
     <Test>
@@ -116,7 +125,9 @@ Public Class LookTests
         Dim utility = f.A_TabControl.GetTabRect(f.A_TabControl.TabPages.IndexOf(f.UtilityTabPage))
         Dim utilityTab = f.A_TabControl.PointToScreen(utility.Location + New Size(utility.Width \ 2, utility.Height \ 2))
         Dim start As New ProcessStartInfo("mono", """" & Path.GetFullPath("001_zenmeFen/src/bin/Release/net48/zenmeFen.exe") & """") With {.UseShellExecute = False}
-        start.EnvironmentVariables("HOME") = home
+        For Each v In {"HOME", "XDG_DATA_HOME", "XDG_CONFIG_HOME"}
+            start.EnvironmentVariables(v) = home
+        Next
         start.EnvironmentVariables(mark.Split("="c)(0)) = mark.Split("="c)(1)
         f.Location = New Point(-f.Width - 100, 0)
         Dim child = Process.Start(start)
