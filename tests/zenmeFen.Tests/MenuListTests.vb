@@ -62,7 +62,7 @@ Public Class MenuListTests
     End Sub
 
     ''' <summary>Runs act on a second program window, connected like the first to a stand-in radio of another model.</summary>
-    Private Shared Sub WithRadio(model As String, act As Action(Of zenmeFen.MainForm))
+    Friend Shared Sub WithRadio(model As String, act As Action(Of zenmeFen.MainForm))
         Dim dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim port = Text.RegularExpressions.Regex.Match(RadioSh(dir, "start """ & model & """"), "RADIO_PORT=(\S+)").Groups(1).Value
         Dim f As New zenmeFen.MainForm()

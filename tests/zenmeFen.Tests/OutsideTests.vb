@@ -159,6 +159,27 @@ Public Class OutsideTests
     End Sub
 
     <Test>
+    Public Sub SavedHotkeysAreRegisteredAtLoad()
+        Dim keys = zenmeFen.My.MySettings.Default.VirtualKeysSet
+        ' Slot 20 (MOX) on M, as the hotkey page saved it; the modifiers are not saved, so M alone.
+        zenmeFen.My.MySettings.Default.VirtualKeysSet = "MC" & String.Concat(Enumerable.Repeat(",0", 19)) & ",13"
+        Try
+            MenuListTests.WithRadio("FT 2000", Sub(f)
+                                                   Try
+                                                       Press(AscW("M"))
+                                                       Assert.That(f.MoxRadioButton.Checked)
+                                                       Press(AscW("M"))
+                                                       Assert.That(f.MoxRadioButton.Checked, [Is].False)
+                                                   Finally
+                                                       zenmeFen.MainForm.UnregisterHotKey(f.Handle, 20)
+                                                   End Try
+                                               End Sub)
+        Finally
+            zenmeFen.My.MySettings.Default.VirtualKeysSet = keys
+        End Try
+    End Sub
+
+    <Test>
     Public Sub EmailedPresetsGoToTheOutboxAsAnAttachment()
         Dim outbox = Environment.GetEnvironmentVariable("ZENMEFEN_OUTBOX")
         Dim before = If(Directory.Exists(outbox), Directory.GetFiles(outbox), {})
