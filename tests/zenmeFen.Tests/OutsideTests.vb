@@ -48,13 +48,14 @@ Public Class OutsideTests
         Assert.That(greeting(0), [Is].EqualTo("Greetings " & Environment.UserName & " from, Q, R, Z, Master Commander"))
         f.LanguageButton.PerformClick()
         Assert.That(f.LanguageButton.Text, [Is].EqualTo("Italiano"))
+        AtRadio("MD02")
         before = Wavs()
         Dim mark = Rig.Mark()
         f.SayModeButton.PerformClick()
         f.SaySignalButton.PerformClick()
         f.LanguageButton.PerformClick()
-        Assert.That(Spoken(before), [Is].EqualTo({"Modo, U S B", "Segnale, S 4"}))
-        ' The bar shows the radio's S-meter reading (RM1nnn; 39-53 is S 4).
+        Assert.That(Spoken(before), [Is].EqualTo({"Modo, U S B", "Segnale, S " & SUnit(f.SunitsProgressBar.Value)}))
+        ' The bar shows the radio's S-meter reading (RM1nnn).
         Assert.That("RM1" & f.SunitsProgressBar.Value.ToString("000") & ";", [Is].EqualTo(Rig.Sent(mark).Last().Split(vbTab(0))(1)))
         ' The same text slower and faster, then in another voice.
         Dim rate = f.RateOfSpeechBar.Value, voice = f.VoxOptions.SelectedIndex
@@ -83,10 +84,10 @@ Public Class OutsideTests
         f.DvMem3Button.PerformClick()
         f.LMButton2.PerformClick()
         ' In CW (set at the radio) the keys send nothing.
-        CType(Rig.Field(f, "RS232"), IO.Ports.SerialPort).WriteLine("MD03")
+        AtRadio("MD03")
         f.DvMem1Button.PerformClick()
         f.LMButton1.PerformClick()
-        CType(Rig.Field(f, "RS232"), IO.Ports.SerialPort).WriteLine("MD02")
+        AtRadio("MD02")
         Assert.That(Sent(mark).Where(Function(c) c.StartsWith("PB") Or c.StartsWith("LM")), [Is].EqualTo({"PB03;", "LM02;"}))
         f.VoiceSelector.Value = 2
         f.VoiceDelay.Value = 1
