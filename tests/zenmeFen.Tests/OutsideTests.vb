@@ -89,6 +89,7 @@ Public Class OutsideTests
         f.LMButton1.PerformClick()
         AtRadio("MD02")
         Assert.That(Sent(mark).Where(Function(c) c.StartsWith("PB") Or c.StartsWith("LM")), [Is].EqualTo({"PB03;", "LM02;"}))
+        Dim selected = f.VoiceSelector.Value, delay = f.VoiceDelay.Value
         f.VoiceSelector.Value = 2
         f.VoiceDelay.Value = 1
         mark = Rig.Mark()
@@ -101,6 +102,7 @@ Public Class OutsideTests
         Loop
         f.AbortRepeatButton.PerformClick()
         Rig.Pump(200)
+        f.VoiceSelector.Value = selected : f.VoiceDelay.Value = delay
         Dim plays = Sent(mark).Where(Function(c) c <> "PB0;" And c.StartsWith("PB")).ToArray()
         Assert.That(plays, [Is].EqualTo({"PB02;", "PB02;", "PB02;"}))
         Assert.That(f.DvMem1Button.Enabled And f.VoiceSelector.Enabled And Not f.RepeatVoiceKeyerButton.Checked)
@@ -206,7 +208,7 @@ Public Class OutsideTests
 
     <Test>
     Public Sub UploadedProfileIsListedAndApplies()
-        Dim f = Rig.Form, name = "T5 " & Date.Now.Ticks
+        Dim f = Rig.Form, name = "T5 " & Date.Now.Ticks, gain = Rig.Radio("MG")
         Rig.ShowTab(f.FT2KcomTabPage)
         Rig.Answer(DialogResult.Yes)
         f.InternetAccess.PerformClick()
@@ -232,6 +234,7 @@ Public Class OutsideTests
             Assert.That(Rig.Radio("MG"), [Is].EqualTo(Int(percent * 2.55).ToString("000")))
             Assert.That(f.A_TabControl.SelectedTab, [Is].SameAs(f.TxTabPage))
         Finally
+            AtRadio("MG" & gain)
             Rig.ShowTab(f.FT2KcomTabPage)
             Rig.Answer(DialogResult.Yes)
             f.InternetAccess.PerformClick()
