@@ -145,6 +145,7 @@ Public Class LookTests
                 Rig.Pump(200)
             Loop
             Assert.That(preset("FT 2000D"), "the child did not connect as an FT 2000D")
+            till = Date.Now.AddSeconds(60)
             Do Until child.HasExited Or Date.Now > till
                 Click(utilityTab, reset)
                 Rig.Pump(1500)

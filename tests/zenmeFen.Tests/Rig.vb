@@ -90,14 +90,28 @@ Public Class Rig
         Return GetType(zenmeFen.MainForm).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, args)
     End Function
 
+    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far: its log
+    ''' stays still for 0.2 s (at most 3 s, as a background worker may keep sending).</summary>
+    Public Shared Sub Settle()
+        Dim n = -1, quiet = 0, till = Date.Now.AddSeconds(3)
+        Do Until quiet = 4 OrElse Date.Now > till
+            Thread.Sleep(50)
+            Dim lines = Mark()
+            quiet = If(n = lines, quiet + 1, 0)
+            n = lines
+        Loop
+    End Sub
+
     ''' <summary>What the stand-in radio holds under a key (a command with its selector, e.g. "FA", "MD0", "EX001").</summary>
     Public Shared Function Radio(key As String) As String
+        Settle()
         Dim json = File.ReadAllText(Environment.GetEnvironmentVariable("RADIO_STATE"))
         Return Regex.Match(json, """" & key & """: ""([^""]*)""").Groups(1).Value
     End Function
 
     ''' <summary>The commands the radio received since the mark (a line count of its log, from Mark()).</summary>
     Public Shared Function Sent(Optional since As Integer = 0) As String()
+        Settle()
         Dim lines = File.ReadAllLines(Environment.GetEnvironmentVariable("RADIO_LOG"))
         Return lines.Skip(since).ToArray()
     End Function

@@ -7,16 +7,6 @@ Public Class RxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
-    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far (its log is still for 0.5 s).</summary>
-    Private Shared Sub Settle()
-        Dim n = -1, quiet = 0
-        Do Until quiet = 5
-            Threading.Thread.Sleep(100)
-            quiet = If(n = Rig.Mark(), quiet + 1, 0)
-            n = Rig.Mark()
-        Loop
-    End Sub
-
     ''' <summary>Lets the form run (timers poll the radio) until the condition holds, at most 15 s.</summary>
     Private Shared Sub PumpUntil(condition As Func(Of Boolean))
         Dim till = Date.Now.AddSeconds(15)
@@ -93,7 +83,7 @@ Public Class RxTests
         Slide(f.BwWidthTrackBar, 1020)
         Slide(f.BwShiftTrackBar, 250)
         Press(f.RoofButton, f.Amp2Button, f.Att12Button, f.AntButton2, f.AtuCheckButton, f.VrfRadioButton, f.VrfAddButton)
-        Settle()
+        Rig.Settle()
         Assert.That(Radio("AG0", "RG0", "NR0", "RL0", "BC0", "NB0", "NL0", "BP00", "BP01", "EX092", "GT0"), [Is].EqualTo({"128", "200", "1", "07", "1", "1", "030", "001", "150", "0", "1"}))
         Assert.That(Radio("CO00", "CO01", "EX090", "EX091", "SH0", "IS0", "RF0", "PA0", "RA0", "AN0", "AC", "VF0"), [Is].EqualTo({"01", "15", "-03", "07", "21", "+0250", "3", "2", "2", "20", "001", "1051"}))
         Assert.That({f.NotchFreqLabel.Text, f.NotchWidthRadioButton.Text, f.IFwidthValueLabel.Text, f.DisplayContourFreq.Text, f.DisplayContourGain.Text, f.RoofButton.Text},
@@ -104,7 +94,7 @@ Public Class RxTests
 
         ' Narrow IF with its 200 Hz filter.
         Press(f.IfNar, f.Nar3)
-        Settle()
+        Rig.Settle()
         Assert.That(Radio("NA0", "EX104"), [Is].EqualTo({"1", "03"}))
         Assert.That(f.BwWidthTrackBar.Enabled, [Is].False)
 
@@ -120,7 +110,7 @@ Public Class RxTests
         Slide(f.TrackBarContourFreq, 30)
         Press(f.RxLoadAButton)
         PumpUntil(Function() f.FastAgcButton.Checked)
-        Settle()
+        Rig.Settle()
         Assert.That(Radio("CO00", "CO01", "PA0", "GT0", "NA0", "EX104", "RF0", "AN0"), [Is].EqualTo({"01", "15", "2", "1", "1", "03", "3", "20"}))
         Assert.That({f.TrackBarContourFreq.Value, f.Nar3.Checked, f.Amp2Button.Checked, f.FastAgcButton.Checked}, [Is].EqualTo({15, True, True, True}))
 
@@ -129,13 +119,13 @@ Public Class RxTests
         Press(f.Cw1Button)
         Rig.ShowTab(f.RxTabPage)
         Press(f.APFbutton)
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("MD0"), Rig.Radio("CO00"), f.ContourGroupBox.Enabled.ToString()}, [Is].EqualTo({"3", "02", "False"}))
         Press(f.APFbutton)
         Rig.ShowTab(f.DialTabPage)
         Press(f.USBbutton)
         Rig.ShowTab(f.RxTabPage)
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("MD0"), Rig.Radio("CO00"), f.ContourGroupBox.Enabled.ToString()}, [Is].EqualTo({"2", "00", "True"}))
     End Sub
 
@@ -167,7 +157,7 @@ Public Class RxTests
         Assert.That(Rig.Said.Skip(said), [Is].EqualTo({"Wrong RX setting source file"}))
         Rig.ShowTab(f.RxTabPage)
         Press(f.RxLoadAButton)
-        Settle()
+        Rig.Settle()
         Assert.That({f.TrackBarContourFreq.Value, f.TrackBarContourGain.Value, f.TrackBarContourQ.Value}, [Is].EqualTo({12, 4, 3}))
         Assert.That(Radio("CO01", "EX090", "EX091"), [Is].EqualTo({"12", "+04", "03"}))
     End Sub
@@ -178,7 +168,7 @@ Public Class RxTests
         StoreContour(f.RxStoreAButton, 15, -3, 7)
         StoreContour(f.RxStoreBButton, 30, 12, 2)
         Press(f.ContourResetButton)
-        Settle()
+        Rig.Settle()
         Assert.That({f.DisplayContourFreq.Text, f.DisplayContourGain.Text, f.DisplayContourQ.Text}, [Is].EqualTo({"2000", "+00", "6"}))
         Assert.That(Radio("CO01", "EX090", "EX091", "SH0"), [Is].EqualTo({"20", "+00", "06", "16"}))
 
@@ -191,11 +181,11 @@ Public Class RxTests
             Rig.ShowTab(f.UtilityTabPage)
             Rig.Answer(file)
             Press(f.ContourToHrdButton)
-            Settle()
+            Rig.Settle()
             Dim m = Rig.Mark()
             f.UpDown1.Value = 1
             f.UpDown1.Value = 0
-            Settle()
+            Rig.Settle()
             asked = Rig.Sent(m)
         Finally
             rtx.SetValue(f, "FT 2000")

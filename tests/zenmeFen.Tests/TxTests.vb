@@ -8,16 +8,6 @@ Public Class TxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
 
-    ''' <summary>Waits, without letting the form run, until the radio has taken every command sent so far (its log is still for 0.5 s).</summary>
-    Private Shared Sub Settle()
-        Dim n = -1, quiet = 0
-        Do Until quiet = 5
-            Threading.Thread.Sleep(100)
-            quiet = If(n = Rig.Mark(), quiet + 1, 0)
-            n = Rig.Mark()
-        Loop
-    End Sub
-
     ''' <summary>Lets the form run (timers poll the radio) until the condition holds, at most 15 s.</summary>
     Private Shared Sub PumpUntil(condition As Func(Of Boolean))
         Dim till = Date.Now.AddSeconds(15)
@@ -93,17 +83,17 @@ Public Class TxTests
         Slide(f.TrackBarGainHigh, 100)
         ' The high curve's peak dragged to the right and down.
         Drag(350, 100, 375, -60)
-        Settle()
+        Rig.Settle()
         Assert.That({f.DisplayLowFreq.Text, f.DisplayLowGain.Text, f.DisplayLowQ.Text, f.DisplayHighFreq.Text, f.DisplayHighGain.Text}, [Is].EqualTo({"600", "-5", "7", "2800", "-3"}))
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX124"), Rig.Radio("EX125"), Rig.Radio("EX129"), Rig.Radio("EX130")}, [Is].EqualTo({"06", "-05", "07", "14", "-03"}))
         ' The same sliders edit the speech processor's equalizer once it is chosen; its reset flattens it.
         Press(f.ProcEqualizerEngage)
         Slide(f.TrackBarFreqLow, -20)
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("EX132"), Rig.Radio("EX123"), f.DisplayLowFreq.Text}, [Is].EqualTo({"02", "06", "200"}))
         f.ProcEqualizerOffButton.PerformClick()
         Press(f.MicEqualizerEngage)
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("EX132"), Rig.Radio("EX133"), Rig.Radio("EX134"), f.DisplayLowFreq.Text}, [Is].EqualTo({"00", "+00", "05", "600"}))
 
         f.EqualizerOffButton.PerformClick()
@@ -123,7 +113,7 @@ Public Class TxTests
         Slide(f.DvkMonLvlTrackBar, 45)
         f.MoxRadioButton.Checked = True
         PumpUntil(Function() f.TxMeter.Level > 0)
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX124"), Rig.Radio("EX125"), Rig.Radio("EX129"), f.DisplayHighFreq.Text}, [Is].EqualTo({"00", "+00", "05", "00", "0"}))
         Assert.That({Rig.Radio("MG"), Rig.Radio("PL"), Rig.Radio("PR"), Rig.Radio("PC"), Rig.Radio("EX083"), Rig.Radio("EX082")}, [Is].EqualTo({"128", "077", "1", "150", "2", "1"}))
         Assert.That({Rig.Radio("VX"), Rig.Radio("VG"), Rig.Radio("VD"), Rig.Radio("EX040"), Rig.Radio("ML0"), Rig.Radio("ML1"), Rig.Radio("EX016"), Rig.Radio("EX015")},
@@ -142,7 +132,7 @@ Public Class TxTests
         f.ProcOnOffButton.Checked = False
         f.MikeFrontButton.Checked = True
         Slide(f.RfTrackBar, 100)
-        Settle()
+        Rig.Settle()
         Assert.That(Rig.Radio("TX") & Rig.Radio("VX") & Rig.Radio("ML0"), [Is].EqualTo("00000"))
     End Sub
 
@@ -155,12 +145,12 @@ Public Class TxTests
         ' codes sent on the way are kept.
         Dim sweep = Function(bar As MACTrackBar, menu As String, stepBy As Integer)
                         Slide(bar, bar.Minimum)
-                        Settle()
+                        Rig.Settle()
                         Dim m = Rig.Mark()
                         For v = bar.Minimum + stepBy To bar.Maximum Step stepBy
                             Slide(bar, v)
                         Next
-                        Settle()
+                        Rig.Settle()
                         Return String.Join(" ", Rig.Sent(m).Where(Function(l) l.StartsWith(menu) AndAlso l(5) <> ";"c).Select(Function(l) l.Substring(5, l.IndexOf(";"c) - 5)))
                     End Function
         Assert.That(sweep(f.TrackBarFreqLow, "EX123", 2), [Is].EqualTo("02 03 04 05 06 07"))
@@ -198,7 +188,7 @@ Public Class TxTests
         Slide(f.TrackBarFreqHigh, f.TrackBarFreqHigh.Value)
         Assert.That(f.DisplayHighFreq.Text, [Is].EqualTo("2400"))
         f.SendEquButton.PerformClick()
-        Settle()
+        Rig.Settle()
         Assert.That({Rig.Radio("EX123"), Rig.Radio("EX129"), Rig.Radio("EX130"), Rig.Radio("MG")}, [Is].EqualTo({"06", "10", "+05", "090"}))
         f.UpDown1.Value = 0
     End Sub
