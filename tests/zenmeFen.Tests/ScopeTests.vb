@@ -15,14 +15,19 @@ Public Class ScopeTests
         Rig.Pump(100)
     End Sub
 
-    ''' <summary>Waits for a sweep's worker to finish.</summary>
-    Private Shared Sub Await(w As ComponentModel.BackgroundWorker)
+    ''' <summary>Starts a sweep with its button and waits for its worker to finish without error.</summary>
+    Private Shared Sub Sweep(w As ComponentModel.BackgroundWorker, start As Button)
+        Dim err As Exception = Nothing
+        Dim done As ComponentModel.RunWorkerCompletedEventHandler = Sub(s, e) err = e.Error
+        AddHandler w.RunWorkerCompleted, done
+        Click(start)
         Dim till = Date.Now.AddSeconds(60)
-        Rig.Pump(100)
         Do While w.IsBusy And Date.Now < till
             Rig.Pump(100)
         Loop
         Rig.Pump(100)
+        RemoveHandler w.RunWorkerCompleted, done
+        Assert.That(err, [Is].Null)
     End Sub
 
     ''' <summary>The mouse moved over the graph to x on its scale.</summary>
@@ -40,8 +45,7 @@ Public Class ScopeTests
         Click(f.BandSpeed4)
         Click(f.ScanA)
         Dim m = Rig.Mark()
-        Click(f.BandScopeStartButton)
-        Await(f.BKG_bandscan)
+        Sweep(f.BKG_bandscan, f.BandScopeStartButton)
         Dim sent = Rig.Sent(m)
         Dim pts = f.BandGraphControl.GraphPane.CurveList("Signal").Points
         Assert.That(sent.Where(Function(l) l.StartsWith("SM0;")).Count(), [Is].EqualTo(351))
@@ -84,8 +88,7 @@ Public Class ScopeTests
         Assert.That(Rig.Radio("FA"), [Is].EqualTo("14000000"))
         Dim m = Rig.Mark()
         Rig.Answer(DialogResult.Yes)
-        Click(f.SwrButton)
-        Await(f.BKG_swr)
+        Sweep(f.BKG_swr, f.SwrButton)
         Dim sent = Rig.Sent(m).Select(Function(l) l.Split(ControlChars.Tab)(0)).ToArray()
         Dim steps = sent.Count(Function(l) l = "EU090;")
         Assert.That(steps, [Is].EqualTo(39))
