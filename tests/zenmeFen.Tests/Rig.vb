@@ -20,6 +20,9 @@ Public Class Rig
 
     <OneTimeSetUp>
     Public Sub Start()
+        ' An exception the form's message loop doesn't handle is printed, so one test's failure doesn't let Mono's
+        ' exception dialog close every window.
+        AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("Unhandled in the message loop: " & e.Exception.ToString())
         Answerer.Start()
         Form = New zenmeFen.MainForm()
         Form.Show()
