@@ -99,12 +99,13 @@ Public Class MenuListTests
     Public Sub PreviewThenPrintSendsThePagesToThePrinter()
         Dim pdfs = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
-        Dim pages = 0
+        Dim pages = 0, till = Date.Now.AddSeconds(30)
         Dim count As Printing.PrintPageEventHandler = Sub(o, e) pages += 1
         Download()
         AddHandler Rig.Form.PrintDocument.PrintPage, count
         Try
-            WithDialogs(Sub(f) f.Close(), Sub() Rig.Form.PrintPreviewButton.PerformClick())
+            ' The preview closes once it has drawn its pages (or after 30 s).
+            WithDialogs(Sub(f) If pages > 0 OrElse Date.Now > till Then f.Close(), Sub() Rig.Form.PrintPreviewButton.PerformClick())
             Dim previewed = pages
             Assert.That(previewed, [Is].GreaterThan(1))
             pages = 0
@@ -114,7 +115,7 @@ Public Class MenuListTests
         Finally
             RemoveHandler Rig.Form.PrintDocument.PrintPage, count
         End Try
-        Dim till = Date.Now.AddSeconds(20)
+        till = Date.Now.AddSeconds(20)
         Do Until (Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs).Length > before) Or Date.Now > till
             Rig.Pump(200)
         Loop

@@ -5,6 +5,7 @@ Imports System.Threading
 
 <Assembly: Apartment(ApartmentState.STA)>
 <Assembly: NonParallelizable>
+<Assembly: FreshAnswers>
 
 ''' <summary>
 ''' The program as a user starts it: one MainForm, shown under Xvfb and connected to the stand-in radio
@@ -15,7 +16,8 @@ Imports System.Threading
 Public Class Rig
     Public Shared Form As zenmeFen.MainForm
     Public Shared ReadOnly Said As New List(Of String)
-    Private Shared ReadOnly Replies As New Queue(Of Object)
+    Friend Shared ReadOnly Replies As New Queue(Of Object)
+    Private Shared Unanswered As Form, UnansweredSince As Date
     Private Shared WithEvents Answerer As New System.Windows.Forms.Timer With {.Interval = 50}
 
     <OneTimeSetUp>
@@ -72,6 +74,13 @@ Public Class Rig
                 If TypeOf owner Is FileDialog AndAlso Replies.Count > 0 AndAlso TypeOf Replies.Peek() Is String Then
                     CType(Field(owner, "fileNameComboBox"), ComboBox).Text = CStr(Replies.Dequeue())
                     CType(Field(owner, "openSaveButton"), Button).PerformClick()
+                    Return
+                End If
+                ' A dialog no one answers is closed after 20 s: the test fails instead of waiting forever.
+                If f IsNot Unanswered Then
+                    Unanswered = f : UnansweredSince = Date.Now
+                ElseIf Date.Now > UnansweredSince.AddSeconds(20) Then
+                    f.Close()
                     Return
                 End If
             End If
@@ -148,4 +157,24 @@ Public Class Rig
         Form.A_TabControl.SelectedTab = page
         Pump(200)
     End Sub
+End Class
+
+''' <summary>Each test starts with no answers queued: answers a failed test left don't meet the next test's dialogs.</summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public Class FreshAnswersAttribute
+    Inherits Attribute
+    Implements ITestAction
+
+    Public Sub BeforeTest(test As Interfaces.ITest) Implements ITestAction.BeforeTest
+        Rig.Replies.Clear()
+    End Sub
+
+    Public Sub AfterTest(test As Interfaces.ITest) Implements ITestAction.AfterTest
+    End Sub
+
+    Public ReadOnly Property Targets As ActionTargets Implements ITestAction.Targets
+        Get
+            Return ActionTargets.Test
+        End Get
+    End Property
 End Class
