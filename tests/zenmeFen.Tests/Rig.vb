@@ -25,6 +25,9 @@ Public Class Rig
         ' An exception the form's message loop doesn't handle is printed, so one test's failure doesn't let Mono's
         ' exception dialog close every window.
         AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("Unhandled in the message loop: " & e.Exception.ToString())
+        ' File dialogs open in this folder: one that Mono's settings kept from an earlier run may be gone, and a dialog
+        ' opened there answers its Save or Open with a message box that the answerer, still inside its tick, never sees.
+        GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig").GetMethod("SetValue").Invoke(Nothing, {"FileDialog", "LastFolder", Environment.CurrentDirectory})
         Answerer.Start()
         Form = New zenmeFen.MainForm()
         Form.Show()
