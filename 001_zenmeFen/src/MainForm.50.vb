@@ -66,6 +66,9 @@ Partial Public Class MainForm
 
     Private Sub RotAbort_Click(sender As Object, e As EventArgs) Handles RotAbort.Click
         TimerToPosition.Enabled = False
+        ' As on arrival: the turn is stopped and the periodic poll resumes.
+        RS232.WriteLine("RO0")
+        TimerRot.Enabled = True
     End Sub
 
     Public Function RotEvaluateSpeed(ByRef Degree) As Object

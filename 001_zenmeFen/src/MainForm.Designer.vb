@@ -2906,6 +2906,8 @@ Partial Class MainForm
         Me.EQGraphSmallGroup.TabIndex = 3
         Me.EQGraphSmallGroup.ValuesPrimary.Heading = "Speech Proc Equ"
         'EqGraphSmall
+        Me.EqGraphSmall.IsEnableHZoom = False
+        Me.EqGraphSmall.IsEnableVZoom = False
         Me.EqGraphSmall.Location = New System.Drawing.Point(4, 4)
         Me.EqGraphSmall.Name = "EqGraphSmall"
         Me.EqGraphSmall.Size = New System.Drawing.Size(280, 170)
@@ -3490,6 +3492,7 @@ Partial Class MainForm
         'VoiceDelay
         Me.VoiceDelay.Location = New System.Drawing.Point(79, 94)
         Me.VoiceDelay.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
+        Me.VoiceDelay.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.VoiceDelay.Name = "VoiceDelay"
         Me.VoiceDelay.Size = New System.Drawing.Size(70, 22)
         Me.VoiceDelay.TabIndex = 13
@@ -4123,6 +4126,8 @@ Partial Class MainForm
         Me.IfFilterControlGroup.TabIndex = 14
         Me.IfFilterControlGroup.ValuesPrimary.Heading = "IF width / shift"
         'BwGraph
+        Me.BwGraph.IsEnableHZoom = False
+        Me.BwGraph.IsEnableVZoom = False
         Me.BwGraph.Location = New System.Drawing.Point(4, 4)
         Me.BwGraph.Name = "BwGraph"
         Me.BwGraph.Size = New System.Drawing.Size(320, 150)
@@ -4181,6 +4186,8 @@ Partial Class MainForm
         Me.ContourGroup.TabIndex = 15
         Me.ContourGroup.ValuesPrimary.Heading = "Contour / APF"
         'ContGraph
+        Me.ContGraph.IsEnableHZoom = False
+        Me.ContGraph.IsEnableVZoom = False
         Me.ContGraph.Location = New System.Drawing.Point(4, 4)
         Me.ContGraph.Name = "ContGraph"
         Me.ContGraph.Size = New System.Drawing.Size(320, 150)
@@ -5947,6 +5954,8 @@ Partial Class MainForm
         Me.KryptonPanel4.Name = "KryptonPanel4"
         Me.KryptonPanel4.TabIndex = 0
         'BandGraphControl
+        Me.BandGraphControl.IsEnableHZoom = False
+        Me.BandGraphControl.IsEnableVZoom = False
         Me.BandGraphControl.Location = New System.Drawing.Point(4, 4)
         Me.BandGraphControl.Name = "BandGraphControl"
         Me.BandGraphControl.Size = New System.Drawing.Size(760, 400)
@@ -8159,6 +8168,8 @@ Partial Class MainForm
         Me.SwrGraphGroup.TabIndex = 0
         Me.SwrGraphGroup.ValuesPrimary.Heading = "SWR sweep"
         'SwrGraphControl
+        Me.SwrGraphControl.IsEnableHZoom = False
+        Me.SwrGraphControl.IsEnableVZoom = False
         Me.SwrGraphControl.Location = New System.Drawing.Point(4, 4)
         Me.SwrGraphControl.Name = "SwrGraphControl"
         Me.SwrGraphControl.Size = New System.Drawing.Size(760, 400)
@@ -9447,23 +9458,23 @@ Partial Class MainForm
         Me.TermTabPage.TabIndex = 12
         Me.TermTabPage.Text = "CAT terminal"
         'KrypTabTerm
+        Me.KrypTabTerm.Controls.Add(Me.EnableCatTerminalButton)
         Me.KrypTabTerm.Controls.Add(Me.CatTerminaGroupBox)
         Me.KrypTabTerm.AutoScroll = True
         Me.KrypTabTerm.Dock = System.Windows.Forms.DockStyle.Fill
         Me.KrypTabTerm.Name = "KrypTabTerm"
         Me.KrypTabTerm.TabIndex = 0
         'CatTerminaGroupBox
-        Me.CatTerminaGroupBox.Controls.Add(Me.EnableCatTerminalButton)
         Me.CatTerminaGroupBox.Controls.Add(Me.RxValuesGroupBox)
         Me.CatTerminaGroupBox.Controls.Add(Me.TxValuesGroupBox)
         Me.CatTerminaGroupBox.Controls.Add(Me.TempPresetGroupBox)
-        Me.CatTerminaGroupBox.Location = New System.Drawing.Point(4, 4)
+        Me.CatTerminaGroupBox.Location = New System.Drawing.Point(4, 34)
         Me.CatTerminaGroupBox.Name = "CatTerminaGroupBox"
         Me.CatTerminaGroupBox.Size = New System.Drawing.Size(904, 495)
-        Me.CatTerminaGroupBox.TabIndex = 0
+        Me.CatTerminaGroupBox.TabIndex = 1
         Me.CatTerminaGroupBox.Text = "CAT terminal"
         'EnableCatTerminalButton
-        Me.EnableCatTerminalButton.Location = New System.Drawing.Point(6, 18)
+        Me.EnableCatTerminalButton.Location = New System.Drawing.Point(4, 4)
         Me.EnableCatTerminalButton.Name = "EnableCatTerminalButton"
         Me.EnableCatTerminalButton.Size = New System.Drawing.Size(125, 25)
         Me.EnableCatTerminalButton.TabIndex = 0

@@ -21,13 +21,13 @@ namespace ExtendedDotNET.Controls.Progress
 
         public int Maximum { get { return max; } set { max = value; if (val > max) val = max; Invalidate(); } }
 
-        /// <summary>Throws outside 0..Maximum.</summary>
+        /// <summary>A value outside 0..Maximum is kept at the nearest end.</summary>
         public int Value
         {
             get { return val; }
             set
             {
-                if (value < 0 || value > max) throw new ArgumentOutOfRangeException("Value", value, "Value must be between 0 and Maximum.");
+                value = Math.Max(0, Math.Min(max, value));
                 if (val != value) { val = value; Invalidate(); }
             }
         }

@@ -28,16 +28,8 @@ namespace XComponent.SliderBar
         public int LargeChange { get { return large; } set { large = value; } }
         public Orientation Orientation { get { return orientation; } set { orientation = value; Invalidate(); } }
 
-        /// <summary>Setting Value from code raises ValueChanged but not Scroll; outside Minimum..Maximum it throws.</summary>
-        public int Value
-        {
-            get { return val; }
-            set
-            {
-                if (value < min || value > max) throw new ArgumentOutOfRangeException("Value", value, "Value must be between Minimum and Maximum.");
-                SetValue(value);
-            }
-        }
+        /// <summary>Setting Value from code raises ValueChanged but not Scroll; a value outside Minimum..Maximum is kept at the nearest end.</summary>
+        public int Value { get { return val; } set { SetValue(Math.Max(min, Math.Min(max, value))); } }
 
         void SetValue(int v)
         {
@@ -47,10 +39,10 @@ namespace XComponent.SliderBar
             if (ValueChanged != null) ValueChanged(this, val);
         }
 
-        // A user move: clamped to the range, then Scroll.
+        // A user move: kept in the range, then Scroll.
         void UserMove(int v)
         {
-            SetValue(Math.Max(min, Math.Min(max, v)));
+            Value = v;
             if (Scroll != null) Scroll(this, EventArgs.Empty);
         }
 

@@ -37,9 +37,11 @@ Public Class CwMeterTests
         Assert.That(f.CwSpeedLabel.Text, [Is].EqualTo(CInt(Rig.Radio("KS")) & " Wpm"))
         Slide(f.CwSpeedTrackBar, 32)
         Slide(f.CarrierWaveShapeTrackBar, 1)
-        f.CwNumUpDown.Focus()
-        f.CwNumUpDown.Value = 7
-        Rig.Pump(100)
+        ' The contest number's up arrow, clicked while the focus is elsewhere.
+        f.CwNumUpDown.Value = 6
+        Dim arrows = f.CwNumUpDown.Controls.Cast(Of Control)().Single(Function(c) Not TypeOf c Is TextBox)
+        DialTests.Raise(arrows, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, arrows.Width \ 2, 2, 0))
+        DialTests.Raise(arrows, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, arrows.Width \ 2, 2, 0))
         Assert.That({Rig.Radio("KS"), Rig.Radio("EX059"), f.CarrierWaveLabel.Text, Rig.Radio("EX019")}, [Is].EqualTo({"032", "1", "2 ms", "0007"}))
         ' keyer memories: stored as type 1 with their text, played with KY6..KYA
         f.CwMessage1.Text = "CQ TEST DE T4"

@@ -135,6 +135,11 @@ Public Class DialTests
         f.AmSwlComboBox.SelectedIndex = 7
         Rig.Pump(150)
         Assert.That(Rig.Radio("FA") & Rig.Radio("MD0"), [Is].EqualTo("072000005"))
+        ' 75 m lies above the 80 m band's end (3800 kHz): the coarse slider stays at that end and the poll goes on.
+        f.AmSwlComboBox.SelectedIndex = 4
+        Rig.Pump(600)
+        Assert.That({Rig.Radio("FA"), f.MainVfoDisplay.Text, f.TuneTrackBar.Value}, [Is].EqualTo({"03900000", "03.900.00", 3800}))
+        Assert.That(f.TimerDial.Enabled)
         Click(f.AmSwlButton)
     End Sub
 

@@ -89,9 +89,9 @@ Public Class OutsideTests
         f.LMButton1.PerformClick()
         AtRadio("MD02")
         Assert.That(Sent(mark).Where(Function(c) c.StartsWith("PB") Or c.StartsWith("LM")), [Is].EqualTo({"PB03;", "LM02;"}))
-        Dim selected = f.VoiceSelector.Value, delay = f.VoiceDelay.Value
+        ' The repeat delay stays as it starts.
+        Dim selected = f.VoiceSelector.Value
         f.VoiceSelector.Value = 2
-        f.VoiceDelay.Value = 1
         mark = Rig.Mark()
         f.RepeatVoiceKeyerButton.PerformClick()
         Assert.That(f.DvMem1Button.Enabled Or f.VoiceSelector.Enabled, [Is].False)
@@ -102,7 +102,7 @@ Public Class OutsideTests
         Loop
         f.AbortRepeatButton.PerformClick()
         Rig.Pump(200)
-        f.VoiceSelector.Value = selected : f.VoiceDelay.Value = delay
+        f.VoiceSelector.Value = selected
         Dim plays = Sent(mark).Where(Function(c) c <> "PB0;" And c.StartsWith("PB")).ToArray()
         Assert.That(plays, [Is].EqualTo({"PB02;", "PB02;", "PB02;"}))
         Assert.That(f.DvMem1Button.Enabled And f.VoiceSelector.Enabled And Not f.RepeatVoiceKeyerButton.Checked)

@@ -91,6 +91,12 @@ Public Class RxTests
         ' The contour pane draws the contour only; the bandwidth pane holds the pass band and the notch.
         Assert.That(f.ContGraph.GraphPane.CurveList.Select(Function(c) c.Label.Text), [Is].EqualTo({"Contour"}))
         Assert.That(f.BwGraph.GraphPane.CurveList.Select(Function(c) c.Label.Text), [Is].EqualTo({"BandPass", "Notch"}))
+        ' A drag on the graph leaves its scale as the program set it.
+        Dim scale = {f.BwGraph.GraphPane.XAxis.Scale.Min, f.BwGraph.GraphPane.XAxis.Scale.Max}
+        DialTests.Raise(f.BwGraph, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 60, 40, 0))
+        DialTests.Raise(f.BwGraph, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 200, 110, 0))
+        DialTests.Raise(f.BwGraph, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 200, 110, 0))
+        Assert.That({f.BwGraph.GraphPane.XAxis.Scale.Min, f.BwGraph.GraphPane.XAxis.Scale.Max}, [Is].EqualTo(scale))
 
         ' Narrow IF with its 200 Hz filter.
         Press(f.IfNar, f.Nar3)

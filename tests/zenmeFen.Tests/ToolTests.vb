@@ -24,6 +24,10 @@ Public Class ToolTests
         Assert.That(Rig.Radio("FA"), [Is].EqualTo("07100000"))
         Rig.ShowTab(f.DialTabPage)
         Assert.That(f.EnableCatTerminalButton.Checked Or f.CatTerminaGroupBox.Enabled, [Is].False)
+        ' It switches on again at the next visit.
+        Rig.ShowTab(f.TermTabPage)
+        DialTests.Click(f.EnableCatTerminalButton)
+        Assert.That(f.EnableCatTerminalButton.Checked And f.CatTerminaGroupBox.Enabled)
     End Sub
 
     <Test>
@@ -74,6 +78,15 @@ Public Class ToolTests
         Assert.That(CInt(ro.Substring(1, 3)), [Is].InRange(a + 3, a + 8))
         Assert.That(f.TimerRot.Enabled)
         Rig.Pump(1100)
+        Assert.That(f.RotatorAngle.Value, [Is].EqualTo(CInt(ro.Substring(1, 3))))
+        ' Abort during a go-to stops the turn, and the gauge follows the rotator again.
+        f.GotoDegrees.Text = CStr((a + 180) Mod 360)
+        DialTests.Click(f.RotGoDegrees)
+        Rig.Pump(600)
+        DialTests.Click(f.RotAbort)
+        Rig.Pump(1100)
+        ro = Rig.Radio("RO")
+        Assert.That(ro(0), [Is].EqualTo("0"c))
         Assert.That(f.RotatorAngle.Value, [Is].EqualTo(CInt(ro.Substring(1, 3))))
         f.RotOnOff.Checked = ComponentFactory.Krypton.Toolkit.ButtonCheckState.Checked
     End Sub
