@@ -94,19 +94,10 @@ Public Class LookTests
         CType(Rig.Field(f.Help, "Face"), Button).PerformClick()
         Assert.That(Rig.Said.Count, [Is].EqualTo(2))
         Assert.That(Rig.Said(1), Does.StartWith("On Screen Equalizer Editing"))
-        ' The release notes are opened from the program's folder, MyProgramDir (here one the test makes).
+        ' The release notes shipped with the program open from its folder, where tests/run.sh installs them.
         Rig.ShowTab(f.UtilityTabPage)
-        Dim programDir = GetType(zenmeFen.MainForm).GetField("MyProgramDir", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Dim installed = programDir.GetValue(f), notes = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "Release notes.txt")
-        Directory.CreateDirectory(Path.GetDirectoryName(notes))
-        File.WriteAllText(notes, "1.0.0")
-        programDir.SetValue(f, Path.GetDirectoryName(notes) & "\")
-        Try
-            Assert.That(Rig.Opened(Sub() f.ReleaseNotesButton.PerformClick()), [Is].EqualTo(notes))
-        Finally
-            programDir.SetValue(f, installed)
-            Directory.Delete(Path.GetDirectoryName(notes), True)
-        End Try
+        Dim notes = Rig.Opened(Sub() f.ReleaseNotesButton.PerformClick())
+        Assert.That(File.ReadAllText(notes), [Is].EqualTo(File.ReadAllText("001_zenmeFen/src/Release notes.txt")))
     End Sub
 
     <Test>
