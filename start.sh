@@ -8,6 +8,7 @@ exe=001_zenmeFen/src/bin/Release/net48/zenmeFen.exe
 eval "$(stubs/radio/radio.sh start "${1:-}")"
 stubs/web/web.sh start
 stubs/printer/printer.sh
+stubs/browser/browser.sh
 # The release notes go where the program reads them, its folder under Program Files: /ZenmeFen/ under Mono.
 install -D -m 644 "001_zenmeFen/src/Release notes.txt" "/ZenmeFen/Release notes.txt"
 trap 'stubs/radio/radio.sh stop; stubs/web/web.sh stop' EXIT

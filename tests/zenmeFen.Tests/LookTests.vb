@@ -98,6 +98,9 @@ Public Class LookTests
         Rig.ShowTab(f.UtilityTabPage)
         Dim notes = Rig.Opened(Sub() f.ReleaseNotesButton.PerformClick())
         Assert.That(File.ReadAllText(notes), [Is].EqualTo(File.ReadAllText("001_zenmeFen/src/Release notes.txt")))
+        ' The manual is a web page, handed to the default browser.
+        Assert.That(Rig.Opened(Sub() f.PdfButton.PerformClick()), [Is].EqualTo("http://radio-station.example/master-commander/"))
+        Assert.That(f.Visible)
     End Sub
 
     <Test>

@@ -214,6 +214,8 @@ Public Class OutsideTests
         f.InternetAccess.PerformClick()
         Assert.That(f.CheckInternetLabel.Text, [Is].EqualTo("Server pinged successfully."), String.Join(vbLf, Rig.Said))
         Assert.That(f.MicToFt2kGroup.Enabled And f.WebMicListGroup.Enabled)
+        Assert.That(Rig.Opened(Sub() f.OpenFT2Kweb.PerformClick()), [Is].EqualTo("http://www.radio-users.example"))
+        Assert.That(f.Visible)
         Try
             ' Upload the radio's own setting under a new name.
             f.RtxMemCheck.Checked = True
