@@ -42,7 +42,10 @@ namespace NGridDrawer.Partitions
             if (ElementCursor == null || ElementCursor.Current == null)
                 canReset = false;
             else
+            {
                 ElementCursor.Reset();
+                canReset = ElementCursor.MoveNext();
+            }
             return canReset;
         }
 
