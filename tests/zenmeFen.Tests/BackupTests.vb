@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.IO.Ports
 
-''' <summary>J20 backups on the Utility tab: each file is written from the radio, the radio is changed, and the
+''' <summary>Backups on the Utility tab: each file is written from the radio, the radio is changed, and the
 ''' file is read back into it.</summary>
 Public Class BackupTests
     Private Folder As String

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.IO.Ports
 
-''' <summary>J3 power on, exit and power down, J4 rig model, J5 serial options, J6 connection log, each on a second
+''' <summary>Power on, exit and power down, rig model, serial options, connection log, each on a second
 ''' program window (as a user starting the program again); the shared form lets the radio's port go meanwhile.</summary>
 Public Class ConnectionTests
     <Test>

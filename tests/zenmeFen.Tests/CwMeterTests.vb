@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>J13 CW tab and J14 meters tab.</summary>
+''' <summary>CW tab and meters tab.</summary>
 Public Class CwMeterTests
     ''' <summary>The dial tab, as the program shows it after connecting.</summary>
     <TearDown>

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J7 dial tab poll, J8 frequency entry, J9 mode, VFO and memory controls.</summary>
+''' <summary>Dial tab poll, frequency entry, mode, VFO and memory controls.</summary>
 Public Class DialTests
     ''' <summary>Changes the radio at its own front panel (commands straight down the program's port).</summary>
     Friend Shared Sub AtRadio(ParamArray cmds() As String)

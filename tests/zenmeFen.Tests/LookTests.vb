@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J27 look: skins, VFO font and colour, dragging panels, About box, help texts, release notes, reset program.</summary>
+''' <summary>Look: skins, VFO font and colour, dragging panels, About box, help texts, release notes, reset program.</summary>
 Public Class LookTests
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (name As IntPtr) As IntPtr
     Private Declare Function XCloseDisplay Lib "libX11.so.6" (display As IntPtr) As Integer

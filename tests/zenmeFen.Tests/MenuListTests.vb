@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J19 menu list: download into the grid, value texts, print and preview, Excel and CSV export.</summary>
+''' <summary>Menu list: download into the grid, value texts, print and preview, Excel and CSV export.</summary>
 Public Class MenuListTests
     Private Shared Sub Download()
         Rig.ShowTab(Rig.Form.MenuReadTabPage)

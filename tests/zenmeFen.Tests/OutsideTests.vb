@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>J21 voice, J22 global hotkeys, J28 e-mail of an EQ preset, J29 web EQ share.</summary>
+''' <summary>Voice, global hotkeys, e-mail of an EQ preset, web EQ share.</summary>
 Public Class OutsideTests
     Private Shared ReadOnly SpeechDir As String = Environment.GetEnvironmentVariable("ZENMEFEN_SPEECH_WAV_DIR")
 

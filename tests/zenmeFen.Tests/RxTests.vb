@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports XComponent.SliderBar
 
-''' <summary>J12 RX tab, RX presets and contour.</summary>
+''' <summary>RX tab, RX presets and contour.</summary>
 Public Class RxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()

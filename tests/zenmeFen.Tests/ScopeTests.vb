@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports ZedGraph
 
-''' <summary>J15 panoramic band scope and J18 SWR sweep.</summary>
+''' <summary>Panoramic band scope and SWR sweep.</summary>
 Public Class ScopeTests
     ''' <summary>The dial tab, as the program shows it after connecting.</summary>
     <TearDown>

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>J16 setup tabs and J17 FM tab.</summary>
+''' <summary>Setup tabs and FM tab.</summary>
 Public Class SetupFmTests
     ''' <summary>The dial tab, as the program shows it after connecting.</summary>
     <TearDown>

@@ -1,4 +1,4 @@
-''' <summary>J1 start and J2 connect.</summary>
+''' <summary>Start and connect.</summary>
 Public Class StartTests
     <Test>
     Public Sub StartScreenListsPortsRigsAndOffersConnect()

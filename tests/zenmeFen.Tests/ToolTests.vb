@@ -1,4 +1,4 @@
-''' <summary>J23 CAT terminal, J24 timed tune carrier, J25 rotator, J26 clock.</summary>
+''' <summary>CAT terminal, timed tune carrier, rotator, clock.</summary>
 Public Class ToolTests
     <TearDown>
     Public Sub PutBack()

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports XComponent.SliderBar
 Imports ZedGraph
 
-''' <summary>J10 TX tab and J11 equalizer presets.</summary>
+''' <summary>TX tab and equalizer presets.</summary>
 Public Class TxTests
     Private Shared ReadOnly Settings As zenmeFen.My.MySettings = zenmeFen.My.MySettings.Default
     Private Kept As String()
