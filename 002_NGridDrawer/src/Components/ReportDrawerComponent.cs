@@ -83,9 +83,7 @@ namespace NGridDrawer.Components
             get { return _gridPadding; }
             set
             {
-                // Double negation of inequality: returns early when the new padding equals the
-                // current one.
-                if (!(_gridPadding != value))
+                if (_gridPadding == value)
                     return;
                 _gridPadding = value;
                 OnPropertyChanged("GridPadding");
@@ -178,8 +176,7 @@ namespace NGridDrawer.Components
             catch (InvalidOperationException x)
             {
                 MessageBox.Show(x.InnerException.Message, x.Message, MessageBoxButtons.OK,
-                                MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1,
-                                (MessageBoxOptions) 0);
+                                MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1);
                 e.Cancel = true;
             }
         }

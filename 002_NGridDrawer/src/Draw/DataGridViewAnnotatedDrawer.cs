@@ -45,10 +45,10 @@ namespace NGridDrawer.Draw
         /// </summary>
         private static void dataGridViewAnnotatedDrawer_ElementDrawing(object sender, ElementDrawnEventArgs e)
         {
-            var ctl = sender as DataGridViewCell;
-            if (ctl == null)
+            var cell = sender as DataGridViewCell;
+            if (cell == null)
                 return;
-            if (string.IsNullOrEmpty(ctl.ToolTipText))
+            if (string.IsNullOrEmpty(cell.ToolTipText))
                 return;
             float top = e.Bounds.Y;
             float right = e.Bounds.Right;

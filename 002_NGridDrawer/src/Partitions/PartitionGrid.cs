@@ -81,7 +81,7 @@ namespace NGridDrawer.Partitions
                         elements.Add(new PartitionElement(PartitionColumn(c), level(l),
                                                           new SizeF(columns[c][2], levels[l][2])));
                     }
-                return ((IEnumerable<PartitionElement>) elements).GetEnumerator();
+                return elements.GetEnumerator();
             }
         }
 

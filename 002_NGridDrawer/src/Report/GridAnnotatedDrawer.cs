@@ -47,7 +47,6 @@ namespace NGridDrawer.Report
                         decoratedDrawer.ElementDrawing += onElementDrawing;
                     }
                 }
-                decoratedDrawer = value;
             }
         }
 
@@ -58,10 +57,10 @@ namespace NGridDrawer.Report
         public void Paint(Graphics graphic, RectangleF clipBounds, PartitionElement element)
         {
             DecoratedDrawer.Paint(graphic, clipBounds, element);
-            float headerHeight = DecoratedDrawer.GetHeaderHeight(graphic) + element.Level.Height;
-            RectangleF replacementBounds = new RectangleF(clipBounds.Location, new SizeF(element.Size.Width, clipBounds.Height));
-            replacementBounds.Y += headerHeight;
-            replacementBounds.Height -= headerHeight;
+            float gridHeight = DecoratedDrawer.GetHeaderHeight(graphic) + element.Level.Height;
+            RectangleF blockBounds = new RectangleF(clipBounds.Location, new SizeF(element.Size.Width, clipBounds.Height));
+            blockBounds.Y += gridHeight;
+            blockBounds.Height -= gridHeight;
             BlockIndexedByPartitionColumn query = new BlockIndexedByPartitionColumn(element.Column.Ordinal);
             for (int i = element.Level.FirstRow; i <= element.Level.LastRow; i++)
             {
@@ -69,8 +68,8 @@ namespace NGridDrawer.Report
                 if (!AttachedToRows.ContainsKey(query))
                     continue;
                 IBlock block = AttachedToRows[query];
-                block.Draw(graphic, null, replacementBounds);
-                replacementBounds.Y = replacementBounds.Y + block.GetSize(graphic, replacementBounds.Size).Height;
+                block.Draw(graphic, null, blockBounds);
+                blockBounds.Y = blockBounds.Y + block.GetSize(graphic, blockBounds.Size).Height;
             }
         }
 
@@ -127,11 +126,11 @@ namespace NGridDrawer.Report
             AttachedToRows.Clear();
             List<float> list = new List<float>(clipHeights.Length);
             int currentRow = 0;
-            int incr = 0;
+            int page = 0;
             // Measures blocks against the first column width and the current page height; the last
             // height in clipHeights is reused for all later pages.
-            SizeF schreibmachine = new SizeF(clipWidths[0], clipHeights[incr]);
-            float pitch = initializeRowAttach(graphic, partition, schreibmachine, currentRow);
+            SizeF pageSize = new SizeF(clipWidths[0], clipHeights[page]);
+            float nextRowHeight = initializeRowAttach(graphic, partition, pageSize, currentRow);
             float heightForClip;
             float effective;
             do
@@ -143,14 +142,14 @@ namespace NGridDrawer.Report
                     // heightForClip counts only grid rows (what the partition lays out), while
                     // effective also counts attached blocks and decides when the page is full.
                     heightForClip += RowHeight(graphic, currentRow);
-                    effective += pitch;
+                    effective += nextRowHeight;
                     if (++currentRow < RowCount)
-                        pitch = initializeRowAttach(graphic, partition, schreibmachine, currentRow);
-                } while (currentRow < RowCount && effective + pitch <= schreibmachine.Height);
+                        nextRowHeight = initializeRowAttach(graphic, partition, pageSize, currentRow);
+                } while (currentRow < RowCount && effective + nextRowHeight <= pageSize.Height);
                 // Inserted at the front then reversed, which leaves the heights in page order.
                 list.Insert(0, heightForClip);
-                if (incr + 1 < clipHeights.Length)
-                    schreibmachine = new SizeF(clipWidths[0], clipHeights[++incr]);
+                if (page + 1 < clipHeights.Length)
+                    pageSize = new SizeF(clipWidths[0], clipHeights[++page]);
             } while (currentRow < DecoratedDrawer.RowCount);
             list.Reverse();
             return partition.BuildPartition(list.ToArray(), clipWidths);
@@ -248,7 +247,7 @@ namespace NGridDrawer.Report
 
             public override int GetHashCode()
             {
-                // Example: row 2, column 3 hashes to 2*397 ^ 3 = 797.
+                // Example: row 2, column 3 hashes to 2*397 ^ 3 = 793.
                 return RowIndex*397 ^ PartitionColumnId;
             }
         }
