@@ -272,14 +272,14 @@ Partial Public Class MainForm
             KeyIdChainQMid = 8
             KeyIdChainQHigh = 9
         Else
-            KeyIdChainLow = MYKEYID13
-            KeyIdChainMid = MYKEYID14
-            KeyIdChainHigh = MYKEYID15
-            KeyIdChainGainlow = MYKEYID16
-            KeyIdChainGainMid = MYKEYID17
-            KeyIdChainGainHigh = MYKEYID18
-            KeyIdChainQlow = MYKEYID19
-            KeyIdChainQMid = MYKEYID20
+            KeyIdChainLow = 13
+            KeyIdChainMid = 14
+            KeyIdChainHigh = 15
+            KeyIdChainGainlow = 16
+            KeyIdChainGainMid = 17
+            KeyIdChainGainHigh = 18
+            KeyIdChainQlow = 19
+            KeyIdChainQMid = 20
             KeyIdChainQHigh = 21
         End If
 

@@ -55,7 +55,7 @@ Partial Public Class MainForm
             End If
         End If
         If type = "Proc" Then
-            In1 = MYKEYID12
+            In1 = 12
             ' This mirrors the Mic case: the prefixes switch to the Proc set, and ToggleMicEnable
             ' puts the Equ set back after sending.
             If (MicEqualizerEngage.Checked) Then

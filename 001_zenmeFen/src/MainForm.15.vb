@@ -514,7 +514,7 @@ Partial Public Class MainForm
 
 		' These two maximums are set only in this preset and no other preset resets them, so after
 		' switching from the FT 9000 to another model they keep these values.
-		DimDispTrackBar.Maximum = MYKEYID15
+		DimDispTrackBar.Maximum = 15
 		DataVoxGainTrackBar.Maximum = 255
 		' These three are enabled only here; every other preset disables them, so they follow the
 		' model chosen.

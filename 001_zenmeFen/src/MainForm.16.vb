@@ -806,11 +806,11 @@ Partial Public Class MainForm
                 ' The processor equalizer values, Memory 13 to 21, are written before mic gain,
                 ' processor level and passband, Memory 10 to 12. The import reorders them, so the
                 ' two loops must change together.
-                For Index1 = MYKEYID13 To 21
+                For Index1 = 13 To 21
                     objWriter.Write(Memory(Index2, Index1))
                     objWriter.Write(",")
                 Next Index1
-                For Index1 = MYKEYID10 To 12
+                For Index1 = 10 To 12
                     objWriter.Write(Memory(Index2, Index1))
                     objWriter.Write(",")
                 Next Index1
@@ -927,14 +927,14 @@ Partial Public Class MainForm
                         Memory(ReadCount, Column) = CsvArray(ReadCount, Column)
                     Next Column
 
-                    ' With MYKEYID10 equal to 10 and MYKEYID19 equal to 19, file columns 10 to 18
+                    ' File columns 10 to 18
                     ' go to Memory 13 to 21 and columns 19 to 21 go to Memory 10 to 12. This
                     ' undoes the column order written by ExportButton_Click.
-                    For Column = MYKEYID10 To 18
+                    For Column = 10 To 18
                         Memory(ReadCount, Column + 3) = CsvArray(ReadCount, Column)
                     Next Column
 
-                    For Column = MYKEYID19 To 21
+                    For Column = 19 To 21
                         Memory(ReadCount, Column - 9) = CsvArray(ReadCount, Column)
                     Next Column
 
@@ -969,22 +969,22 @@ Partial Public Class MainForm
                 If ProcEqualizerEngage.Checked = True Then
                     ' If both equalizers are engaged, these calls overwrite the cursors set by the
                     ' microphone block above, so the processor values are the ones shown.
-                    SetCursor(CurFreqL, Memory(UpDown1.Value, MYKEYID13))
-                    SetCursor(CurFreqM, Memory(UpDown1.Value, MYKEYID14))
-                    SetCursor(CurFreqH, Memory(UpDown1.Value, MYKEYID15))
-                    SetCursor(CurGainL, Memory(UpDown1.Value, MYKEYID16))
-                    SetCursor(CurGainM, Memory(UpDown1.Value, MYKEYID17))
-                    SetCursor(CurGainH, Memory(UpDown1.Value, MYKEYID18))
-                    SetCursor(CurBndwL, Memory(UpDown1.Value, MYKEYID19))
-                    SetCursor(CurBndwM, Memory(UpDown1.Value, MYKEYID20))
+                    SetCursor(CurFreqL, Memory(UpDown1.Value, 13))
+                    SetCursor(CurFreqM, Memory(UpDown1.Value, 14))
+                    SetCursor(CurFreqH, Memory(UpDown1.Value, 15))
+                    SetCursor(CurGainL, Memory(UpDown1.Value, 16))
+                    SetCursor(CurGainM, Memory(UpDown1.Value, 17))
+                    SetCursor(CurGainH, Memory(UpDown1.Value, 18))
+                    SetCursor(CurBndwL, Memory(UpDown1.Value, 19))
+                    SetCursor(CurBndwM, Memory(UpDown1.Value, 20))
                     SetCursor(CurBndwH, Memory(UpDown1.Value, 21))
                 End If
 
                 ' These values are read from strings loaded from the file and converted on
                 ' assignment.
-                MicGainCursor.Value = Memory(UpDown1.Value, MYKEYID10)
-                ProcLevelCursor.Value = Memory(UpDown1.Value, MYKEYID11)
-                MyPassBand = Memory(UpDown1.Value, MYKEYID12)
+                MicGainCursor.Value = Memory(UpDown1.Value, 10)
+                ProcLevelCursor.Value = Memory(UpDown1.Value, 11)
+                MyPassBand = Memory(UpDown1.Value, 12)
                 MemoryNameTextBox.Text = MemoryName(UpDown1.Value)
                 ' Refreshes the stored trackbar positions the scroll handlers use, after the
                 ' cursors were set above.

@@ -61,14 +61,14 @@ Partial Public Class MainForm
         End If
 
         ' Resets processor slots 13 to 21: frequencies and gains to 0, Q to 5.
-        Memory(0, MYKEYID13) = 0
-        Memory(0, MYKEYID14) = 0
-        Memory(0, MYKEYID15) = 0
-        Memory(0, MYKEYID16) = 0
-        Memory(0, MYKEYID17) = 0
-        Memory(0, MYKEYID18) = 0
-        Memory(0, MYKEYID19) = 5
-        Memory(0, MYKEYID20) = 5
+        Memory(0, 13) = 0
+        Memory(0, 14) = 0
+        Memory(0, 15) = 0
+        Memory(0, 16) = 0
+        Memory(0, 17) = 0
+        Memory(0, 18) = 0
+        Memory(0, 19) = 5
+        Memory(0, 20) = 5
         Memory(0, 21) = 5
 
         ' Each field is sent as two digits, and gains also carry a sign, e.g. "+00".
@@ -191,7 +191,7 @@ Partial Public Class MainForm
         ProcLabel.Text = Int((ProcLevelCursor.Value / ProcLevelCursor.Maximum) * 100) & " %"
         ' The level is padded to three digits, e.g. 7 becomes "PL007".
         RS232.WriteLine("PL" & MyString.ToString.PadLeft(3, "0"c))
-        Memory(0, MYKEYID11) = ProcLevelCursor.Value
+        Memory(0, 11) = ProcLevelCursor.Value
     End Sub
 
     Private Sub HandshakeOnRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles HandshakeOnRadioButton.CheckedChanged
@@ -370,7 +370,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 390
                 MyPoints(8).X = 110
                 MyPoints(9).X = 70
-                MyPoints(MYKEYID10).X = 50
+                MyPoints(10).X = 50
             Case 1
                 MyPoints(0).X = 60
                 MyPoints(1).X = 80
@@ -382,7 +382,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 380
                 MyPoints(8).X = 120
                 MyPoints(9).X = 80
-                MyPoints(MYKEYID10).X = 60
+                MyPoints(10).X = 60
             Case 2
                 MyPoints(0).X = 70
                 MyPoints(1).X = 90
@@ -394,7 +394,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 370
                 MyPoints(8).X = 130
                 MyPoints(9).X = 90
-                MyPoints(MYKEYID10).X = 70
+                MyPoints(10).X = 70
             Case 3
                 MyPoints(0).X = 80
                 MyPoints(1).X = 100
@@ -406,7 +406,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 360
                 MyPoints(8).X = 140
                 MyPoints(9).X = 100
-                MyPoints(MYKEYID10).X = 80
+                MyPoints(10).X = 80
             Case 4
                 MyPoints(0).X = 90
                 MyPoints(1).X = 110
@@ -418,7 +418,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 350
                 MyPoints(8).X = 150
                 MyPoints(9).X = 110
-                MyPoints(MYKEYID10).X = 90
+                MyPoints(10).X = 90
             Case 5
                 MyPoints(0).X = 0
                 MyPoints(1).X = 20
@@ -430,7 +430,7 @@ Partial Public Class MainForm
                 MyPoints(7).X = 410
                 MyPoints(8).X = 60
                 MyPoints(9).X = 20
-                MyPoints(MYKEYID10).X = 0
+                MyPoints(10).X = 0
         End Select
 
         MyPoints(0).Y = 0
@@ -451,7 +451,7 @@ Partial Public Class MainForm
         End If
 
         MyPoints(9).Y = -35
-        MyPoints(MYKEYID10).Y = 0
+        MyPoints(10).Y = 0
     End Sub
 
     Public Sub SetPassBandButtons()

@@ -93,9 +93,7 @@ Partial Public Class MainForm
                         TrackBarFreqLow.Value = 1
                     Case "05", 500
                         DisplayLowFreq.Text = 500
-                        ' This constant, like MYKEYID10 below, serves only as a slider position
-                        ' equal to its value.
-                        TrackBarFreqLow.Value = MYKEYID15
+                        TrackBarFreqLow.Value = 15
                     Case "06", 600
                         DisplayLowFreq.Text = 600
                         TrackBarFreqLow.Value = 29
@@ -148,7 +146,7 @@ Partial Public Class MainForm
                         TrackBarFreqMid.Value = 0
                     Case "06", 1200
                         DisplayMidFreq.Text = 1200
-                        TrackBarFreqMid.Value = MYKEYID10
+                        TrackBarFreqMid.Value = 10
                     Case "07", 1300
                         DisplayMidFreq.Text = 1300
                         TrackBarFreqMid.Value = 22

@@ -40,27 +40,27 @@ Partial Public Class MainForm
                 TempString = My.Settings.Mem08
             Case 9
                 TempString = My.Settings.Mem09
-            Case MYKEYID10
+            Case 10
                 TempString = My.Settings.Mem10
-            Case MYKEYID11
+            Case 11
                 TempString = My.Settings.Mem11
-            Case MYKEYID12
+            Case 12
                 TempString = My.Settings.Mem12
-            Case MYKEYID13
+            Case 13
                 TempString = My.Settings.Mem13
-            Case MYKEYID14
+            Case 14
                 TempString = My.Settings.Mem14
-            Case MYKEYID15
+            Case 15
                 TempString = My.Settings.Mem15
-            Case MYKEYID16
+            Case 16
                 TempString = My.Settings.Mem16
-            Case MYKEYID17
+            Case 17
                 TempString = My.Settings.Mem17
-            Case MYKEYID18
+            Case 18
                 TempString = My.Settings.Mem18
-            Case MYKEYID19
+            Case 19
                 TempString = My.Settings.Mem19
-            Case MYKEYID20
+            Case 20
                 TempString = My.Settings.Mem20
         End Select
 
@@ -112,27 +112,27 @@ Partial Public Class MainForm
                 My.Settings.Mem08 = TempString
             Case 9
                 My.Settings.Mem09 = TempString
-            Case MYKEYID10
+            Case 10
                 My.Settings.Mem10 = TempString
-            Case MYKEYID11
+            Case 11
                 My.Settings.Mem11 = TempString
-            Case MYKEYID12
+            Case 12
                 My.Settings.Mem12 = TempString
-            Case MYKEYID13
+            Case 13
                 My.Settings.Mem13 = TempString
-            Case MYKEYID14
+            Case 14
                 My.Settings.Mem14 = TempString
-            Case MYKEYID15
+            Case 15
                 My.Settings.Mem15 = TempString
-            Case MYKEYID16
+            Case 16
                 My.Settings.Mem16 = TempString
-            Case MYKEYID17
+            Case 17
                 My.Settings.Mem17 = TempString
-            Case MYKEYID18
+            Case 18
                 My.Settings.Mem18 = TempString
-            Case MYKEYID19
+            Case 19
                 My.Settings.Mem19 = TempString
-            Case MYKEYID20
+            Case 20
                 My.Settings.Mem20 = TempString
             Case 21
                 My.Settings.Mem21 = TempString
@@ -202,17 +202,17 @@ Partial Public Class MainForm
         TempString(7) = My.Settings.Mem07
         TempString(8) = My.Settings.Mem08
         TempString(9) = My.Settings.Mem09
-        TempString(MYKEYID10) = My.Settings.Mem10
-        TempString(MYKEYID11) = My.Settings.Mem11
-        TempString(MYKEYID12) = My.Settings.Mem12
-        TempString(MYKEYID13) = My.Settings.Mem13
-        TempString(MYKEYID14) = My.Settings.Mem14
-        TempString(MYKEYID15) = My.Settings.Mem15
-        TempString(MYKEYID16) = My.Settings.Mem16
-        TempString(MYKEYID17) = My.Settings.Mem17
-        TempString(MYKEYID18) = My.Settings.Mem18
-        TempString(MYKEYID19) = My.Settings.Mem19
-        TempString(MYKEYID20) = My.Settings.Mem20
+        TempString(10) = My.Settings.Mem10
+        TempString(11) = My.Settings.Mem11
+        TempString(12) = My.Settings.Mem12
+        TempString(13) = My.Settings.Mem13
+        TempString(14) = My.Settings.Mem14
+        TempString(15) = My.Settings.Mem15
+        TempString(16) = My.Settings.Mem16
+        TempString(17) = My.Settings.Mem17
+        TempString(18) = My.Settings.Mem18
+        TempString(19) = My.Settings.Mem19
+        TempString(20) = My.Settings.Mem20
 
         TempString(21) = My.Settings.Mem21
         TempString(22) = My.Settings.Mem22
@@ -282,17 +282,17 @@ Partial Public Class MainForm
         My.Settings.Mem07 = TempString(7)
         My.Settings.Mem08 = TempString(8)
         My.Settings.Mem09 = TempString(9)
-        My.Settings.Mem10 = TempString(MYKEYID10)
-        My.Settings.Mem11 = TempString(MYKEYID11)
-        My.Settings.Mem12 = TempString(MYKEYID12)
-        My.Settings.Mem13 = TempString(MYKEYID13)
-        My.Settings.Mem14 = TempString(MYKEYID14)
-        My.Settings.Mem15 = TempString(MYKEYID15)
-        My.Settings.Mem16 = TempString(MYKEYID16)
-        My.Settings.Mem17 = TempString(MYKEYID17)
-        My.Settings.Mem18 = TempString(MYKEYID18)
-        My.Settings.Mem19 = TempString(MYKEYID19)
-        My.Settings.Mem20 = TempString(MYKEYID20)
+        My.Settings.Mem10 = TempString(10)
+        My.Settings.Mem11 = TempString(11)
+        My.Settings.Mem12 = TempString(12)
+        My.Settings.Mem13 = TempString(13)
+        My.Settings.Mem14 = TempString(14)
+        My.Settings.Mem15 = TempString(15)
+        My.Settings.Mem16 = TempString(16)
+        My.Settings.Mem17 = TempString(17)
+        My.Settings.Mem18 = TempString(18)
+        My.Settings.Mem19 = TempString(19)
+        My.Settings.Mem20 = TempString(20)
         My.Settings.Mem21 = TempString(21)
         My.Settings.Mem22 = TempString(22)
         My.Settings.Mem23 = TempString(23)

@@ -43,7 +43,7 @@ Partial Public Class MainForm
 				TrackBarFreqLow.Value = 1
 			Case "05"
 				DisplayLowFreq.Text = 500
-				TrackBarFreqLow.Value = MYKEYID15
+				TrackBarFreqLow.Value = 15
 			Case "06"
 				DisplayLowFreq.Text = 600
 				TrackBarFreqLow.Value = 29
@@ -100,7 +100,7 @@ Partial Public Class MainForm
 				TrackBarFreqMid.Value = 0
 			Case "06"
 				DisplayMidFreq.Text = 1200
-				TrackBarFreqMid.Value = MYKEYID10
+				TrackBarFreqMid.Value = 10
 			Case "07"
 				DisplayMidFreq.Text = 1300
 				TrackBarFreqMid.Value = 22
@@ -237,7 +237,7 @@ Partial Public Class MainForm
 				TrackBarFreqLow.Value = 1
 			Case "05"
 				DisplayLowFreq.Text = 500
-				TrackBarFreqLow.Value = MYKEYID15
+				TrackBarFreqLow.Value = 15
 			Case "06"
 				DisplayLowFreq.Text = 600
 				TrackBarFreqLow.Value = 29
@@ -289,7 +289,7 @@ Partial Public Class MainForm
 				TrackBarFreqMid.Value = 0
 			Case "06"
 				DisplayMidFreq.Text = 1200
-				TrackBarFreqMid.Value = MYKEYID10
+				TrackBarFreqMid.Value = 10
 			Case "07"
 				DisplayMidFreq.Text = 1300
 				TrackBarFreqMid.Value = 22

@@ -32,17 +32,17 @@ Partial Public Class MainForm
             Memory(0, 9) = DisplayHighQ.Text
         End If
         If ProcEqualizerEngage.Checked = True Then
-            Memory(0, MYKEYID13) = DisplayLowFreq.Text
-            Memory(0, MYKEYID14) = DisplayMidFreq.Text
-            Memory(0, MYKEYID15) = DisplayHighFreq.Text
-            Memory(0, MYKEYID16) = DisplayLowGain.Text
-            Memory(0, MYKEYID17) = DisplayMidGain.Text
-            Memory(0, MYKEYID18) = DisplayHighGain.Text
-            Memory(0, MYKEYID19) = DisplayLowQ.Text
-            Memory(0, MYKEYID20) = DisplayMidQ.Text
+            Memory(0, 13) = DisplayLowFreq.Text
+            Memory(0, 14) = DisplayMidFreq.Text
+            Memory(0, 15) = DisplayHighFreq.Text
+            Memory(0, 16) = DisplayLowGain.Text
+            Memory(0, 17) = DisplayMidGain.Text
+            Memory(0, 18) = DisplayHighGain.Text
+            Memory(0, 19) = DisplayLowQ.Text
+            Memory(0, 20) = DisplayMidQ.Text
             Memory(0, 21) = DisplayHighQ.Text
         End If
-        Memory(0, MYKEYID12) = MyPassBand
+        Memory(0, 12) = MyPassBand
     End Sub
 
     Private Sub RfTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RfTrackBar.Scroll
@@ -410,157 +410,157 @@ Partial Public Class MainForm
                         SetCatConstantProcFt950()
                 End Select
 
-                Select Case Memory(CountEqu, MYKEYID13)
+                Select Case Memory(CountEqu, 13)
                     Case 100
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "01"
+                        ArrValueCat(10) = CatFreqLow & "01"
                     Case 200
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "02"
+                        ArrValueCat(10) = CatFreqLow & "02"
                     Case 300
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "03"
+                        ArrValueCat(10) = CatFreqLow & "03"
                     Case 400
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "04"
+                        ArrValueCat(10) = CatFreqLow & "04"
                     Case 500
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "05"
+                        ArrValueCat(10) = CatFreqLow & "05"
                     Case 600
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "06"
+                        ArrValueCat(10) = CatFreqLow & "06"
                     Case 700
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "07"
+                        ArrValueCat(10) = CatFreqLow & "07"
                     Case Else
-                        ArrValueCat(MYKEYID10) = CatFreqLow & "00"
+                        ArrValueCat(10) = CatFreqLow & "00"
                 End Select
 
-                Select Case Memory(CountEqu, MYKEYID16)
+                Select Case Memory(CountEqu, 16)
                     Case 10
-                        ArrValueCat(MYKEYID11) = CatGainLow & "+10"
+                        ArrValueCat(11) = CatGainLow & "+10"
                     Case 0 To 9
-                        ArrValueCat(MYKEYID11) = CatGainLow & "+0" & CStr(Memory(CountEqu, MYKEYID16))
+                        ArrValueCat(11) = CatGainLow & "+0" & CStr(Memory(CountEqu, 16))
                     Case -9 To -1
-                        ArrValueCat(MYKEYID11) = CatGainLow & "-0" & Abs(Val(Memory(CountEqu, MYKEYID16)))
+                        ArrValueCat(11) = CatGainLow & "-0" & Abs(Val(Memory(CountEqu, 16)))
                     Case -10
-                        ArrValueCat(MYKEYID11) = CatGainLow & "-10"
+                        ArrValueCat(11) = CatGainLow & "-10"
                 End Select
 
-                If Memory(CountEqu, MYKEYID19) = "10" Then
-                    ArrValueCat(MYKEYID12) = CatBndwLow & "10"
+                If Memory(CountEqu, 19) = "10" Then
+                    ArrValueCat(12) = CatBndwLow & "10"
                 Else
-                    ArrValueCat(MYKEYID12) = CatBndwLow & "0" & Memory(CountEqu, MYKEYID19)
+                    ArrValueCat(12) = CatBndwLow & "0" & Memory(CountEqu, 19)
                 End If
 
-                Select Case Memory(CountEqu, MYKEYID14)
+                Select Case Memory(CountEqu, 14)
                     Case 700
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "01"
+                        ArrValueCat(13) = CatFreqMid & "01"
                     Case 800
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "02"
+                        ArrValueCat(13) = CatFreqMid & "02"
                     Case 900
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "03"
+                        ArrValueCat(13) = CatFreqMid & "03"
                     Case 1000
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "04"
+                        ArrValueCat(13) = CatFreqMid & "04"
                     Case 1100
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "05"
+                        ArrValueCat(13) = CatFreqMid & "05"
                     Case 1200
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "06"
+                        ArrValueCat(13) = CatFreqMid & "06"
                     Case 1300
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "07"
+                        ArrValueCat(13) = CatFreqMid & "07"
                     Case 1400
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "08"
+                        ArrValueCat(13) = CatFreqMid & "08"
                     Case 1500
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "09"
+                        ArrValueCat(13) = CatFreqMid & "09"
                     Case Else
-                        ArrValueCat(MYKEYID13) = CatFreqMid & "00"
+                        ArrValueCat(13) = CatFreqMid & "00"
                 End Select
 
-                Select Case Memory(CountEqu, MYKEYID17)
+                Select Case Memory(CountEqu, 17)
                     Case 10
-                        ArrValueCat(MYKEYID14) = CatGainMid & "+10"
+                        ArrValueCat(14) = CatGainMid & "+10"
                     Case 0 To 9
-                        ArrValueCat(MYKEYID14) = CatGainMid & "+0" & CStr(Memory(CountEqu, MYKEYID17))
+                        ArrValueCat(14) = CatGainMid & "+0" & CStr(Memory(CountEqu, 17))
                     Case -9 To -1
-                        ArrValueCat(MYKEYID14) = CatGainMid & "-0" & Abs(Val(Memory(CountEqu, MYKEYID17)))
+                        ArrValueCat(14) = CatGainMid & "-0" & Abs(Val(Memory(CountEqu, 17)))
                     Case -10
-                        ArrValueCat(MYKEYID14) = CatGainMid & "-10"
+                        ArrValueCat(14) = CatGainMid & "-10"
                 End Select
 
 
-                If Memory(CountEqu, MYKEYID20) = "10" Then
-                    ArrValueCat(MYKEYID15) = CatBndwMid & "10"
+                If Memory(CountEqu, 20) = "10" Then
+                    ArrValueCat(15) = CatBndwMid & "10"
                 Else
-                    ArrValueCat(MYKEYID15) = CatBndwMid & "0" & Memory(CountEqu, MYKEYID20)
+                    ArrValueCat(15) = CatBndwMid & "0" & Memory(CountEqu, 20)
                 End If
 
-                Select Case Memory(CountEqu, MYKEYID15)
+                Select Case Memory(CountEqu, 15)
                     Case 1500
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "01"
+                        ArrValueCat(16) = CatFreqHig & "01"
                     Case 1600
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "02"
+                        ArrValueCat(16) = CatFreqHig & "02"
                     Case 1700
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "03"
+                        ArrValueCat(16) = CatFreqHig & "03"
                     Case 1800
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "04"
+                        ArrValueCat(16) = CatFreqHig & "04"
                     Case 1900
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "05"
+                        ArrValueCat(16) = CatFreqHig & "05"
                     Case 2000
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "06"
+                        ArrValueCat(16) = CatFreqHig & "06"
                     Case 2100
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "07"
+                        ArrValueCat(16) = CatFreqHig & "07"
                     Case 2200
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "08"
+                        ArrValueCat(16) = CatFreqHig & "08"
                     Case 2300
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "09"
+                        ArrValueCat(16) = CatFreqHig & "09"
                     Case 2400
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "10"
+                        ArrValueCat(16) = CatFreqHig & "10"
                     Case 2500
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "11"
+                        ArrValueCat(16) = CatFreqHig & "11"
                     Case 2600
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "12"
+                        ArrValueCat(16) = CatFreqHig & "12"
                     Case 2700
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "13"
+                        ArrValueCat(16) = CatFreqHig & "13"
                     Case 2800
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "14"
+                        ArrValueCat(16) = CatFreqHig & "14"
                     Case 2900
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "15"
+                        ArrValueCat(16) = CatFreqHig & "15"
                     Case 3000
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "16"
+                        ArrValueCat(16) = CatFreqHig & "16"
                     Case 3100
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "17"
+                        ArrValueCat(16) = CatFreqHig & "17"
                     Case 3200
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "18"
+                        ArrValueCat(16) = CatFreqHig & "18"
                     Case Else
-                        ArrValueCat(MYKEYID16) = CatFreqHig & "00"
+                        ArrValueCat(16) = CatFreqHig & "00"
                 End Select
 
 
-                Select Case Memory(CountEqu, MYKEYID18)
+                Select Case Memory(CountEqu, 18)
                     Case 10
-                        ArrValueCat(MYKEYID17) = CatGainHig & "+10"
+                        ArrValueCat(17) = CatGainHig & "+10"
                     Case 0 To 9
-                        ArrValueCat(MYKEYID17) = CatGainHig & "+0" & CStr(Memory(CountEqu, MYKEYID18))
+                        ArrValueCat(17) = CatGainHig & "+0" & CStr(Memory(CountEqu, 18))
                     Case -9 To -1
-                        ArrValueCat(MYKEYID17) = CatGainHig & "-0" & Abs(Val(Memory(CountEqu, MYKEYID18)))
+                        ArrValueCat(17) = CatGainHig & "-0" & Abs(Val(Memory(CountEqu, 18)))
                     Case -10
-                        ArrValueCat(MYKEYID17) = CatGainHig & "-10"
+                        ArrValueCat(17) = CatGainHig & "-10"
                 End Select
 
 
                 If Memory(CountEqu, 21) = "10" Then
-                    ArrValueCat(MYKEYID18) = CatBndwHig & "10"
+                    ArrValueCat(18) = CatBndwHig & "10"
                 Else
-                    ArrValueCat(MYKEYID18) = CatBndwHig & "0" & Memory(CountEqu, 21)
+                    ArrValueCat(18) = CatBndwHig & "0" & Memory(CountEqu, 21)
                 End If
 
                 'prepare MicGain and ProcGain
-                Dim MicGain As String = Memory(CountEqu, MYKEYID10)
+                Dim MicGain As String = Memory(CountEqu, 10)
                 ' The gain is padded to three digits. For example, "5" gives "005" and "45" gives
                 ' "045". An empty value has Val = 0 and becomes just "00".
                 If Val(MicGain) < 10 Then MicGain = "00" & MicGain
                 If (Val(MicGain) >= 10) And (Val(MicGain) < 100) Then MicGain = "0" & MicGain
-                ArrValueCat(MYKEYID19) = "MG" & MicGain
-                Dim ProcGain As String = Memory(CountEqu, MYKEYID11)
+                ArrValueCat(19) = "MG" & MicGain
+                Dim ProcGain As String = Memory(CountEqu, 11)
                 If Val(ProcGain) < 10 Then ProcGain = "00" & ProcGain
                 If (Val(ProcGain) >= 10) And (Val(ProcGain) < 100) Then ProcGain = "0" & ProcGain
-                ArrValueCat(MYKEYID20) = "PL" & ProcGain
+                ArrValueCat(20) = "PL" & ProcGain
 
                 'prepare PassBand
-                ArrValueCat(21) = CatPassBnd & Memory(CountEqu, MYKEYID12)
+                ArrValueCat(21) = CatPassBnd & Memory(CountEqu, 12)
 
                 'write Equalizers settings
                 objWriter.Write("# -- MIC EQ --,")
@@ -572,19 +572,19 @@ Partial Public Class MainForm
 
                 'write mic gain
                 objWriter.Write("#-- MIC GAIN --,")
-                objWriter.Write(ArrValueCat(MYKEYID19))
+                objWriter.Write(ArrValueCat(19))
                 objWriter.Write(",")
 
                 ' write proc order equalizer
                 objWriter.Write("#-- PROC EQ --,")
-                For CountEcho = MYKEYID10 To 18
+                For CountEcho = 10 To 18
                     objWriter.Write(ArrValueCat(CountEcho))
                     objWriter.Write(",")
                 Next
 
                 ' write proc gain
                 objWriter.Write("#-- PROC GAIN --,")
-                objWriter.Write(ArrValueCat(MYKEYID20))
+                objWriter.Write(ArrValueCat(20))
                 objWriter.Write(",")
 
                 objWriter.Write("#-- DSP TX --,")

@@ -98,15 +98,15 @@ Partial Public Class MainForm
         Dim MM1 As String
         Dim MM2 As String
 
-        ' A value below MYKEYID10 gets a leading zero. The two levels are joined without a
+        ' A value below 10 gets a leading zero. The two levels are joined without a
         ' separator, so each field must keep a fixed width.
-        If DimDispTrackBar.Value < MYKEYID10 Then
+        If DimDispTrackBar.Value < 10 Then
             MM1 = "0" & Trim(DimDispTrackBar.Value)
         Else
             MM1 = Trim(Str(DimDispTrackBar.Value))
         End If
 
-        If DimMeterTrackBar.Value < MYKEYID10 Then
+        If DimMeterTrackBar.Value < 10 Then
             MM2 = "0" & Trim(Str(DimMeterTrackBar.Value))
         Else
             MM2 = Trim(Str(DimMeterTrackBar.Value))
@@ -123,13 +123,13 @@ Partial Public Class MainForm
         Dim MM1 As String
         Dim MM2 As String
 
-        If DimDispTrackBar.Value < MYKEYID10 Then
+        If DimDispTrackBar.Value < 10 Then
             MM1 = "0" & Trim(DimDispTrackBar.Value)
         Else
             MM1 = Trim(Str(DimDispTrackBar.Value))
         End If
 
-        If DimMeterTrackBar.Value < MYKEYID10 Then
+        If DimMeterTrackBar.Value < 10 Then
             MM2 = "0" & Trim(Str(DimMeterTrackBar.Value))
         Else
             MM2 = Trim(Str(DimMeterTrackBar.Value))
@@ -322,7 +322,7 @@ Partial Public Class MainForm
         ' Pads the channel to three digits, so "1" becomes "MR001".
         RS232.WriteLine("MR" & num.PadLeft(3, "0"))
         MemoryCHOut = RS232.ReadLine()
-        MemFreqLabel.Text = Mid$(MemoryCHOut, 6, 2) & "." & Mid$(MemoryCHOut, 8, 3) & "." & Mid$(MemoryCHOut, MYKEYID11, 2)
+        MemFreqLabel.Text = Mid$(MemoryCHOut, 6, 2) & "." & Mid$(MemoryCHOut, 8, 3) & "." & Mid$(MemoryCHOut, 11, 2)
         ' A reply too short for all three slices leaves only the two dots, which means no channel
         ' data. The mode label is then cleared too.
         If MemFreqLabel.Text = ".." Then MemFreqLabel.Text = ""
@@ -402,9 +402,9 @@ Partial Public Class MainForm
         RS232.WriteLine("CO01")
         RtxContourFrequencyOut = RS232.ReadLine()
         ' A contour frequency of 00 is shown as 01, and anything above 40 is replaced by
-        ' MYKEYID20.
+        ' 20.
         If RtxContourFrequencyOut = "CO0100" Then RtxContourFrequencyOut = "CO0101"
-        If Val(Mid$(RtxContourFrequencyOut, 5, 2)) > 40 Then TrackBarContourFreq.Value = MYKEYID20 Else TrackBarContourFreq.Value = Val(Mid$(RtxContourFrequencyOut, 5, 2))
+        If Val(Mid$(RtxContourFrequencyOut, 5, 2)) > 40 Then TrackBarContourFreq.Value = 20 Else TrackBarContourFreq.Value = Val(Mid$(RtxContourFrequencyOut, 5, 2))
         ContourFreq = TrackBarContourFreq.Value
         ' The slider counts in steps of 100 Hz, so 15 displays as 1500.
         DisplayContourFreq.Text = TrackBarContourFreq.Value * 100
@@ -449,12 +449,12 @@ Partial Public Class MainForm
         RS232.WriteLine("IF")
         RtxClarifierOut = RS232.ReadLine()
         ' The five-character offset includes its sign, and Val reads "-0150" as -150.
-        ClarTrackBar.Value = Val(Mid$(RtxClarifierOut, MYKEYID14, 5))
+        ClarTrackBar.Value = Val(Mid$(RtxClarifierOut, 14, 5))
         ClarOffsetLabel.Text = ClarTrackBar.Value & " Hz"
 
         ' Any character other than "0" turns the button on, including an empty slice.
-        If Mid$(RtxClarifierOut, MYKEYID19, 1) = "0" Then RxClarButton.Checked = False Else RxClarButton.Checked = True
-        If Mid$(RtxClarifierOut, MYKEYID20, 1) = "0" Then TxClarButton.Checked = False Else TxClarButton.Checked = True
+        If Mid$(RtxClarifierOut, 19, 1) = "0" Then RxClarButton.Checked = False Else RxClarButton.Checked = True
+        If Mid$(RtxClarifierOut, 20, 1) = "0" Then TxClarButton.Checked = False Else TxClarButton.Checked = True
 
     End Sub
 

@@ -80,9 +80,9 @@ Partial Public Class MainForm
         RS232.WriteLine(CatDataVoxDel)
         Dim MyCharac As String = RS232.ReadLine
         ' The reported delay is divided by ten for the track bar: digits "0300" give 30, and Int
-        ' drops the remainder, so 305 also gives 30. The label multiplies back by MYKEYID10.
+        ' drops the remainder, so 305 also gives 30. The label multiplies back by 10.
         DataVoxDelayTrackBar.Value = Int(Val(Mid(MyCharac, 6, 4)) / 10)
-        DataVoxDelayLabel.Text = DataVoxDelayTrackBar.Value * MYKEYID10 & " ms"
+        DataVoxDelayLabel.Text = DataVoxDelayTrackBar.Value * 10 & " ms"
         RS232.WriteLine(CatDataVoxGain)
         MyCharac = RS232.ReadLine
         DataVoxGainTrackBar.Value = Val(Mid(MyCharac, 6, 3))
@@ -378,7 +378,7 @@ Partial Public Class MainForm
         If Val(Mid(MyBp, 5, 3)) > 0 Then
             notchTrackBar.Value = Val(Mid(MyBp, 5, 3))
         End If
-        NotchFreqLabel.Text = NotchTrackBar.Value * MYKEYID10 & " Hz"
+        NotchFreqLabel.Text = NotchTrackBar.Value * 10 & " Hz"
         If CurrentRtx.IndexOf("2000") > 0 Or CurrentRtx = "FT 9000" Then
             RS232.WriteLine(CatNotchWidth)
             Dim MyNotchW As String = RS232.ReadLine

@@ -94,16 +94,16 @@ Public Sub ProcessRxLoad(ByVal Setting As Object)
         LsbRxCarrierTrackBar_Scroll(Nothing, Nothing)
         UsbRxCarrierTrackBar.Value = Val(parsedLine(9))
         UsbRxCarrierTrackBar_Scroll(Nothing, Nothing)
-        RfGainTrackBar.Value = Val(parsedLine(MYKEYID10))
+        RfGainTrackBar.Value = Val(parsedLine(10))
         RfGainTrackBar_Scroll(Nothing, Nothing)
-        If Val(parsedLine(MYKEYID11)) = 0 Then
+        If Val(parsedLine(11)) = 0 Then
             SharpButton.Checked = True
         Else
             SoftButton.Checked = True
         End If
         ' No Case Else here or in the later Select blocks. An unmatched value leaves the current
         ' button state, or sends no command, unchanged.
-        Select Case Val(parsedLine(MYKEYID12))
+        Select Case Val(parsedLine(12))
             Case 0
                 SteepButton.Checked = True
             Case 1
@@ -111,34 +111,34 @@ Public Sub ProcessRxLoad(ByVal Setting As Object)
             Case 2
                 GentleButton.Checked = True
         End Select
-        DnrTrackBar.Value = Val(parsedLine(MYKEYID13))
+        DnrTrackBar.Value = Val(parsedLine(13))
         DnrTrackBar_Scroll(Nothing, Nothing)
-        If Val(parsedLine(MYKEYID14)) = 0 Then
+        If Val(parsedLine(14)) = 0 Then
             DnrRadioButton.Checked = False
         Else
             DnrRadioButton.Checked = True
         End If
-        If Val(parsedLine(MYKEYID15)) = 0 Then
+        If Val(parsedLine(15)) = 0 Then
             NotchRadioButton.Checked = False
         Else
             NotchRadioButton.Checked = True
         End If
-        NotchTrackBar.Value = Val(parsedLine(MYKEYID16))
+        NotchTrackBar.Value = Val(parsedLine(16))
         NotchTrackBar_Scroll(Nothing, Nothing)
-        If Val(parsedLine(MYKEYID17)) = 0 Then
+        If Val(parsedLine(17)) = 0 Then
             NotchWidthRadioButton.Checked = False
         Else
             NotchWidthRadioButton.Checked = True
         End If
-        If Val(parsedLine(MYKEYID18)) = 0 Then
+        If Val(parsedLine(18)) = 0 Then
             NbRadioButton.Checked = False
         Else
             NbRadioButton.Checked = True
         End If
-        NbTrackBar.Value = Val(parsedLine(MYKEYID19))
+        NbTrackBar.Value = Val(parsedLine(19))
         NbTrackBar_Scroll(Nothing, Nothing)
         ' Fields 20 and 21 are inverted compared with the other flags: 0 means checked.
-        If Val(parsedLine(MYKEYID20)) = 0 Then
+        If Val(parsedLine(20)) = 0 Then
             NbWidthRadioButton.Checked = True
         Else
             NbWidthRadioButton.Checked = False
@@ -247,9 +247,9 @@ Public Sub ProcessRxLoad(ByVal Setting As Object)
     End Sub
 
     Private Sub ContourResetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContourResetButton.Click
-        ' MYKEYID20 is used here as the plain value 20, so the display shows "2000" and the
+        ' The slider goes to 20, so the display shows "2000" and the
         ' command is "CO0120". Reset leaves ContourOnOffButton as it is.
-        TrackBarContourFreq.Value = MYKEYID20
+        TrackBarContourFreq.Value = 20
         DisplayContourFreq.Text = TrackBarContourFreq.Value * 100
         ContourFreq = TrackBarContourFreq.Value
         TrackBarContourGain.Value = 0
@@ -265,8 +265,8 @@ Public Sub ProcessRxLoad(ByVal Setting As Object)
         ' The fixed "06" must match the Q value of 6 set above.
         RS232.WriteLine(CatConBndw & "06")
         Dim CATvalue As String
-        ' MYKEYID16 is used as the value 16, giving "SH016".
-        CATvalue = MYKEYID16
+        ' The shift goes out as "SH016".
+        CATvalue = 16
         RS232.WriteLine("SH0" & CATvalue)
     End Sub
 

@@ -89,68 +89,64 @@ Partial Public Class MainForm
         YAESUmenu(9).FactoryPreset = "700 ms"
         YAESUmenu(9).CatCmd = "009"
 
-        ' This slot is addressed through the constant MYKEYID10 rather than a literal, and so are
-        ' the slots through MYKEYID20. The entry lands wherever the constant points, while CatCmd
-        ' stays fixed at "010". Changing the constant moves the entry without changing its command
-        ' number.
-        YAESUmenu(MYKEYID10).Type = "SUB AGC"
-        YAESUmenu(MYKEYID10).MenuItem = "Mid hold"
-        YAESUmenu(MYKEYID10).Description = "Sets the hang time of the AGC peak voltage for the AGC MID mode of the Main band VFO-A receiver"
-        YAESUmenu(MYKEYID10).AvailableValue = "0 ~ 2000 msec (20 msec/step)"
-        YAESUmenu(MYKEYID10).FactoryPreset = "20 ms"
-        YAESUmenu(MYKEYID10).CatCmd = "010"
+        YAESUmenu(10).Type = "SUB AGC"
+        YAESUmenu(10).MenuItem = "Mid hold"
+        YAESUmenu(10).Description = "Sets the hang time of the AGC peak voltage for the AGC MID mode of the Main band VFO-A receiver"
+        YAESUmenu(10).AvailableValue = "0 ~ 2000 msec (20 msec/step)"
+        YAESUmenu(10).FactoryPreset = "20 ms"
+        YAESUmenu(10).CatCmd = "010"
 
-        YAESUmenu(MYKEYID11).Type = "SUB AGC"
-        YAESUmenu(MYKEYID11).MenuItem = "Slow delay"
-        YAESUmenu(MYKEYID11).Description = "Sets the delay time for the AGC SLOW mode of the Main band VFO-A receiver"
-        YAESUmenu(MYKEYID11).AvailableValue = "20 ~ 4000 msec (20 msec/step)"
-        YAESUmenu(MYKEYID11).FactoryPreset = "2000 ms"
-        YAESUmenu(MYKEYID11).CatCmd = "011"
+        YAESUmenu(11).Type = "SUB AGC"
+        YAESUmenu(11).MenuItem = "Slow delay"
+        YAESUmenu(11).Description = "Sets the delay time for the AGC SLOW mode of the Main band VFO-A receiver"
+        YAESUmenu(11).AvailableValue = "20 ~ 4000 msec (20 msec/step)"
+        YAESUmenu(11).FactoryPreset = "2000 ms"
+        YAESUmenu(11).CatCmd = "011"
 
-        YAESUmenu(MYKEYID12).Type = "SUB AGC"
-        YAESUmenu(MYKEYID12).MenuItem = "Slow hold"
-        YAESUmenu(MYKEYID12).Description = "Sets the hang time of the AGC peak voltage for the AGC SLOW mode of the Main band VFO-A receiver"
-        YAESUmenu(MYKEYID12).AvailableValue = "0 ~ 2000 msec (20 msec/step)"
-        YAESUmenu(MYKEYID12).FactoryPreset = "20 ms"
-        YAESUmenu(MYKEYID12).CatCmd = "012"
+        YAESUmenu(12).Type = "SUB AGC"
+        YAESUmenu(12).MenuItem = "Slow hold"
+        YAESUmenu(12).Description = "Sets the hang time of the AGC peak voltage for the AGC SLOW mode of the Main band VFO-A receiver"
+        YAESUmenu(12).AvailableValue = "0 ~ 2000 msec (20 msec/step)"
+        YAESUmenu(12).FactoryPreset = "20 ms"
+        YAESUmenu(12).CatCmd = "012"
 
         ' DISPLAY Menu YAESU 9000D
 
-        YAESUmenu(MYKEYID13).Type = "DISPLAY"
-        YAESUmenu(MYKEYID13).MenuItem = "Display color"
+        YAESUmenu(13).Type = "DISPLAY"
+        YAESUmenu(13).MenuItem = "Display color"
         ' This string is built with "&" plus an explicit " _" continuation, while other entries
         ' end the line on "&" alone. From Visual Basic 10 onward both forms compile to one string
         ' with no line break between the parts.
-        YAESUmenu(MYKEYID13).Description = "Selects the Display color when the optional Data Management Unit DMU is " & _
+        YAESUmenu(13).Description = "Selects the Display color when the optional Data Management Unit DMU is " & _
                                            "connected or Internal TFT"
         ' Each comma-separated item pairs a panel code with a colour name. The preset gives the
         ' first item's code, with the name in parentheses.
-        YAESUmenu(MYKEYID13).AvailableValue =
+        YAESUmenu(13).AvailableValue =
             "bL1 Cool Blue, Bl2 Contrast Blue, bL3 Flash Blue, ub1 Contrast Umber, ub2 Umber"
-        YAESUmenu(MYKEYID13).FactoryPreset = "bL1 (Cool Blue)"
-        YAESUmenu(MYKEYID13).CatCmd = "013"
+        YAESUmenu(13).FactoryPreset = "bL1 (Cool Blue)"
+        YAESUmenu(13).CatCmd = "013"
 
-        YAESUmenu(MYKEYID14).Type = "DISPLAY"
-        YAESUmenu(MYKEYID14).MenuItem = "Meter Dimmer"
-        YAESUmenu(MYKEYID14).Description = "Setting of the meter brightness level when DIM is selected"
+        YAESUmenu(14).Type = "DISPLAY"
+        YAESUmenu(14).MenuItem = "Meter Dimmer"
+        YAESUmenu(14).Description = "Setting of the meter brightness level when DIM is selected"
         ' 0 to 15 gives 16 brightness levels, with 4 as the preset. Entry 15 uses the same range
         ' with 8 as its preset.
-        YAESUmenu(MYKEYID14).AvailableValue = "0 ~ 15"
-        YAESUmenu(MYKEYID14).FactoryPreset = "4"
-        YAESUmenu(MYKEYID14).CatCmd = "014"
+        YAESUmenu(14).AvailableValue = "0 ~ 15"
+        YAESUmenu(14).FactoryPreset = "4"
+        YAESUmenu(14).CatCmd = "014"
 
-        YAESUmenu(MYKEYID15).Type = "DISPLAY"
-        YAESUmenu(MYKEYID15).MenuItem = "Display VFD"
-        YAESUmenu(MYKEYID15).Description = "Setting of the frequency and TFT level when DIM is selected"
-        YAESUmenu(MYKEYID15).AvailableValue = "0 ~ 15"
-        YAESUmenu(MYKEYID15).FactoryPreset = "8"
-        YAESUmenu(MYKEYID15).CatCmd = "015"
+        YAESUmenu(15).Type = "DISPLAY"
+        YAESUmenu(15).MenuItem = "Display VFD"
+        YAESUmenu(15).Description = "Setting of the frequency and TFT level when DIM is selected"
+        YAESUmenu(15).AvailableValue = "0 ~ 15"
+        YAESUmenu(15).FactoryPreset = "8"
+        YAESUmenu(15).CatCmd = "015"
 
-        YAESUmenu(MYKEYID16).Type = "DISPLAY "
-        YAESUmenu(MYKEYID16).MenuItem = " Bar Tuning offset indicator"
+        YAESUmenu(16).Type = "DISPLAY "
+        YAESUmenu(16).MenuItem = " Bar Tuning offset indicator"
         ' The parts are joined with vbCrLf, a CR LF pair. Each option's explanation therefore
         ' starts on a new line wherever the text is shown with line breaks.
-        YAESUmenu(MYKEYID16).Description =
+        YAESUmenu(16).Description =
             "Selects one of Four parameters to be viewed on the Tuning Offset Indicator." & _
             vbCrLf &
             "CLAR: displays relative clarifier offset" & vbCrLf &
@@ -160,51 +156,51 @@ Partial Public Class MainForm
             " NOTCH: The position of the Nottch filter"
         ' The four choices are comma-separated, and the last comma has no following space.
         ' Trimming each part after splitting on the comma gives the four names.
-        YAESUmenu(MYKEYID16).AvailableValue = "CLAR, CW Tune, VRF-uTune,Notch"
-        YAESUmenu(MYKEYID16).FactoryPreset = "CW Tune"
-        YAESUmenu(MYKEYID16).CatCmd = "016"
+        YAESUmenu(16).AvailableValue = "CLAR, CW Tune, VRF-uTune,Notch"
+        YAESUmenu(16).FactoryPreset = "CW Tune"
+        YAESUmenu(16).CatCmd = "016"
 
-        YAESUmenu(MYKEYID17).Type = "DISPLAY"
-        YAESUmenu(MYKEYID17).MenuItem = "Rotator starting point"
-        YAESUmenu(MYKEYID17).Description =
+        YAESUmenu(17).Type = "DISPLAY"
+        YAESUmenu(17).MenuItem = "Rotator starting point"
+        YAESUmenu(17).Description =
             "Selects the starting point of your rotator controller's indicator needle"
         ' The degree sign, the en dash, µ and the curly apostrophe in these strings are non-ASCII
         ' characters. Saving the file in an encoding that cannot hold them would change the text
         ' shown for these entries.
-        YAESUmenu(MYKEYID17).AvailableValue = "0°, 90°, 180°, 270°"
-        YAESUmenu(MYKEYID17).FactoryPreset = "0°"
-        YAESUmenu(MYKEYID17).CatCmd = "017"
+        YAESUmenu(17).AvailableValue = "0°, 90°, 180°, 270°"
+        YAESUmenu(17).FactoryPreset = "0°"
+        YAESUmenu(17).CatCmd = "017"
 
-        YAESUmenu(MYKEYID18).Type = "DISPLAY"
-        YAESUmenu(MYKEYID18).MenuItem = "Rotator Offset Adjustment"
+        YAESUmenu(18).Type = "DISPLAY"
+        YAESUmenu(18).MenuItem = "Rotator Offset Adjustment"
         ' Menu item numbers quoted inside a Description are literal text. Nothing ties them to any
         ' CatCmd value, so renumbering or inserting entries leaves these references unchanged.
-        YAESUmenu(MYKEYID18).Description =
+        YAESUmenu(18).Description =
             "Adjusts the indicator needle precisely to the starting point" &
             " set in menu item 012"
         ' This range uses an ordinary hyphen for the minus sign, unlike the en dash in later
         ' entries. From -30° to 0° in 2° steps gives 30 / 2 + 1 = 16 offsets, with 0 as the
         ' preset.
-        YAESUmenu(MYKEYID18).AvailableValue = "-30° ~ 0° (2° step)"
-        YAESUmenu(MYKEYID18).FactoryPreset = "0"
-        YAESUmenu(MYKEYID18).CatCmd = "018"
+        YAESUmenu(18).AvailableValue = "-30° ~ 0° (2° step)"
+        YAESUmenu(18).FactoryPreset = "0"
+        YAESUmenu(18).CatCmd = "018"
 
-        YAESUmenu(MYKEYID19).Type = "DISPLAY"
-        YAESUmenu(MYKEYID19).MenuItem = "Right TX Meter"
-        YAESUmenu(MYKEYID19).Description = "Selects Sub Meter Function"
-        YAESUmenu(MYKEYID19).AvailableValue = "ALC, VDD"
-        YAESUmenu(MYKEYID19).FactoryPreset = "ALC"
-        YAESUmenu(MYKEYID19).CatCmd = "019"
+        YAESUmenu(19).Type = "DISPLAY"
+        YAESUmenu(19).MenuItem = "Right TX Meter"
+        YAESUmenu(19).Description = "Selects Sub Meter Function"
+        YAESUmenu(19).AvailableValue = "ALC, VDD"
+        YAESUmenu(19).FactoryPreset = "ALC"
+        YAESUmenu(19).CatCmd = "019"
 
 
-        YAESUmenu(MYKEYID20).Type = "DISPLAY"
-        YAESUmenu(MYKEYID20).MenuItem = "QMB maker"
-        YAESUmenu(MYKEYID20).Description =
+        YAESUmenu(20).Type = "DISPLAY"
+        YAESUmenu(20).MenuItem = "QMB maker"
+        YAESUmenu(20).Description =
             "Enables/Disables the QMB Marker, White arrow V, to display on the" & _
             " Spectrum Band Scope when the optional DMU-2000 Data Management Unit is connected"
-        YAESUmenu(MYKEYID20).AvailableValue = "Enable/ Disable"
-        YAESUmenu(MYKEYID20).FactoryPreset = "Enable"
-        YAESUmenu(MYKEYID20).CatCmd = "020"
+        YAESUmenu(20).AvailableValue = "Enable/ Disable"
+        YAESUmenu(20).FactoryPreset = "Enable"
+        YAESUmenu(20).CatCmd = "020"
 
         YAESUmenu(21).Type = "DISPLAY"
         YAESUmenu(21).MenuItem = "My Screen"
@@ -1537,20 +1533,17 @@ Partial Public Class MainForm
 
         ' TX AUDIO (P-MIC)
 
-        YAESUmenu(WM_NCLBUTTONDOWN).Type = "TX AUDIO"
-        ' This entry is indexed by the constant WM_NCLBUTTONDOWN rather than a literal. The slot
-        ' written follows that constant's value, while CatCmd is fixed at "161", between the "160"
-        ' and "162" entries either side.
-        YAESUmenu(WM_NCLBUTTONDOWN).MenuItem = "P-PRMTRC EQ1 FREQ"
-        YAESUmenu(WM_NCLBUTTONDOWN).Description =
+        YAESUmenu(161).Type = "TX AUDIO"
+        YAESUmenu(161).MenuItem = "P-PRMTRC EQ1 FREQ"
+        YAESUmenu(161).Description =
             "Selects the center frequency of the lower range for the parametric microphone " &
             "equalizer when the speech processor is activated" & vbCrLf & "OFF: the equalizer gain " &
             "and Q-factor are set to factory defaults (flat)." & vbCrLf & "100 ~ 700: center " &
             "frequencies of 100 Hz ~ 700 Hz You may adjust the equalizer gain and Qfactor " &
             "at this selected audio frequency via menu items 154 and 155"
-        YAESUmenu(WM_NCLBUTTONDOWN).AvailableValue = "OFF/100 ~ 700 Hz (100 Hz/step)"
-        YAESUmenu(WM_NCLBUTTONDOWN).FactoryPreset = "OFF"
-        YAESUmenu(WM_NCLBUTTONDOWN).CatCmd = "161"
+        YAESUmenu(161).AvailableValue = "OFF/100 ~ 700 Hz (100 Hz/step)"
+        YAESUmenu(161).FactoryPreset = "OFF"
+        YAESUmenu(161).CatCmd = "161"
 
         YAESUmenu(162).Type = "TX AUDIO"
         YAESUmenu(162).MenuItem = "P-PRMTRC EQ1 LEVEL"

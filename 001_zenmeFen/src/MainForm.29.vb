@@ -19,7 +19,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
   
     ''' <summary>
     ''' Fills YAESUmenu with one record per setup-menu entry (slots 1 to 147) and one per
-    ''' front-panel control (slots 160 to 230, plus the slot given by WM_NCLBUTTONDOWN). Every field
+    ''' front-panel control (slots 160 to 230). Every field
     ''' is a constant except the power lists of entries 142 and 145, which depend on CurrentRtx.
     ''' Calling this again therefore changes only those two entries. YAESUmenu must accept every
     ''' index written here, including 230. Otherwise the first out-of-range write throws, and every
@@ -114,109 +114,106 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         YAESUmenu(9).FactoryPreset = "8"
         YAESUmenu(9).CatCmd = "009"
 
-        ' Slots 10 to 20 are indexed through the MYKEYID names instead of literals. The slot each
-        ' of these records lands in is whatever value those names hold. The CatCmd codes "010" to
-        ' "020" are literals and do not follow the names.
-        YAESUmenu(MYKEYID10).Type = "DISPLAY"
-        YAESUmenu(MYKEYID10).MenuItem = "Tuning offset indicator"
+        YAESUmenu(10).Type = "DISPLAY"
+        YAESUmenu(10).MenuItem = "Tuning offset indicator"
         ' The description lines are joined with vbCrLf, so the summary comes first and each option
         ' follows on its own line.
-        YAESUmenu(MYKEYID10).Description = "Selects one of three parameters to be viewed on the Tuning Offset Indicator." & vbCrLf & _
+        YAESUmenu(10).Description = "Selects one of three parameters to be viewed on the Tuning Offset Indicator." & vbCrLf & _
                          "CLAR: displays relative clarifier offset" & vbCrLf & _
                          "C-tu: displays relative tuning offset between the incoming signal and transmitted frequency" & vbCrLf & _
                          "u-tn: displays the peak position of the VRF or uTUNE filter"
         ' This list uses "/" as well as "," between options. Splitting on commas alone yields two
         ' items, the second being "C-tn/u-tn".
-        YAESUmenu(MYKEYID10).AvailableValue = "CLAR, C-tn/u-tn"
-        YAESUmenu(MYKEYID10).FactoryPreset = "C-tn"
-        YAESUmenu(MYKEYID10).CatCmd = "010"
+        YAESUmenu(10).AvailableValue = "CLAR, C-tn/u-tn"
+        YAESUmenu(10).FactoryPreset = "C-tn"
+        YAESUmenu(10).CatCmd = "010"
 
 
-        YAESUmenu(MYKEYID11).Type = "DISPLAY"
-        YAESUmenu(MYKEYID11).MenuItem = "S-Meter peak hold"
-        YAESUmenu(MYKEYID11).Description = "Selects the peak hold time of the Sub VFO-B receiver's S-meter"
+        YAESUmenu(11).Type = "DISPLAY"
+        YAESUmenu(11).MenuItem = "S-Meter peak hold"
+        YAESUmenu(11).Description = "Selects the peak hold time of the Sub VFO-B receiver's S-meter"
         ' "OFF" sits in the same list as the numeric values. Anything parsing AvailableValue as
         ' numbers must allow for word options.
-        YAESUmenu(MYKEYID11).AvailableValue = "OFF, 0.5 , 1.0 , 2.0 sec"
-        YAESUmenu(MYKEYID11).FactoryPreset = "OFF"
-        YAESUmenu(MYKEYID11).CatCmd = "011"
+        YAESUmenu(11).AvailableValue = "OFF, 0.5 , 1.0 , 2.0 sec"
+        YAESUmenu(11).FactoryPreset = "OFF"
+        YAESUmenu(11).CatCmd = "011"
 
-        YAESUmenu(MYKEYID12).Type = "DISPLAY"
-        YAESUmenu(MYKEYID12).MenuItem = "Rotator starting point"
-        YAESUmenu(MYKEYID12).Description = "Selects the starting point of your rotator controller's indicator needle"
-        YAESUmenu(MYKEYID12).AvailableValue = "0°, 90°, 180°, 270°"
-        YAESUmenu(MYKEYID12).FactoryPreset = "0°"
-        YAESUmenu(MYKEYID12).CatCmd = "012"
+        YAESUmenu(12).Type = "DISPLAY"
+        YAESUmenu(12).MenuItem = "Rotator starting point"
+        YAESUmenu(12).Description = "Selects the starting point of your rotator controller's indicator needle"
+        YAESUmenu(12).AvailableValue = "0°, 90°, 180°, 270°"
+        YAESUmenu(12).FactoryPreset = "0°"
+        YAESUmenu(12).CatCmd = "012"
 
-        YAESUmenu(MYKEYID13).Type = "DISPLAY"
-        YAESUmenu(MYKEYID13).MenuItem = "Rotator needle precisely"
+        YAESUmenu(13).Type = "DISPLAY"
+        YAESUmenu(13).MenuItem = "Rotator needle precisely"
         ' Item 012 in this text is the record whose CatCmd is "012", the rotator starting point
         ' set just above. Keep the text in step if that number moves.
-        YAESUmenu(MYKEYID13).Description = "Adjusts the indicator needle precisely to the starting point set in menu item 012"
+        YAESUmenu(13).Description = "Adjusts the indicator needle precisely to the starting point set in menu item 012"
         ' -30 to 0 degrees in 2 degree steps gives 30 / 2 + 1 = 16 settings. This range uses the
         ' ASCII hyphen for its sign.
-        YAESUmenu(MYKEYID13).AvailableValue = "-30° ~ 0° (2° step)"
-        YAESUmenu(MYKEYID13).FactoryPreset = "0"
-        YAESUmenu(MYKEYID13).CatCmd = "013"
+        YAESUmenu(13).AvailableValue = "-30° ~ 0° (2° step)"
+        YAESUmenu(13).FactoryPreset = "0"
+        YAESUmenu(13).CatCmd = "013"
 
-        YAESUmenu(MYKEYID14).Type = "DISPLAY"
-        YAESUmenu(MYKEYID14).MenuItem = "QMB maker"
-        YAESUmenu(MYKEYID14).Description = "Enables/Disables the QMB Marker, White arrow V, to display on the Spectrum Band Scope when the optional DMU-2000 Data Management Unit is connected"
-        YAESUmenu(MYKEYID14).AvailableValue = "ON, OFF"
-        YAESUmenu(MYKEYID14).FactoryPreset = "ON"
-        YAESUmenu(MYKEYID14).CatCmd = "014"
+        YAESUmenu(14).Type = "DISPLAY"
+        YAESUmenu(14).MenuItem = "QMB maker"
+        YAESUmenu(14).Description = "Enables/Disables the QMB Marker, White arrow V, to display on the Spectrum Band Scope when the optional DMU-2000 Data Management Unit is connected"
+        YAESUmenu(14).AvailableValue = "ON, OFF"
+        YAESUmenu(14).FactoryPreset = "ON"
+        YAESUmenu(14).CatCmd = "014"
 
         ' ** DVS **
 
-        YAESUmenu(MYKEYID15).Type = "DVS"
-        YAESUmenu(MYKEYID15).MenuItem = "Voice memory audio output level"
-        YAESUmenu(MYKEYID15).Description = "Sets the audio output level from the voice memory"
-        YAESUmenu(MYKEYID15).AvailableValue = "0 ~ 100"
-        YAESUmenu(MYKEYID15).FactoryPreset = "50"
-        YAESUmenu(MYKEYID15).CatCmd = "015"
+        YAESUmenu(15).Type = "DVS"
+        YAESUmenu(15).MenuItem = "Voice memory audio output level"
+        YAESUmenu(15).Description = "Sets the audio output level from the voice memory"
+        YAESUmenu(15).AvailableValue = "0 ~ 100"
+        YAESUmenu(15).FactoryPreset = "50"
+        YAESUmenu(15).CatCmd = "015"
 
-        YAESUmenu(MYKEYID16).Type = "DVS"
-        YAESUmenu(MYKEYID16).MenuItem = "Voice memory audio tx level"
-        YAESUmenu(MYKEYID16).Description = "Sets the microphone input level to the voice memory"
-        YAESUmenu(MYKEYID16).AvailableValue = "0 ~ 100"
-        YAESUmenu(MYKEYID16).FactoryPreset = "50"
-        YAESUmenu(MYKEYID16).CatCmd = "016"
+        YAESUmenu(16).Type = "DVS"
+        YAESUmenu(16).MenuItem = "Voice memory audio tx level"
+        YAESUmenu(16).Description = "Sets the microphone input level to the voice memory"
+        YAESUmenu(16).AvailableValue = "0 ~ 100"
+        YAESUmenu(16).FactoryPreset = "50"
+        YAESUmenu(16).CatCmd = "016"
 
         ' ** KEYER **
 
-        YAESUmenu(MYKEYID17).Type = "KEYER"
-        YAESUmenu(MYKEYID17).MenuItem = "CW beacon"
-        YAESUmenu(MYKEYID17).Description = "Sets the interval time between repeats of the beacon message"
+        YAESUmenu(17).Type = "KEYER"
+        YAESUmenu(17).MenuItem = "CW beacon"
+        YAESUmenu(17).Description = "Sets the interval time between repeats of the beacon message"
         ' "OFF" takes the place of zero, so the settings run OFF, then 1 to 255 seconds.
-        YAESUmenu(MYKEYID17).AvailableValue = "OFF, 1 ~ 255 sec"
-        YAESUmenu(MYKEYID17).FactoryPreset = "OFF"
-        YAESUmenu(MYKEYID17).CatCmd = "017"
+        YAESUmenu(17).AvailableValue = "OFF, 1 ~ 255 sec"
+        YAESUmenu(17).FactoryPreset = "OFF"
+        YAESUmenu(17).CatCmd = "017"
 
-        YAESUmenu(MYKEYID18).Type = "KEYER"
-        YAESUmenu(MYKEYID18).MenuItem = "Contest number style"
-        YAESUmenu(MYKEYID18).Description = "Selects the Contest Number Cut format for an imbedded contest number"
-        YAESUmenu(MYKEYID18).AvailableValue = "1290, AunO, Aunt, A2nO, A2nt, 12nO, 12nt"
-        YAESUmenu(MYKEYID18).FactoryPreset = "1290"
-        YAESUmenu(MYKEYID18).CatCmd = "018"
+        YAESUmenu(18).Type = "KEYER"
+        YAESUmenu(18).MenuItem = "Contest number style"
+        YAESUmenu(18).Description = "Selects the Contest Number Cut format for an imbedded contest number"
+        YAESUmenu(18).AvailableValue = "1290, AunO, Aunt, A2nO, A2nt, 12nO, 12nt"
+        YAESUmenu(18).FactoryPreset = "1290"
+        YAESUmenu(18).CatCmd = "018"
 
-        YAESUmenu(MYKEYID19).Type = "KEYER"
-        YAESUmenu(MYKEYID19).MenuItem = "Contest number"
-        YAESUmenu(MYKEYID19).Description = "Enters the initial contest number that will increment or decrement after sending during contest QSOs"
+        YAESUmenu(19).Type = "KEYER"
+        YAESUmenu(19).MenuItem = "Contest number"
+        YAESUmenu(19).Description = "Enters the initial contest number that will increment or decrement after sending during contest QSOs"
         ' The upper limit of 9999 needs four digits.
-        YAESUmenu(MYKEYID19).AvailableValue = "1 ~ 9999"
-        YAESUmenu(MYKEYID19).FactoryPreset = "1"
-        YAESUmenu(MYKEYID19).CatCmd = "019"
+        YAESUmenu(19).AvailableValue = "1 ~ 9999"
+        YAESUmenu(19).FactoryPreset = "1"
+        YAESUmenu(19).CatCmd = "019"
 
-        YAESUmenu(MYKEYID20).Type = "KEYER"
-        YAESUmenu(MYKEYID20).MenuItem = "CW memory 1 type"
+        YAESUmenu(20).Type = "KEYER"
+        YAESUmenu(20).MenuItem = "CW memory 1 type"
         ' The five memory-type records share the same option text. Only the register number,
         ' MenuItem and CatCmd change between them.
-        YAESUmenu(MYKEYID20).Description = "Permits entry of the CW message for message register 1" & vbCrLf & _
+        YAESUmenu(20).Description = "Permits entry of the CW message for message register 1" & vbCrLf & _
                          "Type 1: you may enter the CW message from the front panel's Function Keys" & vbCrLf & _
                          "Type 2: you may enter the CW message from the CW keyer"
-        YAESUmenu(MYKEYID20).AvailableValue = "Type 1, Type 2"
-        YAESUmenu(MYKEYID20).FactoryPreset = "Type 2"
-        YAESUmenu(MYKEYID20).CatCmd = "020"
+        YAESUmenu(20).AvailableValue = "Type 1, Type 2"
+        YAESUmenu(20).FactoryPreset = "Type 2"
+        YAESUmenu(20).CatCmd = "020"
 
 
         YAESUmenu(21).Type = "KEYER"
@@ -1375,15 +1372,14 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         YAESUmenu(160).FactoryPreset = "AC000"
         YAESUmenu(160).CatCmd = "AC"
 
-        ' This slot is indexed by WM_NCLBUTTONDOWN, not by a literal, so the record lands wherever
-        ' that name's value points. Main and sub AF gain differ only in P1, and CatCmd includes it
+        ' Main and sub AF gain differ only in P1, and CatCmd includes it
         ' ("AG0", "AG1"). A lookup by CatCmd still tells the two records apart.
-        YAESUmenu(WM_NCLBUTTONDOWN).Type = "PANEL"
-        YAESUmenu(WM_NCLBUTTONDOWN).MenuItem = "AF gain main"
-        YAESUmenu(WM_NCLBUTTONDOWN).Description = "AG P1 P2 P2 P2"
-        YAESUmenu(WM_NCLBUTTONDOWN).AvailableValue = ""
-        YAESUmenu(WM_NCLBUTTONDOWN).FactoryPreset = "AG0010"
-        YAESUmenu(WM_NCLBUTTONDOWN).CatCmd = "AG0"
+        YAESUmenu(161).Type = "PANEL"
+        YAESUmenu(161).MenuItem = "AF gain main"
+        YAESUmenu(161).Description = "AG P1 P2 P2 P2"
+        YAESUmenu(161).AvailableValue = ""
+        YAESUmenu(161).FactoryPreset = "AG0010"
+        YAESUmenu(161).CatCmd = "AG0"
 
         ' Panel records are kept in alphabetical order of their two-letter prefix. Main/sub pairs
         ' sit next to each other, and in every pair here P1 is 0 for main and 1 for sub.

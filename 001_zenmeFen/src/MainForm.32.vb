@@ -349,8 +349,8 @@ Partial Public Class MainForm
                 ' text. Where two ranges share a bound, Select Case takes the first one that
                 ' matches.
                 Select Case CompProgressBar.Value
-                    Case 0 To MYKEYID10 : CompValLabel.Text = " 0 dB"
-                    Case MYKEYID10 To MYKEYID20 : CompValLabel.Text = " 2 dB"
+                    Case 0 To 10 : CompValLabel.Text = " 0 dB"
+                    Case 10 To 20 : CompValLabel.Text = " 2 dB"
                     Case 21 To 37 : CompValLabel.Text = " 4 dB"
                     Case 38 To 54 : CompValLabel.Text = " 6 dB"
                     Case 55 To 69 : CompValLabel.Text = " 8 dB"
@@ -573,8 +573,8 @@ Partial Public Class MainForm
                 End If
 
                 Select Case SwrProgressBar.Value
-                    Case 0 To MYKEYID13 : SwrValLabel.Text = "1.0"
-                    Case MYKEYID14 To MYKEYID20 : SwrValLabel.Text = "1.1"
+                    Case 0 To 13 : SwrValLabel.Text = "1.0"
+                    Case 14 To 20 : SwrValLabel.Text = "1.1"
                     Case 21 To 30 : SwrValLabel.Text = "1.2"
                     Case 31 To 37 : SwrValLabel.Text = "1.3"
                     Case 38 To 44 : SwrValLabel.Text = "1.4"
@@ -604,8 +604,8 @@ Partial Public Class MainForm
         End If
 
         'check for change in rx or tx mode switch
-        If MeterSwitchUpdate > MYKEYID10 Then
-            ' The switch is re-read only once the counter passes MYKEYID10, so
+        If MeterSwitchUpdate > 10 Then
+            ' The switch is re-read only once the counter passes 10, so
             ' ReadCurrentRtxMeterSwitch runs on a fraction of ticks rather than on every one.
             ReadCurrentRtxMeterSwitch()
             MeterSwitchUpdate = 0

@@ -204,7 +204,7 @@ Partial Public Class MainForm
 		' written to the radio here. Assigning a Value outside Minimum..Maximum throws.
 		RS232.WriteLine(Cat28mhzShift & "0100")
 		ShiftHzLabel.Text = "- 0100 Hz"
-		ShiftHzTrackBar.Value = MYKEYID10
+		ShiftHzTrackBar.Value = 10
 	End Sub
 
 	Sub Rpt50MinFm()
@@ -230,7 +230,7 @@ Partial Public Class MainForm
 		ShiftHzLabel.Enabled = True
 		RS232.WriteLine(Cat28mhzShift & "0100")
 		ShiftHzLabel.Text = "+ 0100 Hz"
-		ShiftHzTrackBar.Value = MYKEYID10
+		ShiftHzTrackBar.Value = 10
 	End Sub
 
 	Sub Rpt50PlusFm()
@@ -325,7 +325,7 @@ Partial Public Class MainForm
 			ShiftHzLabel.Text = "+ " & hzstring & "0 KHz"
 		End If
 		RS232.WriteLine(Cat28mhzShift & hzstring & "0")
-		FmLabel3.Text = "OFFSET : " & ShiftHzTrackBar.Value * MYKEYID10 & " KHz"
+		FmLabel3.Text = "OFFSET : " & ShiftHzTrackBar.Value * 10 & " KHz"
 	End Sub
 
 	Private Sub SixShiftHzTrackBar_Scroll(sender As [Object], e As EventArgs) Handles SixShiftHzTrackBar.Scroll
@@ -339,7 +339,7 @@ Partial Public Class MainForm
 			SixShiftHzLabel.Text = "+ " & hzstring & "0 KHz"
 		End If
 		RS232.WriteLine(Cat50mhzShift & hzstring & "0")
-		FmLabel3.Text = "OFFSET : " & SixShiftHzTrackBar.Value * MYKEYID10 & " KHz"
+		FmLabel3.Text = "OFFSET : " & SixShiftHzTrackBar.Value * 10 & " KHz"
 	End Sub
 
 	Private Sub SquelchTrackBar_Scroll(sender As [Object], e As EventArgs) Handles SquelchTrackBar.Scroll
@@ -347,10 +347,10 @@ Partial Public Class MainForm
 		sqlstring = CStr(SquelchTrackBar.Value)
 		' The two padding steps produce a three-digit field after "SQ0". For example, 150 is sent
 		' as "SQ0150". Values of 1000 or more are sent unpadded and longer.
-		If SquelchTrackBar.Value < MYKEYID10 Then
+		If SquelchTrackBar.Value < 10 Then
 			sqlstring = "00" & SquelchTrackBar.Value
 		End If
-		If SquelchTrackBar.Value >= MYKEYID10 And SquelchTrackBar.Value < 100 Then
+		If SquelchTrackBar.Value >= 10 And SquelchTrackBar.Value < 100 Then
 			sqlstring = "0" & SquelchTrackBar.Value
 		End If
 
@@ -363,7 +363,7 @@ Partial Public Class MainForm
 	Private Sub ToneListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToneListBox.SelectedIndexChanged
 		' The list index, not the tone text, is sent. Reordering the ToneListBox items therefore
 		' changes which tone code the radio receives.
-		If ToneListBox.SelectedIndex < MYKEYID10 Then
+		If ToneListBox.SelectedIndex < 10 Then
 			RS232.WriteLine("CN00" & ToneListBox.SelectedIndex)
 		Else
 			RS232.WriteLine("CN0" & ToneListBox.SelectedIndex)
@@ -375,10 +375,10 @@ Partial Public Class MainForm
 		Dim gainstring As String = ""
 		' Builds a four-digit field after CatFmMicGain. For example, 150 becomes "0150". The label
 		' shows the raw value, not a percentage as squelch does.
-		If FmDevTrackBar.Value < MYKEYID10 Then
+		If FmDevTrackBar.Value < 10 Then
 			gainstring = "000" & FmDevTrackBar.Value
 		End If
-		If FmDevTrackBar.Value >= MYKEYID10 And FmDevTrackBar.Value < 100 Then
+		If FmDevTrackBar.Value >= 10 And FmDevTrackBar.Value < 100 Then
 			gainstring = "00" & FmDevTrackBar.Value
 		End If
 		If FmDevTrackBar.Value >= 100 Then
@@ -477,7 +477,7 @@ Partial Public Class MainForm
 		Select Case SunitsProgressBar.Value
 			Case 0 To 9
 				SmeterVal = "S 1"
-			Case MYKEYID10 To 21
+			Case 10 To 21
 				SmeterVal = "S 2"
 			Case 22 To 38
 				SmeterVal = "S 3"

@@ -280,56 +280,56 @@ Partial Public Class MainForm
 
     Private Sub Fm50Rpt10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt10.Click
 
-        SetFm50Rpt(MYKEYID10)
+        SetFm50Rpt(10)
     End Sub
 
     Private Sub Fm50Rpt11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt11.Click
 
-        SetFm50Rpt(MYKEYID11)
+        SetFm50Rpt(11)
     End Sub
 
     Private Sub Fm50Rpt12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt12.Click
 
-        SetFm50Rpt(MYKEYID12)
+        SetFm50Rpt(12)
     End Sub
     Private Sub Fm50Rpt13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt13.Click
 
-        SetFm50Rpt(MYKEYID13)
+        SetFm50Rpt(13)
     End Sub
 
     Private Sub Fm50Rpt14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt14.Click
 
-        SetFm50Rpt(MYKEYID14)
+        SetFm50Rpt(14)
     End Sub
     Private Sub Fm50Rpt15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt15.Click
 
-        SetFm50Rpt(MYKEYID15)
+        SetFm50Rpt(15)
     End Sub
 
     Private Sub Fm50Rpt16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt16.Click
 
-        SetFm50Rpt(MYKEYID16)
+        SetFm50Rpt(16)
     End Sub
 
     Private Sub Fm50Rpt17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt17.Click
 
-        SetFm50Rpt(MYKEYID17)
+        SetFm50Rpt(17)
     End Sub
 
     Private Sub Fm50Rpt18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt18.Click
 
-        SetFm50Rpt(MYKEYID18)
+        SetFm50Rpt(18)
     End Sub
 
 
     Private Sub Fm50Rpt19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt19.Click
 
-        SetFm50Rpt(MYKEYID19)
+        SetFm50Rpt(19)
     End Sub
 
     Private Sub Fm50Rpt20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt20.Click
 
-        SetFm50Rpt(MYKEYID20)
+        SetFm50Rpt(20)
     End Sub
     Private Sub Fm50Rpt21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fm50Rpt21.Click
 
@@ -509,7 +509,7 @@ Partial Public Class MainForm
             ' The sweep wraps only when the value lands exactly on 700. The step must therefore
             ' reach 700 exactly from the start value, or the counter runs past it and never
             ' resets.
-            FmStartFrequencyKHz = FmStartFrequencyKHz + MYKEYID10
+            FmStartFrequencyKHz = FmStartFrequencyKHz + 10
             If FmStartFrequencyKHz = 700 Then FmStartFrequencyKHz = 500  'reset to start
 
             ' The value must be three digits, so "29" plus it plus "000" is the frequency in
@@ -519,7 +519,7 @@ Partial Public Class MainForm
 
             ' The pause lets the radio settle on the new frequency before the busy query is sent.
             If FmFastScan.Checked = True Then
-                System.Threading.Thread.Sleep(MYKEYID10)
+                System.Threading.Thread.Sleep(10)
             Else
                 System.Threading.Thread.Sleep(200)
             End If
@@ -541,7 +541,7 @@ Partial Public Class MainForm
                     Case 0
                         NScan = 05
                     Case 1
-                        NScan = MYKEYID15
+                        NScan = 15
                     Case 2
                         NScan = 30
                     Case 3

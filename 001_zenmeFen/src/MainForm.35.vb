@@ -123,7 +123,7 @@ Partial Public Class MainForm
 		Myline_maxlevel.Location.CoordinateFrame = CoordType.XChartFractionYScale
 		gp.GraphObjList.Add(Myline_maxlevel)
 
-		Dim myCurve As LineItem = gp.AddCurve("Signal", list, Color.Gold, MYKEYID12)
+		Dim myCurve As LineItem = gp.AddCurve("Signal", list, Color.Gold, 12)
 		myCurve.Line.Width = 1
 		myCurve.Line.IsAntiAlias = True
 		gp.Legend.IsVisible = False
@@ -470,7 +470,7 @@ Partial Public Class MainForm
 		Myline_9.IsClippedToChartRect = True
 		gp.GraphObjList.Add(Myline_9)
 
-		Dim myCurve_SWR_A As LineItem = gp.AddCurve("TraceA", pplistSWR_A, Color.Red, MYKEYID12)
+		Dim myCurve_SWR_A As LineItem = gp.AddCurve("TraceA", pplistSWR_A, Color.Red, 12)
 		myCurve_SWR_A.Line.Width = 2.5
 		myCurve_SWR_A.Line.IsAntiAlias = True
 		gp.Legend.IsVisible = False
@@ -478,7 +478,7 @@ Partial Public Class MainForm
 		myCurve_SWR_A.Line.SmoothTension = 0.5F
 		myCurve_SWR_A.Line.StepType = StepType.NonStep
 
-		Dim myCurve_SWR_B As LineItem = gp.AddCurve("TraceB", pplistSWR_B, Color.LightGreen, MYKEYID12)
+		Dim myCurve_SWR_B As LineItem = gp.AddCurve("TraceB", pplistSWR_B, Color.LightGreen, 12)
 		myCurve_SWR_B.Line.Width = 2.5
 		myCurve_SWR_B.Line.IsAntiAlias = True
 		myCurve_SWR_B.Line.IsSmooth = True
@@ -531,7 +531,7 @@ Partial Public Class MainForm
 				SwrAval = Val(Mid(StrFreq, 5, 3))
 			End If
 			pplistSWR_A.Add(i, SwrAval)
-			Thread.Sleep(MYKEYID10)
+			Thread.Sleep(10)
 			RS232.WriteLine(TraceBcat)
 			StrFreq = RS232.ReadLine()
 			RS232.WriteLine(TraceBcat)
@@ -543,7 +543,7 @@ Partial Public Class MainForm
 				SwrBval = Val(Mid(StrFreq, 5, 3))
 			End If
 			pplistSWR_B.Add(i, SwrBval)
-			Thread.Sleep(MYKEYID10)
+			Thread.Sleep(10)
 			SwrGraphControl.AxisChange()
 			SwrGraphControl.Invalidate()
 			' The radio is moved with an encoder step, not an absolute FA, so the plotted i only

@@ -311,7 +311,7 @@ Partial Public Class MainForm
 		FreqRx = RS232.ReadLine
 		' This takes eleven characters from position 3 of the VFO-B reply, dropping the two-letter
 		' prefix, and resends them under "FA".
-		Fr = Mid(FreqRx, 3, MYKEYID11)
+		Fr = Mid(FreqRx, 3, 11)
 		RS232.WriteLine("FA" + Fr)
 
 	End Sub

@@ -280,8 +280,8 @@ Partial Public Class MainForm
         ' The shift goes out as "IS0", a sign and four digits, e.g. 250 gives "IS0+0250" and -250
         ' gives "IS0-0250". Values of 1000 or more in magnitude get no padding.
         If X1 >= 0 Then
-            If BwShiftTrackBar.Value < MYKEYID10 Then X1 = "000" & (X1)
-            If BwShiftTrackBar.Value >= MYKEYID10 And BwShiftTrackBar.Value < 100 Then X1 = "00" & (X1)
+            If BwShiftTrackBar.Value < 10 Then X1 = "000" & (X1)
+            If BwShiftTrackBar.Value >= 10 And BwShiftTrackBar.Value < 100 Then X1 = "00" & (X1)
             If BwShiftTrackBar.Value >= 100 And BwShiftTrackBar.Value < 1000 Then X1 = "0" & (X1)
             RS232.WriteLine("IS0" & "+" & X1)
         Else
@@ -305,21 +305,21 @@ Partial Public Class MainForm
         DNFpoints.Add((3773 - Offset1 + Offset2 - 1000), 57)
         DNFpoints.Add((3860 - Offset1 + Offset2 - 1000), 41)
         DNFpoints.Add((4000 - Offset1 + Offset2 - 1000), 0)
-        dnfcurve = myPaneBw.AddCurve("BandPass", DNFpoints, Color.Blue, MYKEYID12)
+        dnfcurve = myPaneBw.AddCurve("BandPass", DNFpoints, Color.Blue, 12)
         'NOTCH
         If NotchRadioButton.Checked = True Then
             ' The notch is a four-point trough centred on notchX. With the wide setting and notchX
             ' = 1500 the points are 1300, 1400, 1600 and 1700.
-            Dim notchX As Integer = NotchTrackBar.Value * MYKEYID10
+            Dim notchX As Integer = NotchTrackBar.Value * 10
             Dim NotchWidth1, NotchWidth2 As Integer
-            If NotchWidthRadioButton.Checked = True Then NotchWidth1 = MYKEYID10 : NotchWidth2 = 50
+            If NotchWidthRadioButton.Checked = True Then NotchWidth1 = 10 : NotchWidth2 = 50
             If NotchWidthRadioButton.Checked = False Then NotchWidth1 = 100 : NotchWidth2 = 200
             NotchPoints2.Add((notchX - NotchWidth2), 80)
             NotchPoints2.Add((notchX - NotchWidth1), 20)
             NotchPoints2.Add((notchX + NotchWidth1), 20)
             NotchPoints2.Add((notchX + NotchWidth2), 80)
 
-            NotchCurve = myPaneBw.AddCurve("Notch", NotchPoints2, Color.Cyan, MYKEYID12)
+            NotchCurve = myPaneBw.AddCurve("Notch", NotchPoints2, Color.Cyan, 12)
 
             NotchCurve.Line.Width = 2.0F
             NotchCurve.Line.IsAntiAlias = True
@@ -423,8 +423,8 @@ Partial Public Class MainForm
             ' the label and the command will disagree.
             Dim offsetF As Integer = Math.Abs(Int(Offset1 / 75) - 20)
             Dim OffsetF1 As String = offsetF
-            ' The index goes out after "SH0", zero-padded below MYKEYID10.
-            If offsetF < MYKEYID10 Then OffsetF1 = "0" & offsetF
+            ' The index goes out after "SH0", zero-padded below 10.
+            If offsetF < 10 Then OffsetF1 = "0" & offsetF
             If IfNor.Checked = True Then RS232.WriteLine("SH0" & OffsetF1)
         Else
             Dim QRM1 As Double
@@ -498,7 +498,7 @@ Partial Public Class MainForm
             End Select
             Dim offsetF As Integer = Math.Abs(Int(Offset1 / 48) - 31)
             Dim OffsetF1 As String = offsetF
-            If offsetF < MYKEYID10 Then OffsetF1 = "0" & offsetF
+            If offsetF < 10 Then OffsetF1 = "0" & offsetF
             If IfNor.Checked = True Then RS232.WriteLine("SH0" & OffsetF1)
         End If
 
@@ -512,19 +512,19 @@ Partial Public Class MainForm
         DNFpoints.Add((3773 - Offset1 + Offset2 - 1000), 57)
         DNFpoints.Add((3860 - Offset1 + Offset2 - 1000), 41)
         DNFpoints.Add((4000 - Offset1 + Offset2 - 1000), 0)
-        dnfcurve = myPaneBw.AddCurve("BandPass", DNFpoints, Color.Blue, MYKEYID12)
+        dnfcurve = myPaneBw.AddCurve("BandPass", DNFpoints, Color.Blue, 12)
         'NOTCH
         If NotchRadioButton.Checked = True Then
-            Dim notchX As Integer = NotchTrackBar.Value * MYKEYID10
+            Dim notchX As Integer = NotchTrackBar.Value * 10
             Dim NotchWidth1, NotchWidth2 As Integer
-            If NotchWidthRadioButton.Checked = True Then NotchWidth1 = MYKEYID10 : NotchWidth2 = 50
+            If NotchWidthRadioButton.Checked = True Then NotchWidth1 = 10 : NotchWidth2 = 50
             If NotchWidthRadioButton.Checked = False Then NotchWidth1 = 100 : NotchWidth2 = 200
             NotchPoints2.Add((notchX - NotchWidth2), 80)
             NotchPoints2.Add((notchX - NotchWidth1), 20)
             NotchPoints2.Add((notchX + NotchWidth1), 20)
             NotchPoints2.Add((notchX + NotchWidth2), 80)
 
-            NotchCurve = myPaneBw.AddCurve("Notch", NotchPoints2, Color.Cyan, MYKEYID12)
+            NotchCurve = myPaneBw.AddCurve("Notch", NotchPoints2, Color.Cyan, 12)
 
             NotchCurve.Line.Width = 2.0F
             NotchCurve.Line.IsAntiAlias = True
@@ -593,10 +593,10 @@ Partial Public Class MainForm
 
     Private Sub DataVoxDelayTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataVoxDelayTrackBar.Scroll
         Dim DataVoxDel As String
-        ' The delay is the slider value times MYKEYID10. The label shows that product in ms and
+        ' The delay is the slider value times 10. The label shows that product in ms and
         ' the command pads it to four digits.
-        DataVoxDel = (DataVoxDelayTrackBar.Value * MYKEYID10)
-        DataVoxDelayLabel.Text = DataVoxDelayTrackBar.Value * MYKEYID10 & " ms"
+        DataVoxDel = (DataVoxDelayTrackBar.Value * 10)
+        DataVoxDelayLabel.Text = DataVoxDelayTrackBar.Value * 10 & " ms"
         RS232.WriteLine(CatDataVoxDel & (DataVoxDel.ToString.PadLeft(4, "0")))
     End Sub
 

@@ -36,18 +36,18 @@ Partial Public Class MainForm
             ' Slider steps are 10 Hz, and the value is zero-padded to four digits with an explicit
             ' sign: 5 sends "+0050", 45 sends "+0450" and -5 sends "-0050". Four digits hold for
             ' slider values from -999 to 999.
-            If DataDisplayOffsetTrackBar.Value < MYKEYID10 Then VarStr = "00" & DataDisplayOffsetTrackBar.Value * MYKEYID10
-            If DataDisplayOffsetTrackBar.Value >= MYKEYID10 And DataDisplayOffsetTrackBar.Value < 100 Then _
-                VarStr = "0" & DataDisplayOffsetTrackBar.Value * MYKEYID10
-            If DataDisplayOffsetTrackBar.Value >= 100 Then VarStr = DataDisplayOffsetTrackBar.Value * MYKEYID10
+            If DataDisplayOffsetTrackBar.Value < 10 Then VarStr = "00" & DataDisplayOffsetTrackBar.Value * 10
+            If DataDisplayOffsetTrackBar.Value >= 10 And DataDisplayOffsetTrackBar.Value < 100 Then _
+                VarStr = "0" & DataDisplayOffsetTrackBar.Value * 10
+            If DataDisplayOffsetTrackBar.Value >= 100 Then VarStr = DataDisplayOffsetTrackBar.Value * 10
 
             RS232.WriteLine(CatPktOffset & "+" & VarStr)
             DataOffsetLabel.Text = "+" & VarStr & " Hz"
         Else
-            If DataDisplayOffsetTrackBar.Value > -10 Then VarStr = "-00" & Abs(DataDisplayOffsetTrackBar.Value * MYKEYID10)
+            If DataDisplayOffsetTrackBar.Value > -10 Then VarStr = "-00" & Abs(DataDisplayOffsetTrackBar.Value * 10)
             If DataDisplayOffsetTrackBar.Value <= -10 And DataDisplayOffsetTrackBar.Value > -100 Then _
-                VarStr = "-0" & Abs(DataDisplayOffsetTrackBar.Value * MYKEYID10)
-            If DataDisplayOffsetTrackBar.Value <= -100 Then VarStr = "-" & Abs(DataDisplayOffsetTrackBar.Value * MYKEYID10)
+                VarStr = "-0" & Abs(DataDisplayOffsetTrackBar.Value * 10)
+            If DataDisplayOffsetTrackBar.Value <= -100 Then VarStr = "-" & Abs(DataDisplayOffsetTrackBar.Value * 10)
             RS232.WriteLine(CatPktOffset & VarStr)
             DataOffsetLabel.Text = VarStr & " Hz"
         End If
@@ -60,18 +60,18 @@ Partial Public Class MainForm
         If VarStr >= 0 Then
             ' Same 10 Hz steps and four-digit signed padding as the display offset; for example,
             ' -12 sends "-0120".
-            If DataCarrierPointFrequencyTrackBar.Value < MYKEYID10 Then VarStr = "00" & DataCarrierPointFrequencyTrackBar.Value * MYKEYID10
-            If DataCarrierPointFrequencyTrackBar.Value >= MYKEYID10 And DataCarrierPointFrequencyTrackBar.Value < 100 Then _
-                VarStr = "0" & DataCarrierPointFrequencyTrackBar.Value * MYKEYID10
-            If DataCarrierPointFrequencyTrackBar.Value >= 100 Then VarStr = DataCarrierPointFrequencyTrackBar.Value * MYKEYID10
+            If DataCarrierPointFrequencyTrackBar.Value < 10 Then VarStr = "00" & DataCarrierPointFrequencyTrackBar.Value * 10
+            If DataCarrierPointFrequencyTrackBar.Value >= 10 And DataCarrierPointFrequencyTrackBar.Value < 100 Then _
+                VarStr = "0" & DataCarrierPointFrequencyTrackBar.Value * 10
+            If DataCarrierPointFrequencyTrackBar.Value >= 100 Then VarStr = DataCarrierPointFrequencyTrackBar.Value * 10
 
             RS232.WriteLine(CatPktCarrier & "+" & VarStr)
             DataCarrierLabel.Text = "+" & VarStr & " Hz"
         Else
-            If DataCarrierPointFrequencyTrackBar.Value > -10 Then VarStr = "-00" & Abs(DataCarrierPointFrequencyTrackBar.Value * MYKEYID10)
+            If DataCarrierPointFrequencyTrackBar.Value > -10 Then VarStr = "-00" & Abs(DataCarrierPointFrequencyTrackBar.Value * 10)
             If DataCarrierPointFrequencyTrackBar.Value <= -10 And DataCarrierPointFrequencyTrackBar.Value > -100 Then _
-                VarStr = "-0" & Abs(DataCarrierPointFrequencyTrackBar.Value * MYKEYID10)
-            If DataCarrierPointFrequencyTrackBar.Value <= -100 Then VarStr = "-" & Abs(DataCarrierPointFrequencyTrackBar.Value * MYKEYID10)
+                VarStr = "-0" & Abs(DataCarrierPointFrequencyTrackBar.Value * 10)
+            If DataCarrierPointFrequencyTrackBar.Value <= -100 Then VarStr = "-" & Abs(DataCarrierPointFrequencyTrackBar.Value * 10)
             RS232.WriteLine(CatPktCarrier & VarStr)
             DataCarrierLabel.Text = VarStr & " Hz"
         End If
@@ -88,14 +88,14 @@ Partial Public Class MainForm
             LsbRxCarrierLabel.Text = "+000 Hz"
         ElseIf VarStr > 0 Then
             ' Three digits with sign: 4 sends "+040", and -25 sends "-250".
-            If LsbRxCarrierTrackBar.Value < MYKEYID10 Then VarStr = "0" & LsbRxCarrierTrackBar.Value * MYKEYID10
-            If LsbRxCarrierTrackBar.Value >= MYKEYID10 Then VarStr = LsbRxCarrierTrackBar.Value * MYKEYID10
+            If LsbRxCarrierTrackBar.Value < 10 Then VarStr = "0" & LsbRxCarrierTrackBar.Value * 10
+            If LsbRxCarrierTrackBar.Value >= 10 Then VarStr = LsbRxCarrierTrackBar.Value * 10
 
             RS232.WriteLine(CatLsbRxCarrier & "+" & VarStr)
             LsbRxCarrierLabel.Text = "+" & VarStr & " Hz"
         Else
-            If LsbRxCarrierTrackBar.Value > -10 Then VarStr = "-0" & Abs(LsbRxCarrierTrackBar.Value * MYKEYID10)
-            If LsbRxCarrierTrackBar.Value <= -10 Then VarStr = "-" & Abs(LsbRxCarrierTrackBar.Value * MYKEYID10)
+            If LsbRxCarrierTrackBar.Value > -10 Then VarStr = "-0" & Abs(LsbRxCarrierTrackBar.Value * 10)
+            If LsbRxCarrierTrackBar.Value <= -10 Then VarStr = "-" & Abs(LsbRxCarrierTrackBar.Value * 10)
             RS232.WriteLine(CatLsbRxCarrier & VarStr)
             LsbRxCarrierLabel.Text = VarStr & " Hz"
         End If
@@ -111,14 +111,14 @@ Partial Public Class MainForm
             RS232.WriteLine(CatUsbRxCarrier & "+000")
             UsbRxCarrierLabel.Text = "+000 Hz"
         ElseIf VarStr >= 0 Then
-            If UsbRxCarrierTrackBar.Value < MYKEYID10 Then VarStr = "0" & UsbRxCarrierTrackBar.Value * MYKEYID10
-            If UsbRxCarrierTrackBar.Value >= MYKEYID10 Then VarStr = UsbRxCarrierTrackBar.Value * MYKEYID10
+            If UsbRxCarrierTrackBar.Value < 10 Then VarStr = "0" & UsbRxCarrierTrackBar.Value * 10
+            If UsbRxCarrierTrackBar.Value >= 10 Then VarStr = UsbRxCarrierTrackBar.Value * 10
 
             RS232.WriteLine(CatUsbRxCarrier & "+" & VarStr)
             UsbRxCarrierLabel.Text = "+" & VarStr & " Hz"
         Else
-            If UsbRxCarrierTrackBar.Value > -10 Then VarStr = "-0" & Abs(UsbRxCarrierTrackBar.Value * MYKEYID10)
-            If UsbRxCarrierTrackBar.Value <= -10 Then VarStr = "-" & Abs(UsbRxCarrierTrackBar.Value * MYKEYID10)
+            If UsbRxCarrierTrackBar.Value > -10 Then VarStr = "-0" & Abs(UsbRxCarrierTrackBar.Value * 10)
+            If UsbRxCarrierTrackBar.Value <= -10 Then VarStr = "-" & Abs(UsbRxCarrierTrackBar.Value * 10)
             RS232.WriteLine(CatUsbRxCarrier & VarStr)
             UsbRxCarrierLabel.Text = VarStr & " Hz"
         End If
@@ -141,12 +141,12 @@ Partial Public Class MainForm
         ' steps; every other radio uses 10 ms. Slider 15 sends "VD0300" in the first case and
         ' "VD0150" in the second.
         If CurrentRtx.IndexOf("2000") > 0 Or CurrentRtx = "FT 9000" Then
-            VoxDelayLabel.Text = VoxDelayTrackBar.Value * MYKEYID20 & " ms"
-            VarStr2 = (VoxDelayTrackBar.Value * MYKEYID20).ToString.PadLeft(4, "0")
+            VoxDelayLabel.Text = VoxDelayTrackBar.Value * 20 & " ms"
+            VarStr2 = (VoxDelayTrackBar.Value * 20).ToString.PadLeft(4, "0")
             RS232.WriteLine("VD" & VarStr2)
         Else
-            VoxDelayLabel.Text = VoxDelayTrackBar.Value * MYKEYID10 & " ms"
-            VarStr3 = (VoxDelayTrackBar.Value * MYKEYID10).ToString.PadLeft(4, "0")
+            VoxDelayLabel.Text = VoxDelayTrackBar.Value * 10 & " ms"
+            VarStr3 = (VoxDelayTrackBar.Value * 10).ToString.PadLeft(4, "0")
             RS232.WriteLine("VD" & VarStr3)
         End If
     End Sub
@@ -486,7 +486,7 @@ Partial Public Class MainForm
         If VarStr >= 0 Then
             ' The split is in whole kHz with two digits: 5 sends "+05", -5 sends "-05" and -12
             ' sends "-12". The label shows the unpadded value.
-            If QuickSplitTrackBar.Value < MYKEYID10 Then VarStr = "0" & VarStr
+            If QuickSplitTrackBar.Value < 10 Then VarStr = "0" & VarStr
 
             RS232.WriteLine(CatQuickSplitOffset & "+" & VarStr)
             SplitLabel.Text = "+" & QuickSplitTrackBar.Value & " KHz"
@@ -619,7 +619,7 @@ Partial Public Class MainForm
         ' Mid is 1-based: characters 6-7, 8-10 and 11-12 of the reply are joined with dots. For
         ' example, characters 6 to 12 of "1407400" give "14.074.00". A reply shorter than six
         ' characters leaves only the two dots, which the next line treats as blank.
-        MemFreqLabel.Text = Mid(VarStr, 6, 2) & "." & Mid(VarStr, 8, 3) & "." & Mid(VarStr, MYKEYID11, 2)
+        MemFreqLabel.Text = Mid(VarStr, 6, 2) & "." & Mid(VarStr, 8, 3) & "." & Mid(VarStr, 11, 2)
         'Clear the MemFreqLabel if the FT900 has a blank in memory
         If MemFreqLabel.Text = ".." Then MemFreqLabel.Text = ""
         'Don't attempt to read the Mode if the label looks blank
@@ -717,7 +717,7 @@ Partial Public Class MainForm
         ' or the port's read timeout expires.
         Str1 = RS232.ReadLine
 
-        Dim varStr1 As String = Mid(Str1, MYKEYID14, 5)
+        Dim varStr1 As String = Mid(Str1, 14, 5)
         ' Example: if characters 14 to 18 of the IF reply read "00120" and the slider is at 50,
         ' the difference is 70 and "RD0070" is sent. With the slider at 200 the difference is -80
         ' and "RU0080" is sent. Val stops at the first character it cannot read and gives 0 for an

@@ -309,7 +309,7 @@ Partial Public Class MainForm
         End If
 
         'Let us have one check of Af gain after 10 cycles
-        If (DialRefresh = MYKEYID10) Then
+        If (DialRefresh = 10) Then
             DialRefresh = 0
 
             ReadCurrentRtxAfGain()

@@ -32,7 +32,7 @@ Partial Public Class MainForm
                     RS232.WriteLine("EX00807") '17 keyer type ;vk type = k2  ***********
                     RS232.WriteLine("EX00904") '18 keyer bug
                     RS232.WriteLine("EX0101") '19 key jack midi;danger
-                    LostProgressBar.Value = MYKEYID10
+                    LostProgressBar.Value = 10
                     RS232.WriteLine("EX0110") '20 key jack swap;danger
                     RS232.WriteLine("EX0120") '21 straight/bug key
                     RS232.WriteLine("EX01300") '22 semi/ full break in
@@ -43,7 +43,7 @@ Partial Public Class MainForm
                     RS232.WriteLine("EX0180") '27 cw learning
                     RS232.WriteLine("EX0190000") '28 cw wave shape
                     RS232.WriteLine("EX0201") '29 cw monitor
-                    LostProgressBar.Value = MYKEYID20
+                    LostProgressBar.Value = 20
                     RS232.WriteLine("EX0211") '30 cw trunk
                     RS232.WriteLine("EX0221") '31 cw cor
                     RS232.WriteLine("EX0231") '30 cw trunk
@@ -207,7 +207,7 @@ Partial Public Class MainForm
                     RS232.WriteLine("EX00807") '17 keyer type ;vk type = k2  ***********
                     RS232.WriteLine("EX00904") '18 keyer bug
                     RS232.WriteLine("EX0101") '19 key jack midi;danger
-                    LostProgressBar.Value = MYKEYID10
+                    LostProgressBar.Value = 10
                     RS232.WriteLine("EX0110") '20 key jack swap;danger
                     RS232.WriteLine("EX0120") '21 straight/bug key
                     RS232.WriteLine("EX01300") '22 semi/ full break in
@@ -219,7 +219,7 @@ Partial Public Class MainForm
                     RS232.WriteLine("EX0190") '28 cw wave shape
                     RS232.WriteLine("EX0200000") '29 cw monitor
                     RS232.WriteLine("EX0211") '30 cw trunk
-                    LostProgressBar.Value = MYKEYID20
+                    LostProgressBar.Value = 20
                     RS232.WriteLine("EX0221") '31 cw cor monitor
                     RS232.WriteLine("EX0231") '30 cw trunk
                     RS232.WriteLine("EX0241") '30 cw break in
@@ -501,7 +501,7 @@ Partial Public Class MainForm
                 Next
                 sr.Close()
 
-                If MsgBox("Send " & Mid(strSnapshot(Nothing), MYKEYID12, Len(strSnapshot(Nothing)) - MYKEYID11) & " to RTX ?", MsgBoxStyle.YesNo, "UPLOAD to RTX") = MsgBoxResult.Yes Then
+                If MsgBox("Send " & Mid(strSnapshot(Nothing), 12, Len(strSnapshot(Nothing)) - 11) & " to RTX ?", MsgBoxStyle.YesNo, "UPLOAD to RTX") = MsgBoxResult.Yes Then
 
                     For MyStep = 1 To 73
                         SnapshotProgressBar.Value = MyStep + 159

@@ -70,12 +70,12 @@ Partial Public Class MainForm
             KhzPart = CStr(TuneTrackBar.Value)
         End If
 
-        ' The tens-of-Hz part has a leading zero below MYKEYID10 and is used as it is up to 99.
+        ' The tens-of-Hz part has a leading zero below 10 and is used as it is up to 99.
         ' From 100 up it is empty.
-        If TuningTrackBar.Value < MYKEYID10 Then
+        If TuningTrackBar.Value < 10 Then
             TensHzPart = "0" & TuningTrackBar.Value
         End If
-        If TuningTrackBar.Value >= MYKEYID10 And TuningTrackBar.Value < 100 Then
+        If TuningTrackBar.Value >= 10 And TuningTrackBar.Value < 100 Then
             TensHzPart = CStr(TuningTrackBar.Value)
         End If
 
@@ -94,12 +94,12 @@ Partial Public Class MainForm
 
         Dim TensHzPart As String = ""
 
-        If TuningTrackBar.Value < MYKEYID10 Then
+        If TuningTrackBar.Value < 10 Then
             ' Here the trailing zero is part of TensHzPart itself. The command layout is the same
             ' as in TuningTrackBar_Scroll: five kHz digits, two tens-of-Hz digits, then 0.
             TensHzPart = "0" & TuningTrackBar.Value & "0"
         End If
-        If TuningTrackBar.Value >= MYKEYID10 And TuningTrackBar.Value < 100 Then
+        If TuningTrackBar.Value >= 10 And TuningTrackBar.Value < 100 Then
             TensHzPart = TuningTrackBar.Value & "0"
         End If
 
@@ -451,7 +451,7 @@ Partial Public Class MainForm
         ' "/" is floating division and Int rounds down. Value 2 of Maximum 3 shows 66 %.
         MicLabel.Text = Int(MicGainCursor.Value / MicGainCursor.Maximum * 100) & " %"
         RS232.WriteLine("MG" & pippo)
-        Memory(0, MYKEYID10) = MicGainCursor.Value
+        Memory(0, 10) = MicGainCursor.Value
 
     End Sub
 
@@ -551,9 +551,7 @@ Partial Public Class MainForm
 
         If e.Button = MouseButtons.Left Then
             IaruGroupBox.Capture = False
-            ' &HA1 is the numeric value of WM_NCLBUTTONDOWN, so this behaves like the other group
-            ' drag handlers.
-            Dim msg As Message = Message.Create(IaruGroupBox.Handle, &HA1, New IntPtr(2), IntPtr.Zero)
+            Dim msg As Message = Message.Create(IaruGroupBox.Handle, WM_NCLBUTTONDOWN, New IntPtr(2), IntPtr.Zero)
             Me.DefWndProc(msg)
         End If
     End Sub

@@ -24,7 +24,7 @@ Partial Public Class MainForm
 
         ' The passband lives outside Memory while editing, so it is stored into row 0 first;
         ' otherwise the preset would save a stale passband.
-        Memory(0, MYKEYID12) = MyPassBand
+        Memory(0, 12) = MyPassBand
         ' Row 0 is the working set. All 21 columns are copied into the selected preset slot.
         For x = 1 To 21
             Memory(UpDown1.Value, x) = Memory(0, x)
@@ -79,19 +79,19 @@ Partial Public Class MainForm
         End If
 
         If RecallMemListBox.GetItemChecked(1) = True Then ' Speech Processor
-            For X = MYKEYID13 To 21
+            For X = 13 To 21
                 Memory(0, X) = Memory(UpDown1.Value, X)
             Next
 
             If ProcEqualizerEngage.Checked = True Then
-                SetCursor(CurFreqL, Memory(UpDown1.Value, MYKEYID13))
-                SetCursor(CurFreqM, Memory(UpDown1.Value, MYKEYID14))
-                SetCursor(CurFreqH, Memory(UpDown1.Value, MYKEYID15))
-                SetCursor(CurGainL, Memory(UpDown1.Value, MYKEYID16))
-                SetCursor(CurGainM, Memory(UpDown1.Value, MYKEYID17))
-                SetCursor(CurGainH, Memory(UpDown1.Value, MYKEYID18))
-                SetCursor(CurBndwL, Memory(UpDown1.Value, MYKEYID19))
-                SetCursor(CurBndwM, Memory(UpDown1.Value, MYKEYID20))
+                SetCursor(CurFreqL, Memory(UpDown1.Value, 13))
+                SetCursor(CurFreqM, Memory(UpDown1.Value, 14))
+                SetCursor(CurFreqH, Memory(UpDown1.Value, 15))
+                SetCursor(CurGainL, Memory(UpDown1.Value, 16))
+                SetCursor(CurGainM, Memory(UpDown1.Value, 17))
+                SetCursor(CurGainH, Memory(UpDown1.Value, 18))
+                SetCursor(CurBndwL, Memory(UpDown1.Value, 19))
+                SetCursor(CurBndwM, Memory(UpDown1.Value, 20))
                 SetCursor(CurBndwH, Memory(UpDown1.Value, 21))
             End If
         End If
@@ -99,8 +99,8 @@ Partial Public Class MainForm
 
         If RecallMemListBox.GetItemChecked(2) = True Then ' Mic gain
 
-            Memory(0, MYKEYID10) = Memory(UpDown1.Value, MYKEYID10)
-            MicGainCursor.Value = Memory(UpDown1.Value, MYKEYID10)
+            Memory(0, 10) = Memory(UpDown1.Value, 10)
+            MicGainCursor.Value = Memory(UpDown1.Value, 10)
             Dim RtxValue As String
             ' The level is zero-padded to three digits, e.g. 5 gives "MG005".
             RtxValue = MicGainCursor.Value.ToString.PadLeft(3, "0"c)
@@ -109,8 +109,8 @@ Partial Public Class MainForm
 
         ' Proc level
         If RecallMemListBox.GetItemChecked(3) = True Then
-            Memory(0, MYKEYID11) = Memory(UpDown1.Value, MYKEYID11)
-            ProcLevelCursor.Value = Memory(UpDown1.Value, MYKEYID11)
+            Memory(0, 11) = Memory(UpDown1.Value, 11)
+            ProcLevelCursor.Value = Memory(UpDown1.Value, 11)
 
             Dim RtxValue As String
             RtxValue = ProcLevelCursor.Value.ToString.PadLeft(3, "0"c)
@@ -118,8 +118,8 @@ Partial Public Class MainForm
         End If
 
         If RecallMemListBox.GetItemChecked(4) = True Then
-            Memory(0, MYKEYID12) = Memory(UpDown1.Value, MYKEYID12)
-            MyPassBand = Memory(UpDown1.Value, MYKEYID12)
+            Memory(0, 12) = Memory(UpDown1.Value, 12)
+            MyPassBand = Memory(UpDown1.Value, 12)
             SetPassBandButtons()
         End If
 
@@ -193,27 +193,27 @@ Partial Public Class MainForm
                 End If
 
                 If RecallMemListBox.GetItemChecked(1) = True Then ' Speech Processor
-                    For X = MYKEYID13 To 21
+                    For X = 13 To 21
                         Memory(0, X) = Memory(UpDown1.Value, X)
                     Next
 
                     If ProcEqualizerEngage.Checked = True Then
-                        SetCursor(CurFreqL, Memory(UpDown1.Value, MYKEYID13))
-                        SetCursor(CurFreqM, Memory(UpDown1.Value, MYKEYID14))
-                        SetCursor(CurFreqH, Memory(UpDown1.Value, MYKEYID15))
-                        SetCursor(CurGainL, Memory(UpDown1.Value, MYKEYID16))
-                        SetCursor(CurGainM, Memory(UpDown1.Value, MYKEYID17))
-                        SetCursor(CurGainH, Memory(UpDown1.Value, MYKEYID18))
-                        SetCursor(CurBndwL, Memory(UpDown1.Value, MYKEYID19))
-                        SetCursor(CurBndwM, Memory(UpDown1.Value, MYKEYID20))
+                        SetCursor(CurFreqL, Memory(UpDown1.Value, 13))
+                        SetCursor(CurFreqM, Memory(UpDown1.Value, 14))
+                        SetCursor(CurFreqH, Memory(UpDown1.Value, 15))
+                        SetCursor(CurGainL, Memory(UpDown1.Value, 16))
+                        SetCursor(CurGainM, Memory(UpDown1.Value, 17))
+                        SetCursor(CurGainH, Memory(UpDown1.Value, 18))
+                        SetCursor(CurBndwL, Memory(UpDown1.Value, 19))
+                        SetCursor(CurBndwM, Memory(UpDown1.Value, 20))
                         SetCursor(CurBndwH, Memory(UpDown1.Value, 21))
                     End If
                 End If
 
                 If RecallMemListBox.GetItemChecked(2) = True Then ' Mic gain
 
-                    Memory(0, MYKEYID10) = Memory(UpDown1.Value, MYKEYID10)
-                    MicGainCursor.Value = Memory(UpDown1.Value, MYKEYID10)
+                    Memory(0, 10) = Memory(UpDown1.Value, 10)
+                    MicGainCursor.Value = Memory(UpDown1.Value, 10)
                     Dim RtxValue As String
                     RtxValue = MicGainCursor.Value.ToString.PadLeft(3, "0"c)
                     RS232.WriteLine("MG" & RtxValue)
@@ -221,8 +221,8 @@ Partial Public Class MainForm
 
                 ' Proc level
                 If RecallMemListBox.GetItemChecked(3) = True Then
-                    Memory(0, MYKEYID11) = Memory(UpDown1.Value, MYKEYID11)
-                    ProcLevelCursor.Value = Memory(UpDown1.Value, MYKEYID11)
+                    Memory(0, 11) = Memory(UpDown1.Value, 11)
+                    ProcLevelCursor.Value = Memory(UpDown1.Value, 11)
 
                     Dim RtxValue As String
                     RtxValue = ProcLevelCursor.Value.ToString.PadLeft(3, "0"c)
@@ -230,8 +230,8 @@ Partial Public Class MainForm
                 End If
 
                 If RecallMemListBox.GetItemChecked(4) = True Then
-                    Memory(0, MYKEYID12) = Memory(UpDown1.Value, MYKEYID12)
-                    MyPassBand = Memory(UpDown1.Value, MYKEYID12)
+                    Memory(0, 12) = Memory(UpDown1.Value, 12)
+                    MyPassBand = Memory(UpDown1.Value, 12)
                     SetPassBandButtons()
                 End If
 
@@ -284,32 +284,32 @@ Partial Public Class MainForm
             End If
 
             If ProcEqualizerEngage.Checked = True Then
-                SetCursor(CurFreqL, Memory(UpDown1.Value, MYKEYID13))
-                SetCursor(CurFreqM, Memory(UpDown1.Value, MYKEYID14))
-                SetCursor(CurFreqH, Memory(UpDown1.Value, MYKEYID15))
-                SetCursor(CurGainL, Memory(UpDown1.Value, MYKEYID16))
-                SetCursor(CurGainM, Memory(UpDown1.Value, MYKEYID17))
-                SetCursor(CurGainH, Memory(UpDown1.Value, MYKEYID18))
-                SetCursor(CurBndwL, Memory(UpDown1.Value, MYKEYID19))
-                SetCursor(CurBndwM, Memory(UpDown1.Value, MYKEYID20))
+                SetCursor(CurFreqL, Memory(UpDown1.Value, 13))
+                SetCursor(CurFreqM, Memory(UpDown1.Value, 14))
+                SetCursor(CurFreqH, Memory(UpDown1.Value, 15))
+                SetCursor(CurGainL, Memory(UpDown1.Value, 16))
+                SetCursor(CurGainM, Memory(UpDown1.Value, 17))
+                SetCursor(CurGainH, Memory(UpDown1.Value, 18))
+                SetCursor(CurBndwL, Memory(UpDown1.Value, 19))
+                SetCursor(CurBndwM, Memory(UpDown1.Value, 20))
                 SetCursor(CurBndwH, Memory(UpDown1.Value, 21))
             End If
 
             If RecallMemListBox.GetItemChecked(2) = True Then
-                MicGainCursor.Value = Memory(UpDown1.Value, MYKEYID10)
+                MicGainCursor.Value = Memory(UpDown1.Value, 10)
                 Dim RtxValue As String
                 RtxValue = MicGainCursor.Value.ToString.PadLeft(3, "0"c)
                 RS232.WriteLine("MG" & RtxValue)
             End If
             If RecallMemListBox.GetItemChecked(3) = True Then
-                ProcLevelCursor.Value = Memory(UpDown1.Value, MYKEYID11)
+                ProcLevelCursor.Value = Memory(UpDown1.Value, 11)
                 Dim RtxValue As String
                 RtxValue = ProcLevelCursor.Value.ToString.PadLeft(3, "0"c)
                 RS232.WriteLine("PL" & RtxValue)
             End If
 
             If RecallMemListBox.GetItemChecked(4) = True Then
-                MyPassBand = Memory(UpDown1.Value, MYKEYID12)
+                MyPassBand = Memory(UpDown1.Value, 12)
                 SetPassBandButtons()
             End If
 
@@ -408,16 +408,16 @@ Partial Public Class MainForm
                 Case "FT 950"
                     SetCatConstantProcFt950()
             End Select
-            ' Columns MYKEYID13 to 21 hold the speech processor equalizer, in the same order as
+            ' Columns 13 to 21 hold the speech processor equalizer, in the same order as
             ' columns 1 to 9 for the mic equalizer.
-            SetCursor(CurFreqL, Memory(0, MYKEYID13))
-            SetCursor(CurFreqM, Memory(0, MYKEYID14))
-            SetCursor(CurFreqH, Memory(0, MYKEYID15))
-            SetCursor(CurGainL, Memory(0, MYKEYID16))
-            SetCursor(CurGainM, Memory(0, MYKEYID17))
-            SetCursor(CurGainH, Memory(0, MYKEYID18))
-            SetCursor(CurBndwL, Memory(0, MYKEYID19))
-            SetCursor(CurBndwM, Memory(0, MYKEYID20))
+            SetCursor(CurFreqL, Memory(0, 13))
+            SetCursor(CurFreqM, Memory(0, 14))
+            SetCursor(CurFreqH, Memory(0, 15))
+            SetCursor(CurGainL, Memory(0, 16))
+            SetCursor(CurGainM, Memory(0, 17))
+            SetCursor(CurGainH, Memory(0, 18))
+            SetCursor(CurBndwL, Memory(0, 19))
+            SetCursor(CurBndwM, Memory(0, 20))
             SetCursor(CurBndwH, Memory(0, 21))
 
             PlotMyGraph() 'make the graph
@@ -528,14 +528,14 @@ Partial Public Class MainForm
             ProgressBarMenuRead.Value = ctr
 
             'Align The Proper Rtx Menu code that fits the decimal upcounting ctr
-            If ctr < MYKEYID10 Then
-                ' This builds the EX menu request. Below MYKEYID10 two zeros are prefixed, so ctr
-                ' 7 gives EX007 when 7 is below MYKEYID10. From MYKEYID10 to 99 one zero is
+            If ctr < 10 Then
+                ' This builds the EX menu request. Below 10 two zeros are prefixed, so ctr
+                ' 7 gives EX007 when 7 is below 10. From 10 to 99 one zero is
                 ' prefixed, and from 100 up none, so 105 gives EX105.
                 CatCount = "00" & ctr
             End If
 
-            If ctr >= MYKEYID10 And ctr < 100 Then
+            If ctr >= 10 And ctr < 100 Then
                 CatCount = "0" & ctr
             End If
 

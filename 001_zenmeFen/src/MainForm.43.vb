@@ -43,73 +43,73 @@ Partial Public Class MainForm
         End Select
         ' The label before the brackets copies the code the radio shows in its menu. The text in
         ' brackets is the readable meaning.
-        Select Case DataGridView.Rows(MYKEYID10).Cells(5).Value
+        Select Case DataGridView.Rows(10).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID10).Cells(5).Value = "CLAr (clarifier offset)"
+                DataGridView.Rows(10).Cells(5).Value = "CLAr (clarifier offset)"
             Case 1
-                DataGridView.Rows(MYKEYID10).Cells(5).Value = "C-tn (cw tuning)"
+                DataGridView.Rows(10).Cells(5).Value = "C-tn (cw tuning)"
             Case 2
-                DataGridView.Rows(MYKEYID10).Cells(5).Value = "u-tn (vfr peak)"
+                DataGridView.Rows(10).Cells(5).Value = "u-tn (vfr peak)"
         End Select
         ' Raw 0 is OFF. Values 1 to 3 are delay times that double from 0.5 sec.
-        Select Case DataGridView.Rows(MYKEYID11).Cells(5).Value
+        Select Case DataGridView.Rows(11).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID11).Cells(5).Value = "OFF"
+                DataGridView.Rows(11).Cells(5).Value = "OFF"
             Case 1
-                DataGridView.Rows(MYKEYID11).Cells(5).Value = "0.5 sec"
+                DataGridView.Rows(11).Cells(5).Value = "0.5 sec"
             Case 2
-                DataGridView.Rows(MYKEYID11).Cells(5).Value = "1 sec"
+                DataGridView.Rows(11).Cells(5).Value = "1 sec"
             Case 3
-                DataGridView.Rows(MYKEYID11).Cells(5).Value = "2 sec"
+                DataGridView.Rows(11).Cells(5).Value = "2 sec"
         End Select
         ' The raw index counts 90 degree steps, for example raw 2 → 180 degrees.
-        Select Case DataGridView.Rows(MYKEYID12).Cells(5).Value
+        Select Case DataGridView.Rows(12).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID12).Cells(5).Value = "0 degrees"
+                DataGridView.Rows(12).Cells(5).Value = "0 degrees"
             Case 1
-                DataGridView.Rows(MYKEYID12).Cells(5).Value = "90 degrees"
+                DataGridView.Rows(12).Cells(5).Value = "90 degrees"
             Case 2
-                DataGridView.Rows(MYKEYID12).Cells(5).Value = "180 degrees"
+                DataGridView.Rows(12).Cells(5).Value = "180 degrees"
             Case 3
-                DataGridView.Rows(MYKEYID12).Cells(5).Value = "270 degrees"
+                DataGridView.Rows(12).Cells(5).Value = "270 degrees"
         End Select
         ' This row holds a plain number of degrees, so only the unit is appended.
-        DataGridView.Rows(MYKEYID13).Cells(5).Value = DataGridView.Rows(MYKEYID13).Cells(5).Value & " degrees"
-        Select Case DataGridView.Rows(MYKEYID14).Cells(5).Value
+        DataGridView.Rows(13).Cells(5).Value = DataGridView.Rows(13).Cells(5).Value & " degrees"
+        Select Case DataGridView.Rows(14).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID14).Cells(5).Value = "OFF"
+                DataGridView.Rows(14).Cells(5).Value = "OFF"
             Case 1
-                DataGridView.Rows(MYKEYID14).Cells(5).Value = "ON"
+                DataGridView.Rows(14).Cells(5).Value = "ON"
         End Select
 
-        Dim xtone = DataGridView.Rows(MYKEYID15).Cells(5).Value
+        Dim xtone = DataGridView.Rows(15).Cells(5).Value
 
         ' Zero means the function is off. Any other value is a time in seconds, for example raw 3
         ' becomes "3 sec".
-        Select Case DataGridView.Rows(MYKEYID18).Cells(5).Value
+        Select Case DataGridView.Rows(18).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID18).Cells(5).Value = "OFF"
+                DataGridView.Rows(18).Cells(5).Value = "OFF"
             Case Else
-                DataGridView.Rows(MYKEYID18).Cells(5).Value = DataGridView.Rows(MYKEYID18).Cells(5).Value & " sec"
+                DataGridView.Rows(18).Cells(5).Value = DataGridView.Rows(18).Cells(5).Value & " sec"
         End Select
-        Select Case DataGridView.Rows(MYKEYID19).Cells(5).Value
+        Select Case DataGridView.Rows(19).Cells(5).Value
             Case 0
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "1290"
+                DataGridView.Rows(19).Cells(5).Value = "1290"
             ' Raw 0 to 3 select 170, 200, 425 and 850 Hz in this order.
             Case 1
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "Aun0"
+                DataGridView.Rows(19).Cells(5).Value = "Aun0"
             Case 2
                 ' The raw value is an index into a fixed list of audio ranges. The text before the
                 ' brackets is the radio's own display code.
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "A2nt"
+                DataGridView.Rows(19).Cells(5).Value = "A2nt"
             Case 3
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "A2n0"
+                DataGridView.Rows(19).Cells(5).Value = "A2n0"
             Case 4
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "A2nt"
+                DataGridView.Rows(19).Cells(5).Value = "A2nt"
             Case 5
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "12n0"
+                DataGridView.Rows(19).Cells(5).Value = "12n0"
             Case 6
-                DataGridView.Rows(MYKEYID19).Cells(5).Value = "12nt"
+                DataGridView.Rows(19).Cells(5).Value = "12nt"
         End Select
         ' A Byte counter is enough for these fixed rows. All rows 21 to 25 share the same two
         ' memory types.
@@ -471,9 +471,7 @@ Partial Public Class MainForm
             Case 2
                 DataGridView.Rows(96).Cells(5).Value = "GEnt (Gentle)"
         End Select
-        ' This table is not linear, for example raw 7 → 800 Hz and raw 8 → 1200 Hz. The steps
-        ' above 9 are matched against the MYKEYID constants, so a new entry has to keep the raw
-        ' index order.
+        ' This table is not linear, for example raw 7 → 800 Hz and raw 8 → 1200 Hz.
         Select Case DataGridView.Rows(97).Cells(5).Value
             Case 0
                 DataGridView.Rows(97).Cells(5).Value = "25 Hz"
@@ -495,9 +493,9 @@ Partial Public Class MainForm
                 DataGridView.Rows(97).Cells(5).Value = "1200 Hz"
             Case 9
                 DataGridView.Rows(97).Cells(5).Value = "1400 Hz"
-            Case MYKEYID10
+            Case 10
                 DataGridView.Rows(97).Cells(5).Value = "1700 Hz"
-            Case MYKEYID11
+            Case 11
                 DataGridView.Rows(97).Cells(5).Value = "2000 Hz"
         End Select
         ' Filter settings come in groups of shape, slope and width rows: 95 to 97, 98 to 100, 101
@@ -575,8 +573,7 @@ Partial Public Class MainForm
             Case 2
                 DataGridView.Rows(105).Cells(5).Value = "GEnt (Gentle)"
         End Select
-        ' Also a non-linear table, for example raw 3 → 850 Hz. The two highest entries are matched
-        ' against MYKEYID10 and MYKEYID11.
+        ' Also a non-linear table, for example raw 3 → 850 Hz.
         Select Case DataGridView.Rows(106).Cells(5).Value
             Case 0
                 DataGridView.Rows(106).Cells(5).Value = "200 Hz"
@@ -598,9 +595,9 @@ Partial Public Class MainForm
                 DataGridView.Rows(106).Cells(5).Value = "1800 Hz"
             Case 9
                 DataGridView.Rows(106).Cells(5).Value = "1950 Hz"
-            Case MYKEYID10
+            Case 10
                 DataGridView.Rows(106).Cells(5).Value = "2100 Hz"
-            Case MYKEYID11
+            Case 11
                 DataGridView.Rows(106).Cells(5).Value = "2250 Hz"
         End Select
         ' Rows 107 to 117 hold plain MHz values and get only the unit appended.
@@ -707,8 +704,7 @@ Partial Public Class MainForm
         End Select
         DataGridView.Rows(129).Cells(5).Value = DataGridView.Rows(129).Cells(5).Value & " dB"
         ' Raw n from 1 to 9 maps to 1400 + 100·n Hz, for example 5 → 1900 Hz. Zero is OFF. The
-        ' higher steps are matched against the MYKEYID constants and continue in 100 Hz steps up
-        ' to 3200 Hz. Row 140 uses the same table.
+        ' higher steps continue in 100 Hz steps up to 3200 Hz. Row 140 uses the same table.
         Select Case DataGridView.Rows(131).Cells(5).Value
             Case 0
                 DataGridView.Rows(131).Cells(5).Value = "OFF"
@@ -730,23 +726,23 @@ Partial Public Class MainForm
                 DataGridView.Rows(131).Cells(5).Value = "2200 Hz"
             Case 9
                 DataGridView.Rows(131).Cells(5).Value = "2300 Hz"
-            Case MYKEYID10
+            Case 10
                 DataGridView.Rows(131).Cells(5).Value = "2400 Hz"
-            Case MYKEYID11
+            Case 11
                 DataGridView.Rows(131).Cells(5).Value = "2500 Hz"
-            Case MYKEYID12
+            Case 12
                 DataGridView.Rows(131).Cells(5).Value = "2600 Hz"
-            Case MYKEYID13
+            Case 13
                 DataGridView.Rows(131).Cells(5).Value = "2700 Hz"
-            Case MYKEYID14
+            Case 14
                 DataGridView.Rows(131).Cells(5).Value = "2800 Hz"
-            Case MYKEYID15
+            Case 15
                 DataGridView.Rows(131).Cells(5).Value = "2900 Hz"
-            Case MYKEYID16
+            Case 16
                 DataGridView.Rows(131).Cells(5).Value = "3000 Hz"
-            Case MYKEYID17
+            Case 17
                 DataGridView.Rows(131).Cells(5).Value = "3100 Hz"
-            Case MYKEYID18
+            Case 18
                 DataGridView.Rows(131).Cells(5).Value = "3200 Hz"
         End Select
         DataGridView.Rows(132).Cells(5).Value = DataGridView.Rows(132).Cells(5).Value & " dB"
@@ -813,23 +809,23 @@ Partial Public Class MainForm
                 DataGridView.Rows(140).Cells(5).Value = "2200 Hz"
             Case 9
                 DataGridView.Rows(140).Cells(5).Value = "2300 Hz"
-            Case MYKEYID10
+            Case 10
                 DataGridView.Rows(140).Cells(5).Value = "2400 Hz"
-            Case MYKEYID11
+            Case 11
                 DataGridView.Rows(140).Cells(5).Value = "2500 Hz"
-            Case MYKEYID12
+            Case 12
                 DataGridView.Rows(140).Cells(5).Value = "2600 Hz"
-            Case MYKEYID13
+            Case 13
                 DataGridView.Rows(140).Cells(5).Value = "2700 Hz"
-            Case MYKEYID14
+            Case 14
                 DataGridView.Rows(140).Cells(5).Value = "2800 Hz"
-            Case MYKEYID15
+            Case 15
                 DataGridView.Rows(140).Cells(5).Value = "2900 Hz"
-            Case MYKEYID16
+            Case 16
                 DataGridView.Rows(140).Cells(5).Value = "3000 Hz"
-            Case MYKEYID17
+            Case 17
                 DataGridView.Rows(140).Cells(5).Value = "3100 Hz"
-            Case MYKEYID18
+            Case 18
                 DataGridView.Rows(140).Cells(5).Value = "3200 Hz"
         End Select
         DataGridView.Rows(141).Cells(5).Value = DataGridView.Rows(141).Cells(5).Value & " dB"

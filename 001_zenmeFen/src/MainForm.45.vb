@@ -74,11 +74,11 @@ Partial Public Class MainForm
 
     'GRID SIZE RADIO BUTTON
     Private Sub GridSizeRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridSizeRadioButton.CheckedChanged
-        ' Checked gives a grid size of 40; unchecked uses MYKEYID20.
+        ' Checked gives a grid size of 40; unchecked uses 20.
         If GridSizeRadioButton.Checked = True Then
             PushGraph1.GridSize = 40
         Else
-            PushGraph1.GridSize = MYKEYID20
+            PushGraph1.GridSize = 20
         End If
     End Sub
 
@@ -312,10 +312,10 @@ Partial Public Class MainForm
 
     'COM DATA
     Private Sub TxTextBox_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs) Handles TxTextBox.PreviewKeyDown
-        ' The command is sent only when the key value equals MYKEYID13. Text is upper-cased before
+        ' The command is sent only on Enter. Text is upper-cased before
         ' sending. WriteLine adds the port's NewLine. The ";" appears only in the local echo and
         ' is never written to the port.
-        If e.KeyValue = MYKEYID13 Then
+        If e.KeyValue = Keys.Enter Then
             TxTextBox.Text = UCase(TxTextBox.Text)
             RS232.WriteLine(TxTextBox.Text)
             ' The font is reset on every send. If "OCR" is not installed, GDI+ substitutes another

@@ -136,14 +136,14 @@ Partial Public Class MainForm
         ' The same Display* boxes are filled by both reads, so the speech processor values must be
         ' copied here before ReadCurrentRtxEq overwrites them. CInt throws if a box holds
         ' non-numeric text.
-        Memory(0, MYKEYID13) = CInt(DisplayLowFreq.Text)
-        Memory(0, MYKEYID14) = CInt(DisplayMidFreq.Text)
-        Memory(0, MYKEYID15) = CInt(DisplayHighFreq.Text)
-        Memory(0, MYKEYID16) = CInt(DisplayLowGain.Text)
-        Memory(0, MYKEYID17) = CInt(DisplayMidGain.Text)
-        Memory(0, MYKEYID18) = CInt(DisplayHighGain.Text)
-        Memory(0, MYKEYID19) = CInt(DisplayLowQ.Text)
-        Memory(0, MYKEYID20) = CInt(DisplayMidQ.Text)
+        Memory(0, 13) = CInt(DisplayLowFreq.Text)
+        Memory(0, 14) = CInt(DisplayMidFreq.Text)
+        Memory(0, 15) = CInt(DisplayHighFreq.Text)
+        Memory(0, 16) = CInt(DisplayLowGain.Text)
+        Memory(0, 17) = CInt(DisplayMidGain.Text)
+        Memory(0, 18) = CInt(DisplayHighGain.Text)
+        Memory(0, 19) = CInt(DisplayLowQ.Text)
+        Memory(0, 20) = CInt(DisplayMidQ.Text)
         Memory(0, 21) = CInt(DisplayHighQ.Text)
 
 
@@ -167,7 +167,7 @@ Partial Public Class MainForm
         ReadCurrentRtxEq()
 
         ' Slot 0 holds the live radio settings: mic equalizer in keys 1 to 9, processor in
-        ' MYKEYID13 to MYKEYID20 and 21.
+        ' 13 to 21.
         Memory(0, 1) = CInt(DisplayLowFreq.Text)
         Memory(0, 2) = CInt(DisplayMidFreq.Text)
         Memory(0, 3) = CInt(DisplayHighFreq.Text)
@@ -198,15 +198,15 @@ Partial Public Class MainForm
             objWriter.Write("Mic Level                             : ")
             ' Levels are stored on a 0 to 255 scale. For example, 128 gives 128/255*100 = 50.19,
             ' which Int truncates to 50 %.
-            objWriter.Write((Int((Memory(eqmemCache, MYKEYID10) / 255) * 100) & " %"))
+            objWriter.Write((Int((Memory(eqmemCache, 10) / 255) * 100) & " %"))
             objWriter.Write(vbCrLf)
             objWriter.Write("Speech Processor Level                : ")
-            objWriter.Write((Int((Memory(eqmemCache, MYKEYID11) / 255) * 100) & " %"))
+            objWriter.Write((Int((Memory(eqmemCache, 11) / 255) * 100) & " %"))
             objWriter.Write(vbCrLf)
             objWriter.Write("DSP Tx Bandwidth            (menu " & DspTxWhat & ") : ")
             ' Only the values 0 to 5 have a label; any other value leaves the field empty after
             ' the colon.
-            Select Case Memory(eqmemCache, MYKEYID12)
+            Select Case Memory(eqmemCache, 12)
                 Case 0
                     objWriter.Write("1-30")
                 Case 1
@@ -262,42 +262,42 @@ Partial Public Class MainForm
             objWriter.Write(Memory(eqmemCache, 9))
             objWriter.Write(vbCrLf)
             objWriter.Write("Speech proc Low freq       (menu " & equMenu + 9 & ") : ")
-            If Memory(eqmemCache, MYKEYID13) > 0 Then
-                objWriter.Write(Memory(eqmemCache, MYKEYID13))
+            If Memory(eqmemCache, 13) > 0 Then
+                objWriter.Write(Memory(eqmemCache, 13))
             Else
                 objWriter.Write("OFF")
             End If
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc Low gain       (menu " & equMenu + MYKEYID10 & ") : ")
-            objWriter.Write(Memory(eqmemCache, MYKEYID16))
+            objWriter.Write("Speech proc Low gain       (menu " & equMenu + 10 & ") : ")
+            objWriter.Write(Memory(eqmemCache, 16))
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc Low bandwidth  (menu " & equMenu + MYKEYID11 & ") : ")
-            objWriter.Write(Memory(eqmemCache, MYKEYID19))
+            objWriter.Write("Speech proc Low bandwidth  (menu " & equMenu + 11 & ") : ")
+            objWriter.Write(Memory(eqmemCache, 19))
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc Mid freq       (menu " & equMenu + MYKEYID12 & ") : ")
-            If Memory(eqmemCache, MYKEYID14) > 0 Then
-                objWriter.Write(Memory(eqmemCache, MYKEYID14))
+            objWriter.Write("Speech proc Mid freq       (menu " & equMenu + 12 & ") : ")
+            If Memory(eqmemCache, 14) > 0 Then
+                objWriter.Write(Memory(eqmemCache, 14))
             Else
                 objWriter.Write("OFF")
             End If
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc Mid gain       (menu " & equMenu + MYKEYID13 & ") : ")
-            objWriter.Write(Memory(eqmemCache, MYKEYID17))
+            objWriter.Write("Speech proc Mid gain       (menu " & equMenu + 13 & ") : ")
+            objWriter.Write(Memory(eqmemCache, 17))
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc Mid bandwidth  (menu " & equMenu + MYKEYID14 & ") : ")
-            objWriter.Write(Memory(eqmemCache, MYKEYID20))
+            objWriter.Write("Speech proc Mid bandwidth  (menu " & equMenu + 14 & ") : ")
+            objWriter.Write(Memory(eqmemCache, 20))
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc High freq      (menu " & equMenu + MYKEYID15 & ") : ")
-            If Memory(eqmemCache, MYKEYID15) > 0 Then
-                objWriter.Write(Memory(eqmemCache, MYKEYID15))
+            objWriter.Write("Speech proc High freq      (menu " & equMenu + 15 & ") : ")
+            If Memory(eqmemCache, 15) > 0 Then
+                objWriter.Write(Memory(eqmemCache, 15))
             Else
                 objWriter.Write("OFF")
             End If
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc High gain      (menu " & equMenu + MYKEYID16 & ") : ")
-            objWriter.Write(Memory(eqmemCache, MYKEYID18))
+            objWriter.Write("Speech proc High gain      (menu " & equMenu + 16 & ") : ")
+            objWriter.Write(Memory(eqmemCache, 18))
             objWriter.Write(vbCrLf)
-            objWriter.Write("Speech proc High bandwidth (menu " & equMenu + MYKEYID17 & ") : ")
+            objWriter.Write("Speech proc High bandwidth (menu " & equMenu + 17 & ") : ")
             objWriter.Write(Memory(eqmemCache, 21))
             objWriter.Write(vbCrLf)
             ' The extra blank lines separate the live setting from the stored memories.

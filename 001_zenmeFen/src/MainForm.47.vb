@@ -492,7 +492,7 @@ Partial Public Class MainForm
     Private Sub BandScanSet_CheckedButtonChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BandScanSet.CheckedButtonChanged
         ' The custom band fields are editable only for this index. The last case of
         ' SetBandScanLimits reads them without any further check.
-        If BandScanSet.CheckedIndex = MYKEYID12 Then
+        If BandScanSet.CheckedIndex = 12 Then
             CustomBandGroupBox.Enabled = True
         Else
             CustomBandGroupBox.Enabled = False
@@ -506,7 +506,7 @@ Partial Public Class MainForm
             Case 0
                 BandSpeed = 5
             Case 1
-                BandSpeed = MYKEYID10
+                BandSpeed = 10
             Case 2
                 BandSpeed = 25
             Case 3
@@ -677,11 +677,11 @@ Partial Public Class MainForm
 					BwWidthTrackBar.Value = 450
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 10
-					NarrowFiltersSet.CheckedIndex = MYKEYID10
+					NarrowFiltersSet.CheckedIndex = 10
 					BwWidthTrackBar.Value = 500
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 				Case 11
-					NarrowFiltersSet.CheckedIndex = MYKEYID11
+					NarrowFiltersSet.CheckedIndex = 11
 					BwWidthTrackBar.Value = 600
 					BwWidthTrackBar_Scroll(Nothing, Nothing)
 			End Select
@@ -826,8 +826,8 @@ Partial Public Class MainForm
 				If RptDirGroup.ContainsFocus Then
 					RS232.WriteLine("OS02")
 				End If
-				' The offset text is the track bar value scaled by MYKEYID10.
-				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * MYKEYID10) & " KHz"
+				' The offset text is the track bar value scaled by 10.
+				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * 10) & " KHz"
 				FmLabel4.Text = "SHIFT : Normal (-)"
 				' The Mid statement overwrites the first character in place. The label text must
 				' therefore be at least one character long, or the statement throws.
@@ -839,7 +839,7 @@ Partial Public Class MainForm
 				If RptDirGroup.ContainsFocus Then
 					RS232.WriteLine("OS01")
 				End If
-				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * MYKEYID10) & " KHz"
+				FmLabel3.Text = "OFFSET : " & CStr(ShiftHzTrackBar.Value * 10) & " KHz"
 				FmLabel4.Text = "SHIFT : Reverse (+)"
 				Mid(ShiftHzLabel.Text, 1, 1) = "+"
 				ShiftHzTrackBar.Enabled = True : ShiftHzLabel.Enabled = True

@@ -137,16 +137,16 @@ Partial Public Class MainForm
             ' already saved in columns 1-9.
             ReadCurrentRtxProcEq()
 
-            Memory(0, MYKEYID13) = DisplayLowFreq.Text
-            Memory(0, MYKEYID14) = DisplayMidFreq.Text
-            Memory(0, MYKEYID15) = DisplayHighFreq.Text
+            Memory(0, 13) = DisplayLowFreq.Text
+            Memory(0, 14) = DisplayMidFreq.Text
+            Memory(0, 15) = DisplayHighFreq.Text
 
-            Memory(0, MYKEYID16) = DisplayLowGain.Text
-            Memory(0, MYKEYID17) = DisplayMidGain.Text
-            Memory(0, MYKEYID18) = DisplayHighGain.Text
+            Memory(0, 16) = DisplayLowGain.Text
+            Memory(0, 17) = DisplayMidGain.Text
+            Memory(0, 18) = DisplayHighGain.Text
 
-            Memory(0, MYKEYID19) = DisplayLowQ.Text
-            Memory(0, MYKEYID20) = DisplayMidQ.Text
+            Memory(0, 19) = DisplayLowQ.Text
+            Memory(0, 20) = DisplayMidQ.Text
             Memory(0, 21) = DisplayHighQ.Text
 
             ' The band pass reply is read the same way in both branches. ReadLine blocks until a
@@ -203,28 +203,28 @@ Partial Public Class MainForm
             MicLV3 = Memory(0, 6)
             MicBW3 = Memory(0, 9)
 
-            If Memory(0, MYKEYID13) = 0 Then
+            If Memory(0, 13) = 0 Then
                 MicPFR1 = "OFF"
             Else
-                MicPFR1 = Memory(0, MYKEYID13)
+                MicPFR1 = Memory(0, 13)
             End If
-            MicPLV1 = Memory(0, MYKEYID16)
-            MicPBW1 = Memory(0, MYKEYID19)
+            MicPLV1 = Memory(0, 16)
+            MicPBW1 = Memory(0, 19)
 
-            If Memory(0, MYKEYID14) = 0 Then
+            If Memory(0, 14) = 0 Then
                 MicPFR2 = "OFF"
             Else
-                MicPFR2 = Memory(0, MYKEYID14)
+                MicPFR2 = Memory(0, 14)
             End If
-            MicPLV2 = Memory(0, MYKEYID17)
-            MicPBW2 = Memory(0, MYKEYID20)
+            MicPLV2 = Memory(0, 17)
+            MicPBW2 = Memory(0, 20)
 
-            If Memory(0, MYKEYID15) = 0 Then
+            If Memory(0, 15) = 0 Then
                 MicPFR3 = "OFF"
             Else
-                MicPFR3 = Memory(0, MYKEYID15)
+                MicPFR3 = Memory(0, 15)
             End If
-            MicPLV3 = Memory(0, MYKEYID18)
+            MicPLV3 = Memory(0, 18)
             MicPBW3 = Memory(0, 21)
 
             RtxSn = FormRtxSn.Text
@@ -289,28 +289,28 @@ Partial Public Class MainForm
             MicLV3 = Memory(FormMemory.Value, 6)
             MicBW3 = Memory(FormMemory.Value, 9)
 
-            If Memory(FormMemory.Value, MYKEYID13) = 0 Then
+            If Memory(FormMemory.Value, 13) = 0 Then
                 MicPFR1 = "OFF"
             Else
-                MicPFR1 = Memory(FormMemory.Value, MYKEYID13)
+                MicPFR1 = Memory(FormMemory.Value, 13)
             End If
-            MicPLV1 = Memory(FormMemory.Value, MYKEYID16)
-            MicPBW1 = Memory(FormMemory.Value, MYKEYID19)
+            MicPLV1 = Memory(FormMemory.Value, 16)
+            MicPBW1 = Memory(FormMemory.Value, 19)
 
-            If Memory(FormMemory.Value, MYKEYID14) = 0 Then
+            If Memory(FormMemory.Value, 14) = 0 Then
                 MicPFR2 = "OFF"
             Else
-                MicPFR2 = Memory(FormMemory.Value, MYKEYID14)
+                MicPFR2 = Memory(FormMemory.Value, 14)
             End If
-            MicPLV2 = Memory(FormMemory.Value, MYKEYID17)
-            MicPBW2 = Memory(FormMemory.Value, MYKEYID20)
+            MicPLV2 = Memory(FormMemory.Value, 17)
+            MicPBW2 = Memory(FormMemory.Value, 20)
 
-            If Memory(FormMemory.Value, MYKEYID15) = 0 Then
+            If Memory(FormMemory.Value, 15) = 0 Then
                 MicPFR3 = "OFF"
             Else
-                MicPFR3 = Memory(FormMemory.Value, MYKEYID15)
+                MicPFR3 = Memory(FormMemory.Value, 15)
             End If
-            MicPLV3 = Memory(FormMemory.Value, MYKEYID18)
+            MicPLV3 = Memory(FormMemory.Value, 18)
             MicPBW3 = Memory(FormMemory.Value, 21)
 
             RtxSn = FormRtxSn.Text
@@ -320,8 +320,8 @@ Partial Public Class MainForm
 
             ' Stored slots already hold gain and level in columns 10 and 11, so these are sent as
             ' stored, without the percentage scaling used for the live radio.
-            MicGain = Memory(FormMemory.Value, MYKEYID10)
-            ProcLevel = Memory(FormMemory.Value, MYKEYID11)
+            MicGain = Memory(FormMemory.Value, 10)
+            ProcLevel = Memory(FormMemory.Value, 11)
         End If
 
 

@@ -103,15 +103,15 @@ Partial Public Class MainForm
         ' Same layout as the processor set: 1 to 3 freq, 4 to 6 gain, 7 to 9 bandwidth, taken from
         ' cells 8 to 16.
         Memory(0, 4) = CInt(WebMicSettingGrid.Rows(R).Cells(9).Value)
-        Memory(0, 7) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID10).Value)
+        Memory(0, 7) = CInt(WebMicSettingGrid.Rows(R).Cells(10).Value)
 
-        Memory(0, 2) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID11).Value)
-        Memory(0, 5) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID12).Value)
-        Memory(0, 8) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID13).Value)
+        Memory(0, 2) = CInt(WebMicSettingGrid.Rows(R).Cells(11).Value)
+        Memory(0, 5) = CInt(WebMicSettingGrid.Rows(R).Cells(12).Value)
+        Memory(0, 8) = CInt(WebMicSettingGrid.Rows(R).Cells(13).Value)
 
-        Memory(0, 3) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID14).Value)
-        Memory(0, 6) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID15).Value)
-        Memory(0, 9) = CInt(WebMicSettingGrid.Rows(R).Cells(MYKEYID16).Value)
+        Memory(0, 3) = CInt(WebMicSettingGrid.Rows(R).Cells(14).Value)
+        Memory(0, 6) = CInt(WebMicSettingGrid.Rows(R).Cells(15).Value)
+        Memory(0, 9) = CInt(WebMicSettingGrid.Rows(R).Cells(16).Value)
 
 
         'Setting cursor positions
@@ -119,13 +119,13 @@ Partial Public Class MainForm
         ' The sliders are moved a second time, so they end up showing the equalizer set, not the
         ' processor set.
         SetCursor(CurGainL, (WebMicSettingGrid.Rows(R).Cells(9).Value))
-        SetCursor(CurBndwL, (WebMicSettingGrid.Rows(R).Cells(MYKEYID10).Value))
-        SetCursor(CurFreqM, (WebMicSettingGrid.Rows(R).Cells(MYKEYID11).Value))
-        SetCursor(CurGainM, (WebMicSettingGrid.Rows(R).Cells(MYKEYID12).Value))
-        SetCursor(CurBndwM, (WebMicSettingGrid.Rows(R).Cells(MYKEYID13).Value))
-        SetCursor(CurFreqH, (WebMicSettingGrid.Rows(R).Cells(MYKEYID14).Value))
-        SetCursor(CurGainH, (WebMicSettingGrid.Rows(R).Cells(MYKEYID15).Value))
-        SetCursor(CurBndwH, (WebMicSettingGrid.Rows(R).Cells(MYKEYID16).Value))
+        SetCursor(CurBndwL, (WebMicSettingGrid.Rows(R).Cells(10).Value))
+        SetCursor(CurFreqM, (WebMicSettingGrid.Rows(R).Cells(11).Value))
+        SetCursor(CurGainM, (WebMicSettingGrid.Rows(R).Cells(12).Value))
+        SetCursor(CurBndwM, (WebMicSettingGrid.Rows(R).Cells(13).Value))
+        SetCursor(CurFreqH, (WebMicSettingGrid.Rows(R).Cells(14).Value))
+        SetCursor(CurGainH, (WebMicSettingGrid.Rows(R).Cells(15).Value))
+        SetCursor(CurBndwH, (WebMicSettingGrid.Rows(R).Cells(16).Value))
 
 
         ' Text that matches no case leaves MyPassBand at its previous value. "TTBF" and "3000"
@@ -167,7 +167,7 @@ Partial Public Class MainForm
         ' A zero means leave mic gain as it is. The percentage is scaled to 0 to 255, for example
         ' 50 becomes Int(127.5) = 127, sent as "MG127", and 5 becomes 12, sent as "MG012".
         If WebMicSettingGrid.Rows(R).Cells(27).Value <> 0 Then
-            Memory(0, MYKEYID10) = Int(WebMicSettingGrid.Rows(R).Cells(27).Value * 2.55)
+            Memory(0, 10) = Int(WebMicSettingGrid.Rows(R).Cells(27).Value * 2.55)
             MicGainCursor.Value = Int(WebMicSettingGrid.Rows(R).Cells(27).Value * 2.55)
             RS232.WriteLine("MG" + MicGainCursor.Value.ToString.PadLeft(3, "0"c))
         End If

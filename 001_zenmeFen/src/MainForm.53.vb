@@ -73,85 +73,85 @@ Partial Public Class MainForm
             End Select
             Select Case WebDataTable.Tables(0).Rows(I).Item(7)
                 Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID10).Value = WebDataTable.Tables(0).Rows(I).Item(7) 'EQ2
+                    WebMicSettingGrid.Rows(I).Cells(10).Value = WebDataTable.Tables(0).Rows(I).Item(7) 'EQ2
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID10).Value = "5" 'EQ2
+                    WebMicSettingGrid.Rows(I).Cells(10).Value = "5" 'EQ2
             End Select
             Select Case WebDataTable.Tables(0).Rows(I).Item(8)
                 Case "700", "800", "900", "1000", "1100", "1200", "1300", "1400", "1500"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID11).Value = WebDataTable.Tables(0).Rows(I).Item(8) 'EQ2 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(11).Value = WebDataTable.Tables(0).Rows(I).Item(8) 'EQ2 FREQ
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID11).Value = "0" 'EQ2 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(11).Value = "0" 'EQ2 FREQ
             End Select
             Select Case WebDataTable.Tables(0).Rows(I).Item(9)
                 Case "-20", "-19", "-18", "-17", "-16", "-15", "-14", "-13", "-12", "-11", "-10", "-9", "-8", "-7", "-6", "-5", "-4", "-2", "-1", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID12).Value = WebDataTable.Tables(0).Rows(I).Item(9) 'EQ2 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(12).Value = WebDataTable.Tables(0).Rows(I).Item(9) 'EQ2 GAIN
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID12).Value = "0" 'EQ2 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(12).Value = "0" 'EQ2 GAIN
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID10)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(10)
                 Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID13).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID10) 'EQ3
+                    WebMicSettingGrid.Rows(I).Cells(13).Value = WebDataTable.Tables(0).Rows(I).Item(10) 'EQ3
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID13).Value = "5" 'EQ3
+                    WebMicSettingGrid.Rows(I).Cells(13).Value = "5" 'EQ3
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID11)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(11)
                 Case "1500", "1600", "1700", "1800", "1900", "2000", "2100", "2200", "2300", "2400", "2500", "2600", "2700", "2800", "2900", "3000", "3100", "3200"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID14).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID11) 'EQ3 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(14).Value = WebDataTable.Tables(0).Rows(I).Item(11) 'EQ3 FREQ
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID14).Value = "0" 'EQ3 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(14).Value = "0" 'EQ3 FREQ
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID12)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(12)
                 Case "-20", "-19", "-18", "-17", "-16", "-15", "-14", "-13", "-12", "-11", "-10", "-9", "-8", "-7", "-6", "-5", "-4", "-2", "-1", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID15).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID12) 'EQ3 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(15).Value = WebDataTable.Tables(0).Rows(I).Item(12) 'EQ3 GAIN
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID15).Value = "0" 'EQ3 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(15).Value = "0" 'EQ3 GAIN
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID13)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(13)
                 Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID16).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID13) 'EQ4
+                    WebMicSettingGrid.Rows(I).Cells(16).Value = WebDataTable.Tables(0).Rows(I).Item(13) 'EQ4
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID16).Value = "5" 'EQ4
+                    WebMicSettingGrid.Rows(I).Cells(16).Value = "5" 'EQ4
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID14)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(14)
                 Case "100", "200", "300", "400", "500", "600", "700"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID17).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID14) 'EQ4
+                    WebMicSettingGrid.Rows(I).Cells(17).Value = WebDataTable.Tables(0).Rows(I).Item(14) 'EQ4
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID17).Value = "0" 'EQ4
+                    WebMicSettingGrid.Rows(I).Cells(17).Value = "0" 'EQ4
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID15)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(15)
                 Case "-20", "-19", "-18", "-17", "-16", "-15", "-14", "-13", "-12", "-11", "-10", "-9", "-8", "-7", "-6", "-5", "-4", "-2", "-1", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID18).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID15) 'EQ4 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(18).Value = WebDataTable.Tables(0).Rows(I).Item(15) 'EQ4 GAIN
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID18).Value = "0" 'EQ4 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(18).Value = "0" 'EQ4 GAIN
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID16)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(16)
                 Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID19).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID16) 'EQ5
+                    WebMicSettingGrid.Rows(I).Cells(19).Value = WebDataTable.Tables(0).Rows(I).Item(16) 'EQ5
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID19).Value = "5" 'EQ5
+                    WebMicSettingGrid.Rows(I).Cells(19).Value = "5" 'EQ5
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID17)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(17)
                 Case "700", "800", "900", "1000", "1100", "1200", "1300", "1400", "1500"
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID20).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID17) 'EQ5 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(20).Value = WebDataTable.Tables(0).Rows(I).Item(17) 'EQ5 FREQ
                 Case Else
-                    WebMicSettingGrid.Rows(I).Cells(MYKEYID20).Value = "0" 'EQ5 FREQ
+                    WebMicSettingGrid.Rows(I).Cells(20).Value = "0" 'EQ5 FREQ
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID18)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(18)
                 Case "-20", "-19", "-18", "-17", "-16", "-15", "-14", "-13", "-12", "-11", "-10", "-9", "-8", "-7", "-6", "-5", "-4", "-2", "-1", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(21).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID18) 'EQ5 GAIN
+                    WebMicSettingGrid.Rows(I).Cells(21).Value = WebDataTable.Tables(0).Rows(I).Item(18) 'EQ5 GAIN
                 Case Else
                     WebMicSettingGrid.Rows(I).Cells(21).Value = "0" 'EQ5 GAIN
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID19)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(19)
                 Case "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"
-                    WebMicSettingGrid.Rows(I).Cells(22).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID19) 'Speech Proc
+                    WebMicSettingGrid.Rows(I).Cells(22).Value = WebDataTable.Tables(0).Rows(I).Item(19) 'Speech Proc
                 Case Else
                     WebMicSettingGrid.Rows(I).Cells(22).Value = "5"
             End Select
-            Select Case WebDataTable.Tables(0).Rows(I).Item(MYKEYID20)
+            Select Case WebDataTable.Tables(0).Rows(I).Item(20)
                 Case "1500", "1600", "1700", "1800", "1900", "2000", "2100", "2200", "2300", "2400", "2500", "2600", "2700", "2800", "2900", "3000", "3100", "3200"
-                    WebMicSettingGrid.Rows(I).Cells(23).Value = WebDataTable.Tables(0).Rows(I).Item(MYKEYID20) 'VSP Freq
+                    WebMicSettingGrid.Rows(I).Cells(23).Value = WebDataTable.Tables(0).Rows(I).Item(20) 'VSP Freq
                 Case Else
                     WebMicSettingGrid.Rows(I).Cells(23).Value = "0"
             End Select

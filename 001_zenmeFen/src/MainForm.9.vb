@@ -290,15 +290,15 @@ Partial Public Class MainForm
 
 
             ' Row 0 of Memory is the current, volatile set read from the rig. The processor
-            ' equalizer goes into columns MYKEYID13 to MYKEYID20 and 21.
-            Memory(0, MYKEYID13) = DisplayLowFreq.Text   ' update current setting
-            Memory(0, MYKEYID14) = DisplayMidFreq.Text
-            Memory(0, MYKEYID15) = DisplayHighFreq.Text
-            Memory(0, MYKEYID16) = DisplayLowGain.Text
-            Memory(0, MYKEYID17) = DisplayMidGain.Text
-            Memory(0, MYKEYID18) = DisplayHighGain.Text
-            Memory(0, MYKEYID19) = DisplayLowQ.Text
-            Memory(0, MYKEYID20) = DisplayMidQ.Text
+            ' equalizer goes into columns 13 to 21.
+            Memory(0, 13) = DisplayLowFreq.Text   ' update current setting
+            Memory(0, 14) = DisplayMidFreq.Text
+            Memory(0, 15) = DisplayHighFreq.Text
+            Memory(0, 16) = DisplayLowGain.Text
+            Memory(0, 17) = DisplayMidGain.Text
+            Memory(0, 18) = DisplayHighGain.Text
+            Memory(0, 19) = DisplayLowQ.Text
+            Memory(0, 20) = DisplayMidQ.Text
             Memory(0, 21) = DisplayHighQ.Text
 
 
@@ -331,7 +331,7 @@ Partial Public Class MainForm
 
             ReadCurrentRtxEq()
 
-            RecValue = MYKEYID10
+            RecValue = 10
             ' The normal equalizer goes into columns 1 to 9 of row 0. This is the same field order
             ' as the processor set.
             Memory(0, 1) = DisplayLowFreq.Text   ' update current setting
@@ -401,31 +401,31 @@ Partial Public Class MainForm
             End Select
 
 
-            RecValue = MYKEYID11
+            RecValue = 11
             LogRichTextBox.AppendText("Reading current RTX status" & vbNewLine)
             LogDisplayUpdate()
 
             ReadRtxStatus()
 
-            RecValue = MYKEYID12
+            RecValue = 12
             LogRichTextBox.AppendText("Reading current RTX modes" & vbNewLine)
             LogDisplayUpdate()
 
             ReadCurrenRtxMode()
 
-            RecValue = MYKEYID13
+            RecValue = 13
             LogRichTextBox.AppendText("Reading current RTX CW messages" & vbNewLine)
             LogDisplayUpdate()
 
             ReadCwSettings()
 
-            RecValue = MYKEYID14
+            RecValue = 14
             LogRichTextBox.AppendText("Reading current RTX Countour setting" & vbNewLine)
             LogDisplayUpdate()
 
             ReadContourPreset()
 
-            RecValue = MYKEYID15
+            RecValue = 15
 
             ' For every "FT 2000…" name the index is 3, so "> 0" matches all four FT 2000
             ' variants.
@@ -437,17 +437,17 @@ Partial Public Class MainForm
 
             End If
 
-            RecValue = MYKEYID16
+            RecValue = 16
             LogRichTextBox.AppendText("Initialize memories" & vbNewLine)
             LogDisplayUpdate()
 
             ' MyPassBand has to be set by the reads above before it is stored here.
-            Memory(0, MYKEYID10) = MicGainCursor.Value      ' initialize current volatile memory
-            Memory(0, MYKEYID11) = ProcLevelCursor.Value
-            RecValue = MYKEYID17
-            Memory(0, MYKEYID12) = MyPassBand
+            Memory(0, 10) = MicGainCursor.Value      ' initialize current volatile memory
+            Memory(0, 11) = ProcLevelCursor.Value
+            RecValue = 17
+            Memory(0, 12) = MyPassBand
 
-            RecValue = MYKEYID18
+            RecValue = 18
             LogRichTextBox.AppendText("Initialize window" & vbNewLine)
             LogDisplayUpdate()
             ' These capture the frequency trackbars only after both equalizer reads have updated
@@ -540,7 +540,7 @@ Partial Public Class MainForm
                 Dim cmd As String = ""
                 Dim val As Byte
                 ' The progress bar is extended to cover the extra menu reads.
-                ConnectProgressBar.Maximum = ConnectProgressBar.Maximum + SettingMaxMenu + MYKEYID10
+                ConnectProgressBar.Maximum = ConnectProgressBar.Maximum + SettingMaxMenu + 10
                 LogRichTextBox.AppendText("Saving current RTX setting" & vbNewLine)
                 LogDisplayUpdate()
                 ' The menu number is padded to three digits, e.g. 7 sends "EX007;". The raw reply
@@ -548,12 +548,12 @@ Partial Public Class MainForm
                 For val = 1 To SettingMaxMenu
                     LogRichTextBox.AppendText(val & " ")
                     LogDisplayUpdate()
-                    If val < MYKEYID10 Then
+                    If val < 10 Then
 
                         cmd = "00" & val
 
                     End If
-                    If val >= MYKEYID10 And val < 100 Then
+                    If val >= 10 And val < 100 Then
                         cmd = "0" & val
 
                     End If
@@ -610,7 +610,7 @@ Partial Public Class MainForm
             ' The reply must have the expected length and echo "FA". The display takes characters
             ' 3–4, 5–7 and 8–9. For example, "FA014250000" shows as "01.425.00". Any digits after
             ' position 9 are not shown.
-            If Len(MonRecString) = MYKEYID10 And Mid(MonRecString, 1, 2) = "FA" Then
+            If Len(MonRecString) = 10 And Mid(MonRecString, 1, 2) = "FA" Then
                 MainVfoDisplay.Text = Mid(MonRecString, 3, 2) & "." & Mid(MonRecString, 5, 3) & "." & Mid(MonRecString, 8, 2)
                 MainVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
 
@@ -621,7 +621,7 @@ Partial Public Class MainForm
             MonRecString = RS232.ReadLine
 
             ' Same length check and format as the main VFO, applied to the sub VFO reply.
-            If Len(MonRecString) = MYKEYID10 And Mid(MonRecString, 1, 2) = "FB" Then
+            If Len(MonRecString) = 10 And Mid(MonRecString, 1, 2) = "FB" Then
                 SubVfoDisplay.Text = Mid(MonRecString, 3, 2) & "." & Mid(MonRecString, 5, 3) & "." & Mid(MonRecString, 8, 2)
                 SubVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
             End If
