@@ -5,7 +5,7 @@ Partial Class MainForm
     Friend WithEvents CwLabel1 As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents QskTrackBar As XComponent.SliderBar.MACTrackBar
     Friend WithEvents QskLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
-    Friend WithEvents v As ComponentFactory.Krypton.Toolkit.KryptonLabel
+    Friend WithEvents QskLbl As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents CarrierWaveLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents CarrierLabel As ComponentFactory.Krypton.Toolkit.KryptonLabel
     Friend WithEvents QuitGroupBox As ComponentFactory.Krypton.Toolkit.KryptonHeaderGroup

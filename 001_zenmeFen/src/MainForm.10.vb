@@ -76,10 +76,10 @@ Partial Public Class MainForm
             ' A new StreamWriter on this path replaces MC_log.txt, so each call leaves only the
             ' latest full log on disk. A write error is shown in a message box and not passed to
             ' the caller.
-            Dim VousLogvousEcriviez As New StreamWriter(LogPath & "MC_log.txt")
-            VousLogvousEcriviez.Write(LogStringdata)
-            VousLogvousEcriviez.Write(vbCrLf)
-            VousLogvousEcriviez.Close()
+            Dim LogWriter As New StreamWriter(LogPath & "MC_log.txt")
+            LogWriter.Write(LogStringdata)
+            LogWriter.Write(vbCrLf)
+            LogWriter.Close()
         Catch Ex As System.Exception
             MessageBox.Show(Ex.Message, "File Logging Error")
         End Try
@@ -152,7 +152,7 @@ Partial Public Class MainForm
 
     'Plot EqGraph(s) view function
     Private Sub PlotMyGraph()
-        Dim behfreq As Integer
+        Dim FreqSliderPos As Integer
 
         ' j sets the band shape: each band is 4*j = 200 units wide, with the peak at 2*j.
         Dim j As Integer = 50
@@ -294,33 +294,33 @@ Partial Public Class MainForm
         ' When engaged, Memory needs at least 22 columns.
         MemValue = Memory(0, KeyIdChainLow)
         ' MemValue is an Integer, so Case "00" is converted and matches 0. A value not listed
-        ' leaves behfreq unchanged. That means it keeps the shift from the previous band, or 0 for
+        ' leaves FreqSliderPos unchanged. That means it keeps the shift from the previous band, or 0 for
         ' the first band.
         Select Case MemValue
             Case "00"
-                behfreq = -50
+                FreqSliderPos = -50
             Case 100
-                behfreq = -42
+                FreqSliderPos = -42
             Case 200
-                behfreq = -26
+                FreqSliderPos = -26
             Case 300
-                behfreq = -12
+                FreqSliderPos = -12
             Case 400
-                behfreq = 1
+                FreqSliderPos = 1
             Case 500
-                behfreq = 15
+                FreqSliderPos = 15
             Case 600
-                behfreq = 29
+                FreqSliderPos = 29
             Case 700
-                behfreq = 43
+                FreqSliderPos = 43
         End Select
         ' j stands in for the offset of 50 used by the low band on the large graph.
-        List(0).X = behfreq + j
+        List(0).X = FreqSliderPos + j
         ' Stored Q is scaled by 5 to match the slider's Q units on the large graph.
-        List(1).X = behfreq + j - 25 + Memory(0, KeyIdChainQlow) * 5 + j
-        List(2).X = behfreq + j * 2 + j
-        List(3).X = behfreq + j * 2 + j + 25 - Memory(0, KeyIdChainQlow) * 5 + j
-        List(4).X = behfreq + j * 4 + j
+        List(1).X = FreqSliderPos + j - 25 + Memory(0, KeyIdChainQlow) * 5 + j
+        List(2).X = FreqSliderPos + j * 2 + j
+        List(3).X = FreqSliderPos + j * 2 + j + 25 - Memory(0, KeyIdChainQlow) * 5 + j
+        List(4).X = FreqSliderPos + j * 4 + j
         List(0).Y = 0
         ' Stored gain is scaled by 20. For example, a stored 3 gives a peak of 60 and shoulders of
         ' 15.
@@ -335,32 +335,32 @@ Partial Public Class MainForm
         MemValue = Memory(0, KeyIdChainMid)
         Select Case MemValue
             Case "00"
-                behfreq = -50
+                FreqSliderPos = -50
             Case 700
-                behfreq = -43
+                FreqSliderPos = -43
             Case 800
-                behfreq = -33
+                FreqSliderPos = -33
             Case 900
-                behfreq = -22
+                FreqSliderPos = -22
             Case 1000
-                behfreq = -10
+                FreqSliderPos = -10
             Case 1100
-                behfreq = 0
+                FreqSliderPos = 0
             Case 1200
-                behfreq = 10
+                FreqSliderPos = 10
             Case 1300
-                behfreq = 22
+                FreqSliderPos = 22
             Case 1400
-                behfreq = 33
+                FreqSliderPos = 33
             Case 1500
-                behfreq = 43
+                FreqSliderPos = 43
         End Select
         ' The mid band uses offset 150, the same as on the large graph.
-        List(0).X = behfreq + 150
-        List(1).X = behfreq + j - 25 + Memory(0, KeyIdChainQMid) * 5 + 150
-        List(2).X = behfreq + j * 2 + 150
-        List(3).X = behfreq + j * 2 + j + 25 - Memory(0, KeyIdChainQMid) * 5 + 150
-        List(4).X = behfreq + j * 4 + 150
+        List(0).X = FreqSliderPos + 150
+        List(1).X = FreqSliderPos + j - 25 + Memory(0, KeyIdChainQMid) * 5 + 150
+        List(2).X = FreqSliderPos + j * 2 + 150
+        List(3).X = FreqSliderPos + j * 2 + j + 25 - Memory(0, KeyIdChainQMid) * 5 + 150
+        List(4).X = FreqSliderPos + j * 4 + 150
         List(0).Y = 0
         List(1).Y = Memory(0, KeyIdChainGainMid) * 20 * 0.25
         List(2).Y = Memory(0, KeyIdChainGainMid) * 20
@@ -372,51 +372,51 @@ Partial Public Class MainForm
         MemValue = Memory(0, KeyIdChainHigh)
         Select Case MemValue
             Case "00"
-                behfreq = -50
+                FreqSliderPos = -50
 
             Case 1500
-                behfreq = -48
+                FreqSliderPos = -48
             Case 1600
-                behfreq = -43
+                FreqSliderPos = -43
             Case 1700
-                behfreq = -38
+                FreqSliderPos = -38
             Case 1800
-                behfreq = -32
+                FreqSliderPos = -32
             Case 1900
-                behfreq = -27
+                FreqSliderPos = -27
             Case 2000
-                behfreq = -21
+                FreqSliderPos = -21
             Case 2100
-                behfreq = -15
+                FreqSliderPos = -15
             Case 2200
-                behfreq = -10
+                FreqSliderPos = -10
             Case 2300
-                behfreq = -4
+                FreqSliderPos = -4
             Case 2400
-                behfreq = 1
+                FreqSliderPos = 1
             Case 2500
-                behfreq = 7
+                FreqSliderPos = 7
             Case 2600
-                behfreq = 13
+                FreqSliderPos = 13
             Case 2700
-                behfreq = 18
+                FreqSliderPos = 18
             Case 2800
-                behfreq = 24
+                FreqSliderPos = 24
             Case 2900
-                behfreq = 30
+                FreqSliderPos = 30
             Case 3000
-                behfreq = 36
+                FreqSliderPos = 36
             Case 3100
-                behfreq = 42
+                FreqSliderPos = 42
             Case 3200
-                behfreq = 48
+                FreqSliderPos = 48
         End Select
         ' The high band uses offset 250, the same as on the large graph.
-        List(0).X = behfreq + 250
-        List(1).X = behfreq + j - 25 + Memory(0, KeyIdChainQHigh) * 5 + 250
-        List(2).X = behfreq + j * 2 + 250
-        List(3).X = behfreq + j * 2 + j + 25 - Memory(0, KeyIdChainQHigh) * 5 + 250
-        List(4).X = behfreq + j * 4 + 250
+        List(0).X = FreqSliderPos + 250
+        List(1).X = FreqSliderPos + j - 25 + Memory(0, KeyIdChainQHigh) * 5 + 250
+        List(2).X = FreqSliderPos + j * 2 + 250
+        List(3).X = FreqSliderPos + j * 2 + j + 25 - Memory(0, KeyIdChainQHigh) * 5 + 250
+        List(4).X = FreqSliderPos + j * 4 + 250
         List(0).Y = 0
         List(1).Y = Memory(0, KeyIdChainGainHigh) * 20 * 0.25
         List(2).Y = Memory(0, KeyIdChainGainHigh) * 20

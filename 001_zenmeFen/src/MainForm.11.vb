@@ -25,13 +25,13 @@ Partial Public Class MainForm
     Private MyPassBand As Byte
 
     ''' <summary>
-    ''' Sends the stored Mic or Proc settings from row 0 of Memory. Columns In1+1 to In1+3 hold the
-    ''' low, mid and high frequency, In1+4 to In1+6 the gain, and In1+7 to In1+9 the bandwidth. In1
+    ''' Sends the stored Mic or Proc settings from row 0 of Memory. Columns ColumnOffset+1 to ColumnOffset+3 hold the
+    ''' low, mid and high frequency, ColumnOffset+4 to ColumnOffset+6 the gain, and ColumnOffset+7 to ColumnOffset+9 the bandwidth. ColumnOffset
     ''' is 0 for Mic and 12 for Proc, so any other type sends the Mic columns without changing the
     ''' prefixes.
     ''' </summary>
     Private Sub SendArrayToRtx(ByVal type As String)
-        Dim In1 As Byte
+        Dim ColumnOffset As Byte
         Dim It As Byte
         Dim EqToSend() As String
         Dim ToggleMicEnable As Boolean = False
@@ -39,7 +39,7 @@ Partial Public Class MainForm
 
         ' SET THE CAT CONSTANT PARAMETERS FOR SELECTED EQ TYPE
         If type = "Mic" Then
-            In1 = 0
+            ColumnOffset = 0
             ' While the processor equalizer is engaged, the CAT prefixes are switched to the Equ
             ' set for this send, and ToggleProcEnable switches them back to the Proc set at the
             ' end. An unlisted CurrentRtx leaves the prefixes as they are.
@@ -55,7 +55,7 @@ Partial Public Class MainForm
             End If
         End If
         If type = "Proc" Then
-            In1 = 12
+            ColumnOffset = 12
             ' This mirrors the Mic case: the prefixes switch to the Proc set, and ToggleMicEnable
             ' puts the Equ set back after sending.
             If (MicEqualizerEngage.Checked) Then
@@ -77,7 +77,7 @@ Partial Public Class MainForm
 
         ' The low frequency is coded by 100 steps, so 100 gives "01" and 700 gives "07". Any other
         ' value sends "00".
-        Select Case Memory(0, In1 + 1)
+        Select Case Memory(0, ColumnOffset + 1)
             Case 100 : EqToSend(1) = CatFreqLow + "01"
             Case 200 : EqToSend(1) = CatFreqLow + "02"
             Case 300 : EqToSend(1) = CatFreqLow + "03"
@@ -88,7 +88,7 @@ Partial Public Class MainForm
             Case Else : EqToSend(1) = CatFreqLow + "00"
         End Select
 
-        EqToSend(0) = Memory(0, In1 + 4)
+        EqToSend(0) = Memory(0, ColumnOffset + 4)
 
         ' The gain becomes a signed two-digit field: 10 gives "+10", 5 gives "+05", -3 gives
         ' "-03", and -15 is sent as it is. Values above 10 or below -20 send "+00".
@@ -102,17 +102,17 @@ Partial Public Class MainForm
 
 
         ' The bandwidth is padded to two digits, so 3 gives "03". Only 10 is sent without the pad.
-        If Memory(0, In1 + 7) = "10" Then
+        If Memory(0, ColumnOffset + 7) = "10" Then
             EqToSend(3) = CatBndwLow + "10" 'W
         Else
-            EqToSend(3) = CatBndwLow + "0" & Memory(0, In1 + 7) 'W
+            EqToSend(3) = CatBndwLow + "0" & Memory(0, ColumnOffset + 7) 'W
         End If
 
         EqToSend(0) = ""
 
         ' The mid frequency 700 gives "01", up to 1500 giving "09". 700 and 1500 also appear in
         ' the low and high tables, and each table codes them on its own.
-        Select Case Memory(0, In1 + 2)
+        Select Case Memory(0, ColumnOffset + 2)
             Case 700 : EqToSend(4) = CatFreqMid + "01"
             Case 800 : EqToSend(4) = CatFreqMid + "02"
             Case 900 : EqToSend(4) = CatFreqMid + "03"
@@ -125,7 +125,7 @@ Partial Public Class MainForm
             Case Else : EqToSend(4) = CatFreqMid + "00"
         End Select
 
-        EqToSend(0) = Memory(0, In1 + 5)
+        EqToSend(0) = Memory(0, ColumnOffset + 5)
 
         Select Case Val(EqToSend(0))
             Case 10 : EqToSend(5) = CatGainMid + "+10"
@@ -136,17 +136,17 @@ Partial Public Class MainForm
         End Select
 
 
-        If Memory(0, In1 + 8) = "10" Then
+        If Memory(0, ColumnOffset + 8) = "10" Then
             EqToSend(6) = CatBndwMid + "10" 'W
         Else
-            EqToSend(6) = CatBndwMid + "0" & Memory(0, In1 + 8) 'W
+            EqToSend(6) = CatBndwMid + "0" & Memory(0, ColumnOffset + 8) 'W
         End If
 
         EqToSend(0) = ""
 
         ' The high frequency code is (value - 1400) / 100, so 1500 gives "01" and 2400 gives "10".
         ' Values outside 1500 to 3200 send "00".
-        Select Case Memory(0, In1 + 3)
+        Select Case Memory(0, ColumnOffset + 3)
             Case 1500 : EqToSend(7) = CatFreqHig + "01"
             Case 1600 : EqToSend(7) = CatFreqHig + "02"
             Case 1700 : EqToSend(7) = CatFreqHig + "03"
@@ -167,7 +167,7 @@ Partial Public Class MainForm
             Case 3200 : EqToSend(7) = CatFreqHig + "18"
             Case Else : EqToSend(7) = CatFreqHig + "00"
         End Select
-        EqToSend(0) = Memory(0, In1 + 6)
+        EqToSend(0) = Memory(0, ColumnOffset + 6)
 
         Select Case Val(EqToSend(0))
             Case 10 : EqToSend(8) = CatGainHig + "+10"
@@ -178,10 +178,10 @@ Partial Public Class MainForm
         End Select
 
 
-        If Memory(0, In1 + 9) = "10" Then
+        If Memory(0, ColumnOffset + 9) = "10" Then
             EqToSend(9) = CatBndwHig + "10" 'W
         Else
-            EqToSend(9) = CatBndwHig + "0" & Memory(0, In1 + 9) 'W
+            EqToSend(9) = CatBndwHig + "0" & Memory(0, ColumnOffset + 9) 'W
         End If
 
         ' The pause spaces out the commands to the transceiver. WriteLine adds the port's NewLine

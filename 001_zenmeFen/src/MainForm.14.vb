@@ -59,9 +59,9 @@ Partial Public Class MainForm
         LogRichTextBox.AppendText("Checking TTS" & ControlChars.CrLf)
         ' Empty strings place no filter on required or optional attributes, so every installed
         ' voice is listed. GetDescription(0) uses the default language.
-        For Each australianVoice As ISpeechObjectToken In vox.GetVoices("", "") 'Enum voices in vox.GetVoices().
-            VoxOptions.Items.Add(australianVoice.GetDescription(0)) 'Add description to the voices list in vox
-        Next australianVoice
+        For Each VoiceToken As ISpeechObjectToken In vox.GetVoices("", "") 'Enum voices in vox.GetVoices().
+            VoxOptions.Items.Add(VoiceToken.GetDescription(0)) 'Add description to the voices list in vox
+        Next VoiceToken
         ' At least one voice must be installed; with an empty list, index 0 is out of range.
         VoxOptions.SelectedIndex = 0
         '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''C2DPushGraph UI add line control initialization

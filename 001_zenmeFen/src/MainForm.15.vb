@@ -34,7 +34,7 @@ Partial Public Class MainForm
 		band20low = "14000"
 		band20high = "14350"
 		band17low = "18068"
-		band170high = "18168"
+		Band17high = "18168"
 		band15low = "21000" 'khz min edge of band
 		band15high = "21450"
 		band12low = "24890"
@@ -65,7 +65,7 @@ Partial Public Class MainForm
 		band20low = "14000"
 		band20high = "14350"
 		band17low = "18068"
-		band170high = "18168"
+		Band17high = "18168"
 		band15low = "21000" 'khz min edge of band
 		band15high = "21450"
 		band12low = "24890"
@@ -94,7 +94,7 @@ Partial Public Class MainForm
 		band20low = "14000"
 		band20high = "14350"
 		band17low = "18068"
-		band170high = "18168"
+		Band17high = "18168"
 		band15low = "21000" 'khz min edge of band
 		band15high = "21450"
 		band12low = "24890"

@@ -11,9 +11,9 @@ Partial Public Class MainForm
     Sub PresetTab10mFm()
 
         Dim ReceiveOut As String
-        Dim CPUSHFH10 As String
-        Dim CPUSHFH50 As String
-        Dim CPUFMMICOut As String
+        Dim RtxShift28Out As String
+        Dim RtxShift50Out As String
+        Dim RtxFmMicGainOut As String
 
         RS232.WriteLine("OS0")
         ReceiveOut = RS232.ReadLine()
@@ -32,26 +32,26 @@ Partial Public Class MainForm
         End If
 
         RS232.WriteLine(Cat28mhzShift)
-        CPUSHFH10 = RS232.ReadLine()
+        RtxShift28Out = RS232.ReadLine()
         ' The four digits are divided by 10 for the slider, for example "0060" gives 6. A half
         ' such as "0125" gives 12.5, which rounds to 12. A value outside the slider's range
         ' throws.
-        ShiftHzTrackBar.Value = Val(Mid$(CPUSHFH10, 6, 4)) / 10
+        ShiftHzTrackBar.Value = Val(Mid$(RtxShift28Out, 6, 4)) / 10
         ' The sign comes from NorShfCheckBox as it stands now, not from the radio's reply.
         If NorShfCheckBox.Checked = True Then
-            ShiftHzLabel.Text = "- " & Mid$(CPUSHFH10, 6, 4) & " KHz"
+            ShiftHzLabel.Text = "- " & Mid$(RtxShift28Out, 6, 4) & " KHz"
         Else
-            ShiftHzLabel.Text = "+ " & Mid$(CPUSHFH10, 6, 4) & " KHz"
+            ShiftHzLabel.Text = "+ " & Mid$(RtxShift28Out, 6, 4) & " KHz"
         End If
-        FmLabel3.Text = "OFFSET : " & Mid$(CPUSHFH10, 6, 4) & " KHz"
+        FmLabel3.Text = "OFFSET : " & Mid$(RtxShift28Out, 6, 4) & " KHz"
 
         RS232.WriteLine(Cat50mhzShift)
-        CPUSHFH50 = RS232.ReadLine()
-        SixShiftHzTrackBar.Value = Val(Mid$(CPUSHFH50, 6, 4)) / 10
+        RtxShift50Out = RS232.ReadLine()
+        SixShiftHzTrackBar.Value = Val(Mid$(RtxShift50Out, 6, 4)) / 10
         If NorShfCheckBox.Checked = True Then
-            SixShiftHzLabel.Text = "- " & Mid$(CPUSHFH50, 6, 4) & " KHz"
+            SixShiftHzLabel.Text = "- " & Mid$(RtxShift50Out, 6, 4) & " KHz"
         Else
-            SixShiftHzLabel.Text = "+ " & Mid$(CPUSHFH50, 6, 4) & " KHz"
+            SixShiftHzLabel.Text = "+ " & Mid$(RtxShift50Out, 6, 4) & " KHz"
         End If
 
         RS232.WriteLine("SQ0")
@@ -84,9 +84,9 @@ Partial Public Class MainForm
         End If
 
         RS232.WriteLine(CatFmMicGain)
-        CPUFMMICOut = RS232.ReadLine()
-        FmDevTrackBar.Value = Val(Mid$(CPUFMMICOut, 6, 4))
-        FmLabel7.Text = "DEV : " & Val(Mid$(CPUFMMICOut, 6, 4))
+        RtxFmMicGainOut = RS232.ReadLine()
+        FmDevTrackBar.Value = Val(Mid$(RtxFmMicGainOut, 6, 4))
+        FmLabel7.Text = "DEV : " & Val(Mid$(RtxFmMicGainOut, 6, 4))
 
     End Sub
 

@@ -15,7 +15,7 @@ Partial Public Class MainForm
     ' Second dimension is the text line number
 
     ''' <summary>
-    ''' Set to 1 to 5 by the Store buttons. StoreCwMemoryBank reads whatever bank this names.
+    ''' Set to 1 to 5 by the Store buttons. RecallCwMemoryBank reads whatever bank this names.
     ''' </summary>
     Dim CwBankInUse As Byte   ' Keep track of what data is loaded
     Dim CatBkinType As String    ' Stores the break in mode
@@ -49,7 +49,7 @@ Partial Public Class MainForm
     '----------------------------------------------------------------------
     ' Copies the stored text of the bank in use back into the message boxes
     '----------------------------------------------------------------------
-    Sub StoreCwMemoryBank()
+    Sub RecallCwMemoryBank()
         ' Copy contents of RAM into the textboxes
         CwMessage1.Text = CwMemoryBank(CwBankInUse, 1)
         ' This fails if CwBankInUse is outside the array's first dimension.

@@ -506,16 +506,16 @@ Partial Public Class MainForm
 		Thread.Sleep(2000)
 		RS232.WriteLine("TX1")
 		Thread.Sleep(1000)
-		Dim BwUp As Integer
-		Dim BwUpSelect As Integer
+		Dim SweepStart As Integer
+		Dim SweepEnd As Integer
 		Dim StrFreq As String
 
-		BwUp = BandLowerLimitSwr
-		BwUpSelect = BandHigerLimitSwr
+		SweepStart = BandLowerLimitSwr
+		SweepEnd = BandHigerLimitSwr
 		' Val(EncoderStep) / 10 is rounded to a whole Integer step, so "100" gives 10. A step that
 		' rounds to 0, such as from an empty or non-numeric EncoderStep, makes this loop never
 		' end.
-		For i As Integer = BwUp To BwUpSelect Step Val(EncoderStep) / 10
+		For i As Integer = SweepStart To SweepEnd Step Val(EncoderStep) / 10
 			If BKG_swr.CancellationPending Then Exit Sub
 
 			' Each meter query is sent twice and only the second reply is kept and plotted.

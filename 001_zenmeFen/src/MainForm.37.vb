@@ -369,12 +369,12 @@ Partial Public Class MainForm
         ' give the same width.
         Offset1 = Math.Abs(BwWidthTrackBar.Value - 1500)
         If CurrentRtx = "FT 950" Then
-            Dim QRM1 As Double
+            Dim WidthIndex As Double
             ' This radio uses 75-unit steps from 20 down to 0, e.g. value 1500 gives Offset1 0 and
             ' index 20 ("3000 Hz"), and value 750 gives index 10 ("1950 Hz"). Because of the Abs,
             ' an Offset1 past 1500 folds back into small indexes.
-            QRM1 = Math.Abs(Int(Offset1 / 75) - 20)
-            Select Case QRM1
+            WidthIndex = Math.Abs(Int(Offset1 / 75) - 20)
+            Select Case WidthIndex
                 Case 0
                     ' Index 0 blanks the label, which covers Offset1 from 1500 to 1574.
                     IFwidthValueLabel.Text = ""
@@ -419,7 +419,7 @@ Partial Public Class MainForm
                 Case 20
                     IFwidthValueLabel.Text = "3000 Hz"
             End Select
-            ' The index is recomputed with the same formula as QRM1. Both must change together or
+            ' The index is recomputed with the same formula as WidthIndex. Both must change together or
             ' the label and the command will disagree.
             Dim offsetF As Integer = Math.Abs(Int(Offset1 / 75) - 20)
             Dim OffsetF1 As String = offsetF
@@ -427,12 +427,12 @@ Partial Public Class MainForm
             If offsetF < 10 Then OffsetF1 = "0" & offsetF
             If IfNor.Checked = True Then RS232.WriteLine("SH0" & OffsetF1)
         Else
-            Dim QRM1 As Double
+            Dim WidthIndex As Double
             ' Other radios use 48-unit steps from 31 down, e.g. value 750 gives Offset1 750,
             ' Int(15.6) = 15 and index 16 ("2400 Hz"). Index 0 matches no Case, so the label keeps
             ' its previous text.
-            QRM1 = Math.Abs(Int(Offset1 / 48) - 31)
-            Select Case QRM1
+            WidthIndex = Math.Abs(Int(Offset1 / 48) - 31)
+            Select Case WidthIndex
                 Case 1
                     IFwidthValueLabel.Text = "200 Hz"
                 Case 2

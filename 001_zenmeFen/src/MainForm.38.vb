@@ -603,7 +603,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub MemoryChannel_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoryChannel.ValueChanged
-        Dim MSDtemp, VarStr As String
+        Dim ModeCode, VarStr As String
 
         ' Nothing compares equal to "" in VB, so this also returns before any radio is set, and no
         ' MR query is sent.
@@ -627,8 +627,8 @@ Partial Public Class MainForm
 
             ' Character 21 of the reply holds the mode code. A code outside 1-9 and A-C leaves the
             ' previous mode text on the label.
-            MSDtemp = Mid(VarStr, 21, 1)
-            Select Case MSDtemp
+            ModeCode = Mid(VarStr, 21, 1)
+            Select Case ModeCode
                 Case "1"
                     MemModeLabel.Text = "Lsb"
                 Case "2"

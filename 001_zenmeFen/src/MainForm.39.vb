@@ -13,7 +13,7 @@ Partial Public Class MainForm
     Dim Band20low As String
     Dim Band20high As String
     Dim Band17low As String
-    Dim Band170high As String
+    Dim Band17high As String
     Dim Band15low As String
     Dim Band15high As String
     Dim Band12low As String
@@ -152,8 +152,8 @@ Partial Public Class MainForm
       ByVal sender As Object, _
       ByVal e As System.EventArgs) Handles TimerDial.Tick
 
-        Dim MemchannelA As String
-        Dim MaxMemorychannelGroup As Integer
+        Dim RigReply As String
+        Dim FreqTensKhz As Integer
 
         ' The reads below block the UI thread. The timer stays off while they run so ticks cannot
         ' pile up. Polling resumes only when the last line is reached.
@@ -166,21 +166,21 @@ Partial Public Class MainForm
 
         'Main VfoDisplay To Set TrackBar and such
         RS232.WriteLine("FA")
-        MemchannelA = RS232.ReadLine()
+        RigReply = RS232.ReadLine()
         ' For a reply of FA14250000 this shows 14.250.00: positions 3-4, 5-7 and 8-9.
-        MainVfoDisplay.Text = Mid(MemchannelA, 3, 2) & "." & Mid(MemchannelA, 5, 3) & "." & Mid(MemchannelA, 8, 2)
+        MainVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
         MainVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
 
         'Sub VfoDisplay is set separately
         If (Not VfoAsliderButton.Checked And VfoBsliderButton.Checked) Then
             RS232.WriteLine("FB")
-            MemchannelA = RS232.ReadLine()
+            RigReply = RS232.ReadLine()
         End If
 
         'TuningTrackBar
-        MaxMemorychannelGroup = CInt(Mid(MemchannelA, 3, 4))
+        FreqTensKhz = CInt(Mid(RigReply, 3, 4))
 
-        Select Case MaxMemorychannelGroup
+        Select Case FreqTensKhz
             'Set and update TuneTrackbar 160 meter range
             Case 180 To 200
                 TuneTrackBar.Minimum = CInt(Val(Band160low))
@@ -204,7 +204,7 @@ Partial Public Class MainForm
                 'Set and update TuneTrackbar 17 meter range
             Case 1806 To 1816
                 TuneTrackBar.Minimum = CInt(Val(Band17low))
-                TuneTrackBar.Maximum = CInt(Val(Band170high))
+                TuneTrackBar.Maximum = CInt(Val(Band17high))
                 'Set and update TuneTrackbar 15 meter range
             Case 2100 To 2145
                 TuneTrackBar.Minimum = CInt(Val(Band15low))
@@ -227,23 +227,23 @@ Partial Public Class MainForm
                 TuneTrackBar.Maximum = CInt(Val(Band6high))
             Case Else
                 'Set TuneTrackBar dynamically based on 100 kHz interval
-                TuneTrackBar.Minimum = CInt(CDbl(Mid(MemchannelA, 3, 2)) * 1000)
-                TuneTrackBar.Maximum = CInt(CDbl(Mid(MemchannelA, 3, 2)) * 1000 + 1000)	  'Set TuneTrackBar's 100 kHz steps +
+                TuneTrackBar.Minimum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000)
+                TuneTrackBar.Maximum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000 + 1000)	  'Set TuneTrackBar's 100 kHz steps +
 
         End Select
 
         'Set TuneTrackbar value
-        TuneTrackBar.Value = CInt(Val(Mid(MemchannelA, 3, 5)))
+        TuneTrackBar.Value = CInt(Val(Mid(RigReply, 3, 5)))
         'Set TuningTrackbar value
-        TuningTrackBar.Value = CInt(Val(Mid(MemchannelA, 8, 2)))		'Set the VFO tuning rate level
+        TuningTrackBar.Value = CInt(Val(Mid(RigReply, 8, 2)))		'Set the VFO tuning rate level
 
         'Set correct current mode button
         RS232.WriteLine("MD0")
-        MemchannelA = RS232.ReadLine()
+        RigReply = RS232.ReadLine()
 
         ' Matching is exact, so a reply with extra characters checks no button and leaves the
         ' previous mode shown.
-        Select Case (MemchannelA)
+        Select Case (RigReply)
             Case "MD01"		'Lower Side
                 LSBbutton.Checked = True
             Case "MD02"		'Upper Side
@@ -272,19 +272,19 @@ Partial Public Class MainForm
 
         'Sub VfoDisplay Read
         RS232.WriteLine("FB")
-        MemchannelA = RS232.ReadLine()
-        SubVfoDisplay.Text = Mid(MemchannelA, 3, 2) & "." & Mid(MemchannelA, 5, 3) & "." & Mid(MemchannelA, 8, 2)
+        RigReply = RS232.ReadLine()
+        SubVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
         SubVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
 
         'Check on Is rig in transmit/receive (TX0; or TX1;)
         RS232.WriteLine("TX")
-        MemchannelA = RS232.ReadLine()
+        RigReply = RS232.ReadLine()
         'DialPttbutton
-        If (Mid(MemchannelA, 3, 1) = "0") Then
+        If (Mid(RigReply, 3, 1) = "0") Then
             'PTT not pressed
             RS232.WriteLine("RM1")
-            MemchannelA = RS232.ReadLine()
-            DialSmeter.Level = CInt(Val(Mid(MemchannelA, 4, 3)))
+            RigReply = RS232.ReadLine()
+            DialSmeter.Level = CInt(Val(Mid(RigReply, 4, 3)))
             MainVfoDisplay.ForeColor = SampleFontLabel.ForeColor
             DialPTTbutton.Checked = False
         Else
@@ -292,16 +292,16 @@ Partial Public Class MainForm
 
             If (CurrentRtx <> "FT 9000") Then
                 RS232.WriteLine("RM5")
-                MemchannelA = RS232.ReadLine()
-                DialSmeter.Level = CInt(Val(Mid(MemchannelA, 4, 3)))
+                RigReply = RS232.ReadLine()
+                DialSmeter.Level = CInt(Val(Mid(RigReply, 4, 3)))
                 MainVfoDisplay.ForeColor = Color.BlueViolet
                 DialPTTbutton.Checked = True
             Else
                 ' This command is one character longer than RM5, so its level starts at position 5
                 ' instead of 4. The value sits after the echoed command in the reply.
                 RS232.WriteLine("RM08")
-                MemchannelA = RS232.ReadLine()
-                DialSmeter.Level = CInt(Val(Mid(MemchannelA, 5, 3)))
+                RigReply = RS232.ReadLine()
+                DialSmeter.Level = CInt(Val(Mid(RigReply, 5, 3)))
                 MainVfoDisplay.ForeColor = Color.BlueViolet
                 DialPTTbutton.Checked = True
             End If

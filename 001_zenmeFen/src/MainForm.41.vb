@@ -446,11 +446,11 @@ Partial Public Class MainForm
 
     Private Sub MicGainCursor_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MicGainCursor.Scroll
         ' The gain is sent as three digits, so 7 becomes MG007.
-        Dim pippo = MicGainCursor.Value.ToString.PadLeft(3, "0"c)
+        Dim MicGainDigits = MicGainCursor.Value.ToString.PadLeft(3, "0"c)
 
         ' "/" is floating division and Int rounds down. Value 2 of Maximum 3 shows 66 %.
         MicLabel.Text = Int(MicGainCursor.Value / MicGainCursor.Maximum * 100) & " %"
-        RS232.WriteLine("MG" & pippo)
+        RS232.WriteLine("MG" & MicGainDigits)
         Memory(0, 10) = MicGainCursor.Value
 
     End Sub

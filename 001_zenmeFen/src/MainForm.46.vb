@@ -35,15 +35,15 @@ Partial Public Class MainForm
         attachmentFilePath = LogPath & attachmentFileName
 
         Try
-            Dim Change As New SendFileTo.MAPI
-            Change.AddAttachment(attachmentFilePath)
+            Dim Mail As New SendFileTo.MAPI
+            Mail.AddAttachment(attachmentFilePath)
             smailbodymsg = "HI ! Attached is the EQ settings from my " & CurrentRtx & ".  The file is named " & attachmentFileName & ".  If you would like to test these settings save the attached file to your pc. Open ZenmeFen and select the Utility tab. Go to Export in the Equalizer to Disk box and export/backup your EQ settings first.  Now click on Import and import the new EQ settings."
             smailbodymsg2 = "Ciao. Allego il file delle impostazioni dell'equalizzatore del mio " & CurrentRtx & ".  Il file si chiama " & attachmentFileName & ".  Se vuoi provarle, estrai l'allegato e salvalo sul tuo computer. Poi apri ZenmeFen e vai nella scheda Utility . Per prima cosa nel riquadro Equalizer to Disk clicca Export per salvare i tuoi setting. Poi clicca su Import e carica i nuovi setting dell'equalizzatore."
             endMessage = "If you do not have RENVOMEX Master Commander, You can download this free BETA utility looking at the following URL : http://www.radio-tools.example/ft2ksoftware.htm "
             endMessage2 = "Se non hai RENVOMEX Master Commander, puoi scaricare questa utility BETA gratuita guardando sul questa URL : http://station-blog.example/ "
 
             'Send email to recipients
-            Change.SendMailPopup("ZenmeFen equalizer preset", smailbodymsg & vbCrLf & vbCrLf & smailbodymsg2 & vbCrLf & vbCrLf & endMessage & vbCrLf & endMessage2)
+            Mail.SendMailPopup("ZenmeFen equalizer preset", smailbodymsg & vbCrLf & vbCrLf & smailbodymsg2 & vbCrLf & vbCrLf & endMessage & vbCrLf & endMessage2)
 
         Catch ex As Exception
             MsgBox("Error handling email send")

@@ -787,7 +787,7 @@ Partial Public Class MainForm
 				If RclCwBankSet.CheckedIndex = 0 Then
 					ReadCurrentRtxCwMessages()
 				Else
-					StoreCwMemoryBank()
+					RecallCwMemoryBank()
 				End If
 			End If
 		End If

@@ -190,11 +190,11 @@ Partial Public Class MainForm
         ' Slots 0 to 477 hold the header, 429 band entries and 48 replies read once.
         Dim MyDeviceOpcode(477) As String
         Dim Opcode(61) As String
-        Dim DefaultRxMode As String
+        Dim BandSelectCmd As String
         Dim CntMode As Byte
         Dim ModeList(13) As String
         Dim ModeSet As Byte
-        Dim MyMode As String
+        Dim BandMhz As String
 
         ' The fixed text before the radio name marks the file type; the radio name and save time
         ' follow it.
@@ -267,44 +267,44 @@ Partial Public Class MainForm
         Opcode(61) = "XT"   ' XT rit state ;XT0 off  XT1 on operation rit on/off
 
         RS232.WriteLine("FA")
-        MyMode = RS232.ReadLine
+        BandMhz = RS232.ReadLine
         ' The two characters after the "FA" echo pick the band stack to select after the readout;
         ' a reply "FA14..." gives "14" and so "BS05". Any unlisted or short reply falls through to
         ' "BS11".
-        MyMode = Mid(MyMode, 3, 2)
-        Select Case MyMode
+        BandMhz = Mid(BandMhz, 3, 2)
+        Select Case BandMhz
             Case "01"
-                DefaultRxMode = "BS00"
+                BandSelectCmd = "BS00"
             Case "03"
-                DefaultRxMode = "BS01"
+                BandSelectCmd = "BS01"
             Case "07"
-                DefaultRxMode = "BS03"
+                BandSelectCmd = "BS03"
             Case "10"
-                DefaultRxMode = "BS04"
+                BandSelectCmd = "BS04"
             Case "14"
-                DefaultRxMode = "BS05"
+                BandSelectCmd = "BS05"
             Case "18"
-                DefaultRxMode = "BS06"
+                BandSelectCmd = "BS06"
             Case "21"
-                DefaultRxMode = "BS07"
+                BandSelectCmd = "BS07"
             Case "24"
-                DefaultRxMode = "BS08"
+                BandSelectCmd = "BS08"
             Case "28"
-                DefaultRxMode = "BS09"
+                BandSelectCmd = "BS09"
             Case "29"
-                DefaultRxMode = "BS09"
+                BandSelectCmd = "BS09"
             Case "50"
-                DefaultRxMode = "BS10"
+                BandSelectCmd = "BS10"
             Case "51"
-                DefaultRxMode = "BS10"
+                BandSelectCmd = "BS10"
             Case "52"
-                DefaultRxMode = "BS10"
+                BandSelectCmd = "BS10"
             Case "53"
-                DefaultRxMode = "BS10"
+                BandSelectCmd = "BS10"
             Case "54"
-                DefaultRxMode = "BS10"
+                BandSelectCmd = "BS10"
             Case Else
-                DefaultRxMode = "BS11"
+                BandSelectCmd = "BS11"
         End Select
 
         ' The file layout depends on this count. Bands 0 to 11 without band 02 give 11 bands, each
@@ -346,8 +346,8 @@ Partial Public Class MainForm
 
         ' Sent after the readout so the radio ends on the band stack that matches the frequency
         ' read at the start.
-        RS232.WriteLine(DefaultRxMode)
-        RS232.WriteLine(DefaultRxMode)
+        RS232.WriteLine(BandSelectCmd)
+        RS232.WriteLine(BandSelectCmd)
         '****************************************
         Dim mFilePath As String
 
@@ -381,7 +381,7 @@ Partial Public Class MainForm
                 mStreamWriter.Write(vbCrLf)
                 StackProgressBar.Value = JJ
             Next
-            mStreamWriter.Write(DefaultRxMode)
+            mStreamWriter.Write(BandSelectCmd)
             mStreamWriter.Write(vbCrLf)
             mStreamWriter.Write("end")
             mStreamWriter.Write(vbCrLf)

@@ -14,7 +14,7 @@ Partial Public Class MainForm
         Dim outputhead As String
         Dim filename As String
         Dim tempbank As String
-        Dim tempkeyer As String
+        Dim BandSelectCmd As String
         Dim tempcommand(62) As String
         Dim tempmenu(SettingMaxMenu) As String
         Dim tempmemories(117) As String
@@ -180,37 +180,37 @@ Partial Public Class MainForm
         ' "BS05". "28" and "29" share BS09, "50" to "54" share BS10, and any other pair falls back
         ' to BS11. No pair gives BS02, matching the band loop that skips 2.
         If tempbank = "01" Then
-            tempkeyer = "BS00"
+            BandSelectCmd = "BS00"
         ElseIf tempbank = "03" Then
-            tempkeyer = "BS01"
+            BandSelectCmd = "BS01"
         ElseIf tempbank = "07" Then
-            tempkeyer = "BS03"
+            BandSelectCmd = "BS03"
         ElseIf tempbank = "10" Then
-            tempkeyer = "BS04"
+            BandSelectCmd = "BS04"
         ElseIf tempbank = "14" Then
-            tempkeyer = "BS05"
+            BandSelectCmd = "BS05"
         ElseIf tempbank = "18" Then
-            tempkeyer = "BS06"
+            BandSelectCmd = "BS06"
         ElseIf tempbank = "21" Then
-            tempkeyer = "BS07"
+            BandSelectCmd = "BS07"
         ElseIf tempbank = "24" Then
-            tempkeyer = "BS08"
+            BandSelectCmd = "BS08"
         ElseIf tempbank = "28" Then
-            tempkeyer = "BS09"
+            BandSelectCmd = "BS09"
         ElseIf tempbank = "29" Then
-            tempkeyer = "BS09"
+            BandSelectCmd = "BS09"
         ElseIf tempbank = "50" Then
-            tempkeyer = "BS10"
+            BandSelectCmd = "BS10"
         ElseIf tempbank = "51" Then
-            tempkeyer = "BS10"
+            BandSelectCmd = "BS10"
         ElseIf tempbank = "52" Then
-            tempkeyer = "BS10"
+            BandSelectCmd = "BS10"
         ElseIf tempbank = "53" Then
-            tempkeyer = "BS10"
+            BandSelectCmd = "BS10"
         ElseIf tempbank = "54" Then
-            tempkeyer = "BS10"
+            BandSelectCmd = "BS10"
         Else
-            tempkeyer = "BS11"
+            BandSelectCmd = "BS11"
         End If
 
         v = 1
@@ -264,7 +264,7 @@ Partial Public Class MainForm
 
         ' **** Subband select is the last parameter transmitted
         '   If it will be done earlier, it would overwrite the previous bank selection
-        RS232.WriteLine(tempkeyer)
+        RS232.WriteLine(BandSelectCmd)
         DelayTime(100)
 
         ' ***** Store the text file on disk
@@ -322,7 +322,7 @@ Partial Public Class MainForm
 
             ' **** Additional parameter add to backups
             '  to indicate sub band data
-            w.Write(tempkeyer)
+            w.Write(BandSelectCmd)
             ' The band select follows the setup lines and is the last value the restore reads; the
             ' "end" line is not read back.
             w.Write(vbNewLine)
@@ -351,7 +351,7 @@ Partial Public Class MainForm
 
         Dim filename As String
         Dim tempbank As String
-        Dim tempkeyer As String
+        Dim BandSelectCmd As String
         Dim tempmenu() As String
         Dim temprtxsetup() As String
         Dim templabels() As String
@@ -434,7 +434,7 @@ Partial Public Class MainForm
                 Next v
 
                 ' ***** read bandkeyer
-                tempkeyer = r.ReadLine
+                BandSelectCmd = r.ReadLine
                 r.Close()
                 ' ***** close file
 
@@ -576,7 +576,7 @@ Partial Public Class MainForm
                     Next p
 
                     ' ***** Restore rtx general Setup
-                    RS232.WriteLine(tempkeyer)
+                    RS232.WriteLine(BandSelectCmd)
 
                     ' The saved band select is sent after all band stacks and before the general
                     ' setup entries.
@@ -718,7 +718,7 @@ Partial Public Class MainForm
     ''' early and restores the radio.
     ''' </summary>
     Private Sub SpecialTune_Click(sender As Object, e As EventArgs) Handles SpecialTune.Click
-        Dim AntTuner As String = "PC255"
+        Dim TunePowerCmd As String = "PC255"
         If SpecialTune.Text = "Tune" Then
             RS232.WriteLine("FA")
             ' The FA, MD0 and PC replies are kept and later written back unchanged as commands, so
@@ -733,13 +733,13 @@ Partial Public Class MainForm
             ' Power defaults to PC255; a checked menu choice overrides it with PC064, PC127 or
             ' PC200.
             If KryptonContextMenuRadioButton1.Checked Then
-                AntTuner = "PC064"
+                TunePowerCmd = "PC064"
             End If
             If KryptonContextMenuRadioButton2.Checked Then
-                AntTuner = "PC127"
+                TunePowerCmd = "PC127"
             End If
             If KryptonContextMenuRadioButton3.Checked Then
-                AntTuner = "PC200"
+                TunePowerCmd = "PC200"
             End If
 
             ' When none of the duration options is checked, TimerTune keeps its previous interval.
@@ -753,7 +753,7 @@ Partial Public Class MainForm
                 TimerTune.Interval = 15000
             End If
 
-            RS232.WriteLine(AntTuner)
+            RS232.WriteLine(TunePowerCmd)
             ' The saved frequency reply is sent back before keying.
             RS232.WriteLine(FrequencyBeforeTune)
             RS232.WriteLine("TX1")

@@ -399,7 +399,7 @@ Partial Public Class MainForm
         Dim DS As New DataSet
         Dim DT As DataTable
         Dim DR As DataRow
-        Dim TITLE As String
+        Dim TABLE As String
         Dim HEADER As String
         Dim ROW As String
         Dim COL As String
@@ -409,7 +409,7 @@ Partial Public Class MainForm
 
         ' Set the RegEx string to get the contents
         ' of a Table
-        TITLE = "<table[^>]*>(.*?)</table>"
+        TABLE = "<table[^>]*>(.*?)</table>"
         ' Set the RegEx string to get the contents
         ' of a Header Row
         HEADER = "<th[^>]*>(.*?)</th>"
@@ -428,7 +428,7 @@ Partial Public Class MainForm
 
         ' Singleline lets a match span line breaks. The lazy (.*?) stops each match at the first
         ' closing tag.
-        Dim MyObjMatchCollection As MatchCollection = Regex.Matches(HTML, TITLE, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline)
+        Dim MyObjMatchCollection As MatchCollection = Regex.Matches(HTML, TABLE, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline)
         For Each MyObjMatch As Match In MyObjMatchCollection
             jj = 0
             HeaderCheck = False
@@ -447,7 +447,7 @@ Partial Public Class MainForm
             Else
                 ' When there are no headers, the column count is the number of <td> cells in the
                 ' table's first <tr>. Later rows with more cells than that do not fit.
-                For i As Integer = 1 To Regex.Matches(Regex.Matches(Regex.Matches(MyObjMatch.Value, TITLE, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Item(0).ToString, ROW, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Item(0).ToString, COL, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Count
+                For i As Integer = 1 To Regex.Matches(Regex.Matches(Regex.Matches(MyObjMatch.Value, TABLE, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Item(0).ToString, ROW, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Item(0).ToString, COL, RegexOptions.Singleline Or RegexOptions.IgnoreCase Or RegexOptions.Multiline).Count
                     ' No Header Columns Found - Generating Numbered Column Names
                     DT.Columns.Add("Column " & i)
                 Next

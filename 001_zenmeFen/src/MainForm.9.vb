@@ -208,45 +208,45 @@ Partial Public Class MainForm
                     LoadFt2kMenu()
                     ' PEP variants and the FT 9000 use a wider, asymmetric gain range (-425 to
                     ' 300) on both graphs. The others use ±225.
-                    Dim myPane50 As GraphPane = EqGraph.GraphPane
-                    myPane50.YAxis.Scale.Min = -225
-                    myPane50.YAxis.Scale.Max = 225
-                    Dim myPane500 As GraphPane = EqGraphSmall.GraphPane
-                    myPane500.YAxis.Scale.Min = -225
-                    myPane500.YAxis.Scale.Max = 225
+                    Dim EqPane As GraphPane = EqGraph.GraphPane
+                    EqPane.YAxis.Scale.Min = -225
+                    EqPane.YAxis.Scale.Max = 225
+                    Dim EqSmallPane As GraphPane = EqGraphSmall.GraphPane
+                    EqSmallPane.YAxis.Scale.Min = -225
+                    EqSmallPane.YAxis.Scale.Max = 225
 
 
                 Case "FT 2000 PEP", "FT 2000D PEP"
 
                     LoadFt2kPepMenu()
-                    Dim myPane50 As GraphPane = EqGraph.GraphPane
-                    myPane50.YAxis.Scale.Min = -425
-                    myPane50.YAxis.Scale.Max = 300
-                    Dim myPane500 As GraphPane = EqGraphSmall.GraphPane
-                    myPane500.YAxis.Scale.Min = -425
-                    myPane500.YAxis.Scale.Max = 300
+                    Dim EqPane As GraphPane = EqGraph.GraphPane
+                    EqPane.YAxis.Scale.Min = -425
+                    EqPane.YAxis.Scale.Max = 300
+                    Dim EqSmallPane As GraphPane = EqGraphSmall.GraphPane
+                    EqSmallPane.YAxis.Scale.Min = -425
+                    EqSmallPane.YAxis.Scale.Max = 300
 
 
                 Case "FT 9000"
 
                     LoadFt9kMenu()
-                    Dim myPane50 As GraphPane = EqGraph.GraphPane
-                    myPane50.YAxis.Scale.Min = -425
-                    myPane50.YAxis.Scale.Max = 300
-                    Dim myPane500 As GraphPane = EqGraphSmall.GraphPane
-                    myPane500.YAxis.Scale.Min = -425
-                    myPane500.YAxis.Scale.Max = 300
+                    Dim EqPane As GraphPane = EqGraph.GraphPane
+                    EqPane.YAxis.Scale.Min = -425
+                    EqPane.YAxis.Scale.Max = 300
+                    Dim EqSmallPane As GraphPane = EqGraphSmall.GraphPane
+                    EqSmallPane.YAxis.Scale.Min = -425
+                    EqSmallPane.YAxis.Scale.Max = 300
 
 
                 Case "FT 950"
 
                     LoadFt2kMenu()
-                    Dim myPane50 As GraphPane = EqGraph.GraphPane
-                    myPane50.YAxis.Scale.Min = -225
-                    myPane50.YAxis.Scale.Max = 225
-                    Dim myPane500 As GraphPane = EqGraphSmall.GraphPane
-                    myPane500.YAxis.Scale.Min = -225
-                    myPane500.YAxis.Scale.Max = 225
+                    Dim EqPane As GraphPane = EqGraph.GraphPane
+                    EqPane.YAxis.Scale.Min = -225
+                    EqPane.YAxis.Scale.Max = 225
+                    Dim EqSmallPane As GraphPane = EqGraphSmall.GraphPane
+                    EqSmallPane.YAxis.Scale.Min = -225
+                    EqSmallPane.YAxis.Scale.Max = 225
 
             End Select
 

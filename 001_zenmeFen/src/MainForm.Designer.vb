@@ -440,7 +440,7 @@ Partial Class MainForm
         Me.WeightLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.WeighthTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.WeightLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
-        Me.v = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
+        Me.QskLbl = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.QskTrackBar = New XComponent.SliderBar.MACTrackBar()
         Me.QskLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
         Me.CarrierLabel = New ComponentFactory.Krypton.Toolkit.KryptonLabel()
@@ -4589,7 +4589,7 @@ Partial Class MainForm
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeightLbl)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeighthTrackBar)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.WeightLabel)
-        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.v)
+        Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskLbl)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskTrackBar)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.QskLabel)
         Me.KeyerSettinGroupBox.Panel.Controls.Add(Me.CarrierLabel)
@@ -4619,12 +4619,12 @@ Partial Class MainForm
         Me.WeightLabel.Size = New System.Drawing.Size(45, 20)
         Me.WeightLabel.TabIndex = 2
         Me.WeightLabel.Text = "1:3.0"
-        'v
-        Me.v.Location = New System.Drawing.Point(4, 41)
-        Me.v.Name = "v"
-        Me.v.Size = New System.Drawing.Size(31, 20)
-        Me.v.TabIndex = 3
-        Me.v.Text = "QSK"
+        'QskLbl
+        Me.QskLbl.Location = New System.Drawing.Point(4, 41)
+        Me.QskLbl.Name = "QskLbl"
+        Me.QskLbl.Size = New System.Drawing.Size(31, 20)
+        Me.QskLbl.TabIndex = 3
+        Me.QskLbl.Text = "QSK"
         'QskTrackBar
         Me.QskTrackBar.Location = New System.Drawing.Point(89, 41)
         Me.QskTrackBar.Maximum = 3
