@@ -1061,7 +1061,7 @@ Partial Public Class MainForm
         PeakMsTrackBar.Value = My.Settings.PeakmsPreset
         ' The label shows the same preset number as the track bar.
         PeakMsLabel.Text = My.Settings.PeakmsPreset
-        '1.3	The main program control should access the Main graph box ComPort,
+        'The main program control should access the Main graph box ComPort,
         '	which has to be set up accessible for any MGF/MAX/AVG options if enabled by the User.
         '	This box should be active if the rig's S-meter function is enabled/on.
         '	If the box is not enabled and program is starting, user must set it on before activating the port.
@@ -1075,7 +1075,7 @@ Partial Public Class MainForm
             SunitsProgressBar.Visible = True
             SunitsValLabel.Visible = True
         End If
-        '1.4	The Sub graph box ComPort should be disabled as default.
+        'The Sub graph box ComPort should be disabled as default.
         '	It should be enabled as need, its default after activated is AVG0 with the sub graph settings too.
         '	User can freely toggle the button on or off if don't want recording for both s09 meter, gauge or any any others graph.
         '	Its a strongly encouraged to use RTS control to meet demand of the possibility for OEM dual meter graph strongly sucks.

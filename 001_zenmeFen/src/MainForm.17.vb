@@ -190,7 +190,7 @@ Partial Public Class MainForm
         ' Floating division, then truncation. For example, Value 37 with Maximum 100 shows "37 %".
         ProcLabel.Text = Int((ProcLevelCursor.Value / ProcLevelCursor.Maximum) * 100) & " %"
         ' The level is padded to three digits, e.g. 7 becomes "PL007".
-        RS232.WriteLine("PL" & MyString.ToString.PadLeft(3, "0"c))
+        RS232.WriteLine("PL" & MyString.PadLeft(3, "0"c))
         Memory(0, 11) = ProcLevelCursor.Value
     End Sub
 
@@ -252,7 +252,7 @@ Partial Public Class MainForm
         ' The display shows the slider value times 100. For example, 15 is shown as "1500" and
         ' sent as "CO0115".
         DisplayContourFreq.Text = CStr(TrackBarContourFreq.Value * 100)
-        RS232.WriteLine("CO01" & ContourFreq.ToString.PadLeft(2, "0"c))
+        RS232.WriteLine("CO01" & ContourFreq.PadLeft(2, "0"c))
 
         Call PlotMyContour()
     End Sub

@@ -92,7 +92,6 @@ Partial Public Class MainForm
 
 #Region " SCROLL "
 
-    'Menu_9_FTX1+2_Sub_(Dim_Ctl+Scope)+(Dim_Mode+Filter+Func)_Begin
     Private Sub DimDispTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DimDispTrackBar.Scroll
 
         Dim MM1 As String
@@ -152,7 +151,6 @@ Partial Public Class MainForm
         End Select
 
     End Sub
-    'Menu_9_FTX1+2_Sub_(Dim_Ctl+Scope)+(Dim_Mode+Filter+Func)_End
 
     Private Sub MonitorTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MonitorTrackBar.Scroll
 

@@ -197,7 +197,7 @@ Partial Public Class MainForm
             TextIn = Trim(Str(CwNumUpDown.Value))
             ' The number is padded to four digits, so 7 is sent as "0007". PadLeft never shortens,
             ' so values above 9999 are sent with more digits.
-            RS232.WriteLine(CatContestNum & TextIn.ToString.PadLeft(4, "0"))
+            RS232.WriteLine(CatContestNum & TextIn.PadLeft(4, "0"))
         End If
         TimerCw.Enabled = True
     End Sub

@@ -264,10 +264,7 @@ Public Sub ProcessRxLoad(ByVal Setting As Object)
         RS232.WriteLine(CatConGain & "+00")
         ' The fixed "06" must match the Q value of 6 set above.
         RS232.WriteLine(CatConBndw & "06")
-        Dim CATvalue As String
-        ' The shift goes out as "SH016".
-        CATvalue = 16
-        RS232.WriteLine("SH0" & CATvalue)
+        RS232.WriteLine("SH016")
     End Sub
 
 End Class

@@ -397,7 +397,7 @@ Partial Public Class MainForm
 		'Set wanted reading speed so that tts does not speak too fast or too slowly
 		vox.Rate = RateOfSpeech
 		' tts needs to be quieted due to cmd bug, and restored after first use
-		vox.Speak("".ToString, SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak)
+		vox.Speak("", SpeechVoiceSpeakFlags.SVSFPurgeBeforeSpeak)
 		' Any button text other than exactly "English" selects the Italian phrases.
 		If LanguageButton.Text = "English" Then
 			Try
@@ -424,9 +424,7 @@ Partial Public Class MainForm
 
 	Private Sub SayTest_Click_1(sender As [Object], e As EventArgs) Handles SayTestButton.Click
 		vox.Rate = RateOfSpeech 'loads last read value of rate of speech
-		Dim strUser As String = Environment.UserName.ToString
-
-		SayGreeting(strUser)
+		SayGreeting(Environment.UserName)
 	End Sub
 
 	Private Sub RateOfSpeechBar_ValueChanged(sender As Object, value As Decimal) Handles RateOfSpeechBar.ValueChanged

@@ -52,7 +52,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = Val(Mid(Band160high, 3, 3))
 		SwrBandLabel.Text = "1.8 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 
 	End Sub
 
@@ -69,7 +69,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = Val(Mid(Band80high, 3, 3))
 		SwrBandLabel.Text = "3.5 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton3.Click
@@ -85,7 +85,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = Val(Mid(Band40high, 3, 3))
 		SwrBandLabel.Text = "7.0 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton4.Click
@@ -103,7 +103,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 150
 		SwrBandLabel.Text = "10 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton5.Click
@@ -119,7 +119,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 350
 		SwrBandLabel.Text = "14 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton6.Click
@@ -135,7 +135,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 168
 		SwrBandLabel.Text = "18 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 
 	End Sub
 
@@ -152,7 +152,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 450
 		SwrBandLabel.Text = "21 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 
 	End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 990
 		SwrBandLabel.Text = "24 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton9.Click
@@ -185,7 +185,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 999
 		SwrBandLabel.Text = "28 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton10_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton10.Click
@@ -201,7 +201,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 500
 		SwrBandLabel.Text = "29 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton11_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton11.Click
@@ -217,7 +217,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 700
 		SwrBandLabel.Text = "29.5 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton12_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton12.Click
@@ -233,7 +233,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 999
 		SwrBandLabel.Text = "50 MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub SwrBandButton13_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SwrBandButton13.Click
@@ -252,7 +252,7 @@ Partial Public Class MainForm
 		BandHigerLimitSwr = 999
 		SwrBandLabel.Text = "Cust MHz"
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 	End Sub
 
 	Private Sub StopSwrButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles StopSwrButton.Click
@@ -263,7 +263,7 @@ Partial Public Class MainForm
 		RS232.WriteLine("TX0")
 		SwrButton.Enabled = True
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 
 	End Sub
 
@@ -279,7 +279,7 @@ Partial Public Class MainForm
 		' completed or was cancelled.
 		Me.ControlBox = True
 
-		GotoButtonPressed = False ' 2Modif
+		GotoButtonPressed = False
 
 
 	End Sub
@@ -361,7 +361,6 @@ Partial Public Class MainForm
 		SwrAtuButton.BackColor = Color.LightBlue
 	End Sub
 	Private Sub GotoStartButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GotoStartButton.Click
-		'2Modif
 		If GotoButtonPressed = False Then
 			StoreModeFreqFastStep()
 		End If
@@ -376,7 +375,6 @@ Partial Public Class MainForm
 	End Sub
 
 	Private Sub GotoEndButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GotoEndButton.Click
-		'2Modif
 		If GotoButtonPressed = False Then
 			StoreModeFreqFastStep()
 		End If

@@ -597,7 +597,7 @@ Partial Public Class MainForm
         ' the command pads it to four digits.
         DataVoxDel = (DataVoxDelayTrackBar.Value * 10)
         DataVoxDelayLabel.Text = DataVoxDelayTrackBar.Value * 10 & " ms"
-        RS232.WriteLine(CatDataVoxDel & (DataVoxDel.ToString.PadLeft(4, "0")))
+        RS232.WriteLine(CatDataVoxDel & (DataVoxDel.PadLeft(4, "0")))
     End Sub
 
     Private Sub DataVoxGainTrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataVoxGainTrackBar.Scroll

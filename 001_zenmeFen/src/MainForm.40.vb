@@ -424,24 +424,24 @@ Partial Public Class MainForm
         '###### SAVE ALL SETTINGS #####
         Dim SAVE_MY_HIS As New SaveFileDialog()
 
-        'Obj 2. suggest a starting file name
+        'suggest a starting file name
         filename = "ZenmeFen_Snapshot"
 
-        'Obj 3. restrict the type of file that can be selected
+        'restrict the type of file that can be selected
         SAVE_MY_HIS.Filter = "Snapshot file (*.txt)|*.txt|all files (*.*)|*.*"
         SAVE_MY_HIS.FilterIndex = 1
 
-        'Obj 4. suggest a file extention
+        'suggest a file extention
         SAVE_MY_HIS.AddExtension = True
         SAVE_MY_HIS.DefaultExt = "txt"
 
-        'Obj 5. suggest a starting file name
+        'suggest a starting file name
         SAVE_MY_HIS.FileName = filename
 
-        'Obj 6. suggest a title
+        'suggest a title
         SAVE_MY_HIS.Title = "Save RTX snapshot"
 
-        'Obj 7. restore the current directory before the dialog box was displayed
+        'restore the current directory before the dialog box was displayed
         SAVE_MY_HIS.RestoreDirectory = True
 
         ' The radio has already been queried at this point. Cancelling the dialog discards all 71
@@ -696,24 +696,24 @@ Partial Public Class MainForm
 
         Dim SAVE_MY_RX As New SaveFileDialog()
 
-        'Obj 2. suggest a starting file name
+        'suggest a starting file name
         filename = "RX_Setting"
 
-        'Obj 3. restrict the type of file that can be selected
+        'restrict the type of file that can be selected
         SAVE_MY_RX.Filter = "Rx setting file (*.txt)|*.txt|all files (*.*)|*.*"
         SAVE_MY_RX.FilterIndex = 1
 
-        'Obj 4. suggest a file extention
+        'suggest a file extention
         SAVE_MY_RX.AddExtension = True
         SAVE_MY_RX.DefaultExt = "txt"
 
-        'Obj 5. suggest a starting file name
+        'suggest a starting file name
         SAVE_MY_RX.FileName = filename
 
-        'Obj 6. suggest a title
+        'suggest a title
         SAVE_MY_RX.Title = "Save RX setting presets"
 
-        'Obj 7. restore the current directory before the dialog box was displayed
+        'restore the current directory before the dialog box was displayed
         SAVE_MY_RX.RestoreDirectory = True
 
         If SAVE_MY_RX.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -23,8 +23,6 @@ Imports C2DPushGraph
 Partial Public Class MainForm
 	Inherits KryptonForm
 
-#Region "MainForm Part #70"
-
 #Region "Procedures"
 
 #End Region
@@ -782,8 +780,8 @@ Partial Public Class MainForm
 				' CwBankInUse is set before either call, so both routines see the newly chosen
 				' bank.
 				CwBankInUse = CByte(RclCwBankSet.CheckedIndex)
-				' Bank 0 is loaded from the radio. Every other bank stores the current messages
-				' into that bank.
+				' Bank 0 is loaded from the radio. Every other bank is loaded into the message
+				' boxes.
 				If RclCwBankSet.CheckedIndex = 0 Then
 					ReadCurrentRtxCwMessages()
 				Else
@@ -933,7 +931,6 @@ Partial Public Class MainForm
 
 #End Region
 
-#End Region
 
 
 End Class

@@ -54,7 +54,7 @@ Partial Public Class MainForm
         End If
         ' On arrival the turn is stopped with RO0 and the port goes back to the periodic TimerRot
         ' poll.
-        If CInt(MySpeed) <= 1 Then
+        If MySpeed <= 1 Then
             RS232.WriteLine("RO0")
             TimerToPosition.Enabled = False
             TimerRot.Enabled = True
