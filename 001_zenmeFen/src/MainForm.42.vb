@@ -434,12 +434,10 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub VoxButton_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles VoxButton.CheckedChanged
-        Dim flag1 As Boolean = True
-        Dim flag2 As Boolean = VoxButton.Checked
-        If Not flag2 Then
-            RS232.WriteLine("VX0")
-        ElseIf flag2 = flag1 Then
+        If VoxButton.Checked Then
             RS232.WriteLine("VX1")
+        Else
+            RS232.WriteLine("VX0")
         End If
     End Sub
 
