@@ -14,7 +14,7 @@ mkdir -p "$ZENMEFEN_SPEECH_WAV_DIR"
 stubs/web/web.sh start
 stubs/printer/printer.sh
 stubs/browser/browser.sh
-install -D -m 644 "001_zenmeFen/src/Release notes.txt" "/ZenmeFen/Release notes.txt"
+install -D -m 644 "zenmeFen/src/Release notes.txt" "/ZenmeFen/Release notes.txt"
 trap '"$root"/stubs/radio/radio.sh stop; "$root"/stubs/web/web.sh stop' EXIT
 passed=0; failed=0; status=0
 for dll in tests/*/bin/Release/net48/*.Tests.dll; do

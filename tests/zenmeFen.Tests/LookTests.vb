@@ -97,7 +97,7 @@ Public Class LookTests
         ' The release notes shipped with the program open from its folder, where tests/run.sh installs them.
         Rig.ShowTab(f.UtilityTabPage)
         Dim notes = Rig.Opened(Sub() f.ReleaseNotesButton.PerformClick())
-        Assert.That(File.ReadAllText(notes), [Is].EqualTo(File.ReadAllText("001_zenmeFen/src/Release notes.txt")))
+        Assert.That(File.ReadAllText(notes), [Is].EqualTo(File.ReadAllText("zenmeFen/src/Release notes.txt")))
         ' The manual is a web page, handed to the default browser.
         Assert.That(Rig.Opened(Sub() f.PdfButton.PerformClick()), [Is].EqualTo("http://radio-station.example/master-commander/"))
         Assert.That(f.Visible)
@@ -118,7 +118,7 @@ Public Class LookTests
         Dim ft2000d = item(f.RtxList, 2), connect = Centre(f.A_Connect), reset = Centre(f.ResetMCbutton)
         Dim utility = f.A_TabControl.GetTabRect(f.A_TabControl.TabPages.IndexOf(f.UtilityTabPage))
         Dim utilityTab = f.A_TabControl.PointToScreen(utility.Location + New Size(utility.Width \ 2, utility.Height \ 2))
-        Dim start As New ProcessStartInfo("mono", """" & Path.GetFullPath("001_zenmeFen/src/bin/Release/net48/zenmeFen.exe") & """") With {.UseShellExecute = False}
+        Dim start As New ProcessStartInfo("mono", """" & Path.GetFullPath("zenmeFen/src/bin/Release/net48/zenmeFen.exe") & """") With {.UseShellExecute = False}
         For Each v In {"HOME", "XDG_DATA_HOME", "XDG_CONFIG_HOME"}
             start.EnvironmentVariables(v) = home
         Next
