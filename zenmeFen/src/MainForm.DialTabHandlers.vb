@@ -664,9 +664,8 @@ Partial Public Class MainForm
     'Write the current Receiver Image to the Memory slot selected by the Memory columns
     'The current VFO Mode and Freq is captured and written to the memory channel.
     Private Sub MemoryWriteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoryWriteButton.Click
-        Dim cmd, rcv, clrtmpTest As String
+        Dim cmd, rcv As String
 
-        clrtmpTest = ""
         'Query current image
         RS232.WriteLine("IF")
         'Read current image

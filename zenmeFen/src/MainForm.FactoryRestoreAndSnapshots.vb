@@ -744,7 +744,6 @@ Partial Public Class MainForm
         Dim filename As String
 
         Dim my_msg As New OpenFileDialog()
-        Dim strRxSetting(73) As String
 
         my_msg.Filter = "RX setting files (*.txt)|*.txt|All files (*.*)|*.*"
         my_msg.FilterIndex = 1

@@ -346,9 +346,6 @@ Partial Public Class MainForm
     ''' labels, band stacks and general setup back to the radio, waiting j ms after each write.
     ''' </summary>
     Private Sub FullRtxRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FullRtxRestore.Click
-        Dim menushow As Boolean = False
-        Dim dummy As Boolean = False
-
         Dim filename As String
         Dim tempbank As String
         Dim BandSelectCmd As String
