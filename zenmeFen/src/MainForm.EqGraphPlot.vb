@@ -38,8 +38,8 @@ Partial Public Class MainForm
         LogStringdata &= "Port Name   : " & RS232.PortName & vbCrLf
         LogStringdata &= "Is Open     : " & RS232.IsOpen & vbCrLf
         LogStringdata &= "Baud Rate   : " & RS232.BaudRate & vbCrLf
-        LogStringdata &= "Cts Holding : " & RS232.CtsHolding & vbCrLf
-        LogStringdata &= "Dsr Holding : " & RS232.DsrHolding & vbCrLf
+        LogStringdata &= "Cts Holding : " & If(RS232.IsOpen, RS232.CtsHolding.ToString, "n/a") & vbCrLf
+        LogStringdata &= "Dsr Holding : " & If(RS232.IsOpen, RS232.DsrHolding.ToString, "n/a") & vbCrLf
         LogStringdata &= "Handshake   : " & RS232.Handshake & vbCrLf
         LogStringdata &= "------------------------------------------------------------------------" + vbCrLf
         'List available serial ports
