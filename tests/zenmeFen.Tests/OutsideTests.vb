@@ -145,6 +145,12 @@ Public Class OutsideTests
             Assert.That(f.MoxRadioButton.Checked And Rig.Radio("TX") = "1")
             Press(Alt, AscW("L"))
             Assert.That(Rig.Radio("MD0"), [Is].EqualTo("1"))
+            ' An exit the user answers No to keeps the keys.
+            Dim confirm = f.ConfirmExit.Checked
+            f.ConfirmExit.Checked = True
+            Rig.Answer(DialogResult.No)
+            f.Close()
+            f.ConfirmExit.Checked = confirm
             Press(Ctrl, AscW("M"))
             Assert.That(f.MoxRadioButton.Checked Or Rig.Radio("TX") <> "0", [Is].False)
         Finally

@@ -13,29 +13,6 @@ Partial Public Class MainForm
     Dim PostCatParameters As Byte
 
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Releases the hotkeys with ids 1 to 20 held by this window handle.
-        UnregisterHotKey(Me.Handle, 1)
-        UnregisterHotKey(Me.Handle, 2)
-        UnregisterHotKey(Me.Handle, 3)
-        UnregisterHotKey(Me.Handle, 4)
-        UnregisterHotKey(Me.Handle, 5)
-        UnregisterHotKey(Me.Handle, 6)
-        UnregisterHotKey(Me.Handle, 7)
-        UnregisterHotKey(Me.Handle, 8)
-        UnregisterHotKey(Me.Handle, 9)
-
-        UnregisterHotKey(Me.Handle, MYKEYID10)
-        UnregisterHotKey(Me.Handle, MYKEYID11)
-        UnregisterHotKey(Me.Handle, MYKEYID12)
-        UnregisterHotKey(Me.Handle, MYKEYID13)
-        UnregisterHotKey(Me.Handle, MYKEYID14)
-        UnregisterHotKey(Me.Handle, MYKEYID15)
-        UnregisterHotKey(Me.Handle, MYKEYID16)
-        UnregisterHotKey(Me.Handle, MYKEYID17)
-        UnregisterHotKey(Me.Handle, MYKEYID18)
-        UnregisterHotKey(Me.Handle, MYKEYID19)
-        UnregisterHotKey(Me.Handle, MYKEYID20)
-
         ' Both branches run the same shutdown sequence. The only difference is the Yes/No prompt,
         ' where No cancels the close.
         If ConfirmExit.Checked = True Then
@@ -58,6 +35,31 @@ Partial Public Class MainForm
             SafeSettingReload()
             PowerDownProcess()
         End If
+
+        If e.Cancel = False Then
+            ' Releases the hotkeys with ids 1 to 20 held by this window handle.
+            UnregisterHotKey(Me.Handle, 1)
+            UnregisterHotKey(Me.Handle, 2)
+            UnregisterHotKey(Me.Handle, 3)
+            UnregisterHotKey(Me.Handle, 4)
+            UnregisterHotKey(Me.Handle, 5)
+            UnregisterHotKey(Me.Handle, 6)
+            UnregisterHotKey(Me.Handle, 7)
+            UnregisterHotKey(Me.Handle, 8)
+            UnregisterHotKey(Me.Handle, 9)
+
+            UnregisterHotKey(Me.Handle, MYKEYID10)
+            UnregisterHotKey(Me.Handle, MYKEYID11)
+            UnregisterHotKey(Me.Handle, MYKEYID12)
+            UnregisterHotKey(Me.Handle, MYKEYID13)
+            UnregisterHotKey(Me.Handle, MYKEYID14)
+            UnregisterHotKey(Me.Handle, MYKEYID15)
+            UnregisterHotKey(Me.Handle, MYKEYID16)
+            UnregisterHotKey(Me.Handle, MYKEYID17)
+            UnregisterHotKey(Me.Handle, MYKEYID18)
+            UnregisterHotKey(Me.Handle, MYKEYID19)
+            UnregisterHotKey(Me.Handle, MYKEYID20)
+        End If
     End Sub
 
     ''' <summary>
@@ -73,7 +75,7 @@ Partial Public Class MainForm
     End Sub
 
     Sub PowerDownProcess()
-        If My.Settings.PowerDownPreset = True Then
+        If My.Settings.PowerDownPreset = True AndAlso A_Connect.Visible = False Then
             ' Pending bytes in both directions are dropped, so nothing queued earlier is sent or
             ' read together with the shutdown commands.
             RS232.DiscardInBuffer()
@@ -101,9 +103,10 @@ Partial Public Class MainForm
     Sub SafeSettingReload()
 
 
-        If My.Settings.SafeSettingPreset = True Then
-            ' This is asked only when SafeSettingPreset is set. No skips the replay and sends
-            ' nothing. ApplicationStartTime appears only in the prompt text.
+        If My.Settings.SafeSettingPreset = True AndAlso A_Connect.Visible = False Then
+            ' This is asked only when SafeSettingPreset is set and the radio is connected. No
+            ' skips the replay and sends nothing. ApplicationStartTime appears only in the prompt
+            ' text.
             If MsgBox("Warning : Safe Setting stored. Do you want to reload the RTX setting of " + ApplicationStartTime, MsgBoxStyle.YesNo, "Reload setting") = MsgBoxResult.Yes Then
                 PleaseWaitForm.ReloadingLabel.Text = "Reloading RTX setting of " + ApplicationStartTime
                 Me.Hide()
