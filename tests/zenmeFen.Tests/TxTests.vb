@@ -197,6 +197,10 @@ Public Class TxTests
     Public Sub EqPresetsGoToAFileAndComeBack()
         Dim f = Rig.Form, file = Path.Combine(Path.GetTempPath(), "zenmefen-eq-" & Guid.NewGuid().ToString("N") & ".txt")
         SaveBright()
+        ' The name goes out unquoted; its comma is read back as part of it.
+        f.UpDown1.Value = 9
+        f.MemoryNameTextBox.Text = "Bright,airy"
+        f.SaveButton.PerformClick()
         Rig.ShowTab(f.UtilityTabPage)
         Rig.Answer(file)
         f.ExportButton.PerformClick()
@@ -205,7 +209,7 @@ Public Class TxTests
         Assert.That(lines(0), Does.StartWith("#ZenmeFen 40,FreqL,"))
         Assert.That(lines.Length, [Is].EqualTo(41))
         Assert.That(lines(9), Does.StartWith("0,100,1300,3100,-10,2,10,1,10,3,"))
-        Assert.That(lines(9), Does.EndWith(",200,100,1,Bright"))
+        Assert.That(lines(9), Does.EndWith(",200,100,1,Bright,airy"))
 
         Rig.ShowTab(f.TxTabPage)
         Slide(f.TrackBarFreqLow, 30)
@@ -217,10 +221,10 @@ Public Class TxTests
         Rig.Answer(file)
         f.ImportButton.PerformClick()
         Rig.Pump(300)
-        Assert.That(Settings.Mem09, Does.StartWith("0,100,1300,3100,-10,2,10,1,10,3,200,100,1,").And.EndWith(",Bright"))
+        Assert.That(Settings.Mem09, Does.StartWith("0,100,1300,3100,-10,2,10,1,10,3,200,100,1,").And.EndWith(",Bright,airy"))
         Rig.ShowTab(f.TxTabPage)
         f.UpDown1.Value = 9
-        Assert.That(f.MemoryNameTextBox.Text, [Is].EqualTo("Bright"))
+        Assert.That(f.MemoryNameTextBox.Text, [Is].EqualTo("Bright,airy"))
         f.UpDown1.Value = 0
     End Sub
 

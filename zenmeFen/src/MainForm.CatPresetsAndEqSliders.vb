@@ -814,8 +814,8 @@ Partial Public Class MainForm
                     objWriter.Write(Memory(Index2, Index1))
                     objWriter.Write(",")
                 Next Index1
-                ' The name is written without quotes as the 23rd field. It reads back as one field
-                ' only while it holds no comma.
+                ' The name is written without quotes as the 23rd field. The import joins any
+                ' comma it holds back into the name.
                 objWriter.Write(MemoryName(Index2))
                 objWriter.Write(ControlChars.CrLf)
             Next Index2
@@ -874,7 +874,7 @@ Partial Public Class MainForm
                 fields = MyReader.ReadFields()
                 ' The first field of the first line is the format tag. The remaining header names
                 ' are read and dropped.
-                FileVersionString = fields.GetValue(0)
+                If fields IsNot Nothing Then FileVersionString = fields.GetValue(0)
                 If FileVersionString = "#ZenmeFen 40" Then
 
                     ' If the format version is correct
@@ -898,8 +898,12 @@ Partial Public Class MainForm
                             ReadColumnCount = 0
                             For Each line In fields
 
-                                CsvArray(ReadCount, ReadColumnCount) = line
-                                ReadColumnCount = ReadColumnCount + 1
+                                If ReadColumnCount <= 22 Then
+                                    CsvArray(ReadCount, ReadColumnCount) = line
+                                    ReadColumnCount = ReadColumnCount + 1
+                                Else
+                                    CsvArray(ReadCount, 22) = CsvArray(ReadCount, 22) & "," & line
+                                End If
 
                             Next
 
