@@ -89,6 +89,7 @@ Partial Public Class MainForm
         ' The reads below block on ReadLine. Stopping the timer keeps another tick from starting
         ' while a reply is still pending.
         TimerRx.Enabled = False
+        Try
         RS232.WriteLine("FA")
         Dim Tmp As String = RS232.ReadLine
         ' Mid$ is 1-based. For example, a reply of "FA014250000;" takes characters 3-4, 5-7 and
@@ -135,9 +136,13 @@ Partial Public Class MainForm
         Else
             CounterUpdateControls += 1
         End If
+        Catch ex As TimeoutException
+        Catch ex As IOException
+        Finally
         ' Polling only resumes while the form is enabled. A disabled form leaves the timer
         ' stopped.
         TimerRx.Enabled = Me.Enabled
+        End Try
     End Sub
 
     Private Sub HrdButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdButton.Click
@@ -160,7 +165,7 @@ Partial Public Class MainForm
         HrdSaveBox.RestoreDirectory = True
         If HrdSaveBox.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FileNameFromCN = HrdSaveBox.FileName
-            Dim objWriter As New System.IO.StreamWriter(FileNameFromCN)
+            Using objWriter As New System.IO.StreamWriter(FileNameFromCN)
             objWriter.Write("############################################################")
             objWriter.Write(ControlChars.CrLf)
             objWriter.Write("#")
@@ -603,6 +608,7 @@ Partial Public Class MainForm
             objWriter.Write("############################################################")
 
             objWriter.Close()
+            End Using
             ' The beep only sounds after the file has been written and closed.
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         End If
