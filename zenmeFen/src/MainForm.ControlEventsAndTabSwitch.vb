@@ -489,6 +489,7 @@ Partial Public Class MainForm
 
                 My.Computer.Audio.PlaySystemSound(Media.SystemSounds.Beep)
             Else
+                sr.Close()
                 MsgBox("Wrong source setting file")
             End If
             MenuProgressBar.Value = 0
@@ -596,6 +597,7 @@ Partial Public Class MainForm
                     Next
                 End If
             Else
+                sr.Close()
                 MsgBox("Wrong source setting file")
             End If
             ' VM is sent whenever a file was chosen, even if its header was rejected.
