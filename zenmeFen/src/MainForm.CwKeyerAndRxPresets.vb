@@ -137,7 +137,7 @@ Partial Public Class MainForm
         WeightLabel.Text = "1:" & (WeighthTrackBar.Value / 10)
         ' Test for wholenumber
         If WeighthTrackBar.Value = 30 Or WeighthTrackBar.Value = 40 Then
-            WeightLabel.Text = WeightLabel.Text & ",0"
+            WeightLabel.Text = WeightLabel.Text & System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "0"
         End If
     End Sub
 

@@ -336,10 +336,10 @@ Partial Public Class MainForm
         WeighthTrackBar.Value = Val(Mid(response, 6, 2))
         ' The weight is two digits in tenths, e.g. "35" gives 3.5 and the label "1:3.5". The
         ' Double is formatted in the current culture. Whole values 30 and 40 print as "1:3" and
-        ' "1:4", so ",0" is appended to keep one decimal.
+        ' "1:4", so the culture's decimal separator and "0" are appended to keep one decimal.
         WeightLabel.Text = "1:" & (WeighthTrackBar.Value / 10)
         If WeighthTrackBar.Value = 30 Or WeighthTrackBar.Value = 40 Then
-            WeightLabel.Text &= ",0"
+            WeightLabel.Text &= System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator & "0"
         End If
     End Sub
 
