@@ -265,7 +265,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
                          "Reg: the antenna is selected in accordance with the band stack"
         YAESUmenu(25).AvailableValue = "Band, Reg"
         YAESUmenu(25).FactoryPreset = "Band"
-        YAESUmenu(25).CatCmd = "024"
+        YAESUmenu(25).CatCmd = "025"
 
 
         YAESUmenu(26).Type = "GENERAL"
@@ -622,7 +622,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         YAESUmenu(63).Description = "Selects the time delay between when the PTT is keyed and the carrier is transmitted during QSK operation when using the internal keyer"
         YAESUmenu(63).AvailableValue = "15, 20, 25, 30 msec"
         YAESUmenu(63).FactoryPreset = "15 msec"
-        YAESUmenu(63).CatCmd = "064"
+        YAESUmenu(63).CatCmd = "063"
 
 
         ' ** MODE DATA **
@@ -706,7 +706,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
                          "UR: when this menu is set to Ur you may adjust the microphone gain using the front panel’s [MIC] knob."
         YAESUmenu(72).AvailableValue = "Ur, 0 ~ 100"
         YAESUmenu(72).FactoryPreset = "50"
-        YAESUmenu(72).CatCmd = "72"
+        YAESUmenu(72).CatCmd = "072"
 
 
         YAESUmenu(73).Type = "MODE FM"
@@ -788,7 +788,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         YAESUmenu(81).Description = "Selects the Mark tone for RTTY operation"
         YAESUmenu(81).AvailableValue = "1275, 2125 Hz"
         YAESUmenu(81).FactoryPreset = "2125 Hz"
-        YAESUmenu(81).CatCmd = "080"
+        YAESUmenu(81).CatCmd = "081"
 
         ' ** MODE SSB **
 
@@ -1173,7 +1173,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         YAESUmenu(127).Description = "Adjusts the equalizer gain of the mid range of the parametric microphone equalizer."
         YAESUmenu(127).AvailableValue = "–10 ~ +10"
         YAESUmenu(127).FactoryPreset = "+5"
-        YAESUmenu(127).CatCmd = "124"
+        YAESUmenu(127).CatCmd = "127"
 
         YAESUmenu(128).Type = "TX AUDIO"
         YAESUmenu(128).MenuItem = "Mic equalizer bandwidth middle range"
@@ -1190,7 +1190,7 @@ Partial Public Class MainForm : Inherits ComponentFactory.Krypton.Toolkit.Krypto
         ' 1500 to 3200 Hz in 100 Hz steps gives 18 frequencies, 19 settings with OFF.
         YAESUmenu(129).AvailableValue = "OFF/1500 ~ 3200 Hz (100 Hz/step)"
         YAESUmenu(129).FactoryPreset = "OFF"
-        YAESUmenu(129).CatCmd = "123"
+        YAESUmenu(129).CatCmd = "129"
 
         YAESUmenu(130).Type = "TX AUDIO"
         YAESUmenu(130).MenuItem = "Mic equalizer gain high range"
