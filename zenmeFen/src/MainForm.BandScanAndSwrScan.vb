@@ -144,8 +144,10 @@ Partial Public Class MainForm
 		Do
 			' The jump from 255 down to 0 just left of the range draws a vertical marker where
 			' each pass starts.
-			list.Add(BandLowerLimit - 1, 255) ' per codice breaktrough
-			list.Add(BandLowerLimit, 0)
+			Me.Invoke(New MethodInvoker(Sub()
+											list.Add(BandLowerLimit - 1, 255) ' per codice breaktrough
+											list.Add(BandLowerLimit, 0)
+										End Sub))
 			Dim SM_vfoa As Integer = BandLowerLimit
 			Dim StrFreq As String
 
@@ -156,7 +158,7 @@ Partial Public Class MainForm
 				' length.
 				StrFreq = i.ToString.PadLeft(5, "0"c)
 
-				If ScanA.Checked = True Then
+				If CBool(Me.Invoke(New Func(Of Boolean)(Function() ScanA.Checked))) = True Then
 					RS232.WriteLine("FA" & Band & StrFreq & "0")
 					RS232.WriteLine("SM0")
 				Else
@@ -169,21 +171,25 @@ Partial Public Class MainForm
 				' Chars 4–6 of the reply give the meter value: "SM0012" gives 12. The Byte
 				' conversion throws above 255, matching the 0–255 Y scale.
 				Dim Sm_val8 As Byte = Val(Mid(_sm, 4, 3))
-				list.Add(SM_vfoa, Sm_val8)
-				' Blind scan skips all redraws; fast scan still redraws but skips rescaling for
-				' each point.
-				If BlindScanButton.Checked = False Then
-					If FastScanButton.Checked = False Then BandGraphControl.AxisChange()
-					BandGraphControl.Invalidate()
-				End If
+				Me.Invoke(New MethodInvoker(Sub()
+												list.Add(SM_vfoa, Sm_val8)
+												' Blind scan skips all redraws; fast scan still redraws but skips rescaling for
+												' each point.
+												If BlindScanButton.Checked = False Then
+													If FastScanButton.Checked = False Then BandGraphControl.AxisChange()
+													BandGraphControl.Invalidate()
+												End If
+											End Sub))
 				SM_vfoa = SM_vfoa + BandSpeed
 			Next i
 			' Returning along zero to the lower limit closes the filled area and brings the trace
 			' back to the left edge for the next pass.
-			list.Add(BandHigerLimit, 0)
-			list.Add(BandLowerLimit, 0)
-			BandGraphControl.AxisChange()
-			BandGraphControl.Invalidate()
+			Me.Invoke(New MethodInvoker(Sub()
+											list.Add(BandHigerLimit, 0)
+											list.Add(BandLowerLimit, 0)
+											BandGraphControl.AxisChange()
+											BandGraphControl.Invalidate()
+										End Sub))
 		Loop While LoopButton.Checked = True
 		BandGraphControl.AxisChange()
 	End Sub
@@ -370,6 +376,10 @@ Partial Public Class MainForm
 	Private Sub SwrButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SwrButton.Click
 		' The sweep keys the transmitter, so it needs an explicit Yes.
 		If (MsgBox("Are you really sure of what are you doing ?", MsgBoxStyle.YesNo, " WARNING !!!") = MsgBoxResult.Yes) Then
+			If SwrCustomGroup.Enabled = True AndAlso Not (IsNumeric(CustSwrKhzStart.Text) AndAlso IsNumeric(CustSwrKhzStop.Text)) Then
+				MsgBox("Please enter numeric start and stop values.")
+				Exit Sub
+			End If
 			SwrButton.Enabled = False
 			SwrBandsGroupBox.Enabled = False
 			SwrSpeedGroupBox.Enabled = False
@@ -381,7 +391,7 @@ Partial Public Class MainForm
 			If SwrCustomGroup.Enabled = True Then
 				Band = CustSwrMhz.Text
 				' The start text gets two zeros appended for the FA command; the limits convert
-				' from the same text and throw if it is not numeric.
+				' from the same text, checked as numeric above.
 				BandStartScan = CustSwrKhzStart.Text & "00"
 				BandLowerLimitSwr = CustSwrKhzStart.Text
 				BandHigerLimitSwr = CustSwrKhzStop.Text
