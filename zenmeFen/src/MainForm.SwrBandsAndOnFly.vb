@@ -625,6 +625,7 @@ Partial Public Class MainForm
 		Dim g As Graphics = Me.CreateGraphics()
 
 		pane.FindNearestObject(p, g, objNearest, iNearest)
+		g.Dispose()
 
 		' If a curve was found, then highlight it
 		If TypeOf objNearest Is CurveItem Then
