@@ -57,7 +57,7 @@ Partial Public Class MainForm
                         QValue = Int((x1 - MouseQstart) / 4)
                         If FaderQstart + QValue > 50 Then TrackBarQlow.Value = 50
                         If FaderQstart + QValue < 5 Then TrackBarQlow.Value = 5
-                        If ((FaderQstart + QValue) > 5) And ((FaderQstart + QValue) < 50) Then TrackBarQlow.Value = FaderQstart + QValue
+                        If ((FaderQstart + QValue) >= 5) And ((FaderQstart + QValue) <= 50) Then TrackBarQlow.Value = FaderQstart + QValue
                         TrackBarQlow_Scroll(NoSender, e)
                     End If
                 End If
@@ -81,7 +81,7 @@ Partial Public Class MainForm
                         QValue = Int((x1 - MouseQstart) / 4)
                         If FaderQstart + QValue > 50 Then TrackBarQmid.Value = 50
                         If FaderQstart + QValue < 5 Then TrackBarQmid.Value = 5
-                        If ((FaderQstart + QValue) > 5) And ((FaderQstart + QValue) < 50) Then TrackBarQmid.Value = FaderQstart + QValue
+                        If ((FaderQstart + QValue) >= 5) And ((FaderQstart + QValue) <= 50) Then TrackBarQmid.Value = FaderQstart + QValue
                         TrackBarQmid_Scroll(NoSender, e)
                     End If
                 End If
@@ -104,7 +104,7 @@ Partial Public Class MainForm
                         QValue = Int((x1 - MouseQstart) / 4)
                         If FaderQstart + QValue > 50 Then TrackBarQhigh.Value = 50
                         If FaderQstart + QValue < 5 Then TrackBarQhigh.Value = 5
-                        If ((FaderQstart + QValue) > 5) And ((FaderQstart + QValue) < 50) Then TrackBarQhigh.Value = FaderQstart + QValue
+                        If ((FaderQstart + QValue) >= 5) And ((FaderQstart + QValue) <= 50) Then TrackBarQhigh.Value = FaderQstart + QValue
                         TrackBarQhigh_Scroll(NoSender, e)
                     End If
                 End If
