@@ -66,9 +66,13 @@ Public Class DialTests
             Click(b)
         Next
         Assert.That(Rig.Radio("FA"), [Is].EqualTo("07074000"))
-        Assert.That(f.DialFreqMaskedTextBox.Text, [Is].EqualTo("07074000"))
+        Assert.That(f.DialFreqMaskedTextBox.Text, [Is].EqualTo("0707400"))
         Rig.Pump(300)
         Assert.That(f.MainVfoDisplay.Text, [Is].EqualTo("07.074.00"))
+        ' The shown entry is a full one: the next digit starts a new entry.
+        Click(f.DialButton1)
+        Assert.That(f.DialFreqMaskedTextBox.Text, [Is].EqualTo("1"))
+        Click(f.DialButtonClr)
     End Sub
 
     <Test>
@@ -87,6 +91,10 @@ Public Class DialTests
             Click(b)
         Next
         Assert.That(Rig.Radio("FB"), [Is].EqualTo("21074500"))
+        For Each b In {f.DialButton5, f.DialButton3, f.DialButton0, f.DialButton0, f.DialButton0, f.DialButton0, f.DialButton0, f.DialButtonEnt}
+            Click(b)
+        Next
+        Assert.That(f.DialFreqMaskedTextBox.Text & Rig.Radio("FB"), [Is].EqualTo("21074500"))
         Assert.That(Rig.Radio("FA"), [Is].EqualTo("14250000"))
         Click(f.DialButtonA)
     End Sub

@@ -298,9 +298,9 @@ Partial Public Class MainForm
                 Mid(freq, 1, Len) = DialFreqMaskedTextBox.Text
                 ' Padded entries at or above 52000000 clear the box, and nothing is sent.
                 If Val(freq) < 52000000 Then
-                    ' The box is rewritten with the padded string so it shows exactly what was
-                    ' sent.
-                    DialFreqMaskedTextBox.Text = freq
+                    ' The box is rewritten with the first seven digits of the padded string, as a
+                    ' full seven-digit entry would show it.
+                    DialFreqMaskedTextBox.Text = freq.Substring(0, 7)
                     RS232.WriteLine(CAT & freq)
                 Else
                     DialFreqMaskedTextBox.Clear()
@@ -310,7 +310,11 @@ Partial Public Class MainForm
             Else
                 ' A full seven-digit entry gets one trailing zero, giving the same eight digits as
                 ' the padded path.
-                RS232.WriteLine(CAT & DialFreqMaskedTextBox.Text + "0")
+                If Val(DialFreqMaskedTextBox.Text + "0") < 52000000 Then
+                    RS232.WriteLine(CAT & DialFreqMaskedTextBox.Text + "0")
+                Else
+                    DialFreqMaskedTextBox.Clear()
+                End If
             End If
         Else
             Return
