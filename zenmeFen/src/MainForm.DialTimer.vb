@@ -156,8 +156,10 @@ Partial Public Class MainForm
         Dim FreqTensKhz As Integer
 
         ' The reads below block the UI thread. The timer stays off while they run so ticks cannot
-        ' pile up. Polling resumes only when the last line is reached.
+        ' pile up. A read that times out or a reply that is not numeric skips the rest of the tick,
+        ' and polling resumes when the handler ends.
         TimerDial.Enabled = False
+        Try
 
         ' Stale replies are dropped so each ReadLine below pairs with the command written just
         ' before it.
@@ -321,8 +323,12 @@ Partial Public Class MainForm
             DialRefresh = CByte(DialRefresh + 1)
         End If
 
-        'Last task in this mess is to enable the timer
-        TimerDial.Enabled = Me.Enabled
+        Catch ex As TimeoutException
+        Catch ex As InvalidCastException
+        Finally
+            'Last task in this mess is to enable the timer
+            TimerDial.Enabled = Me.Enabled
+        End Try
 
 
     End Sub
