@@ -343,14 +343,14 @@ Partial Public Class MainForm
     'CAT TERMINAL RECEIVE DATAS
     Public Sub updateTextBox()
         ' ReadExisting returns whatever is buffered, which may be only part of a reply. A line
-        ' break is added only after a chunk whose ";" is not its first character. A chunk that
-        ' starts with ";" gets no break.
+        ' break is added after any chunk that contains a ";", including one that starts with
+        ' it.
         Dim RxData As String
         RxData = RS232.ReadExisting
         RxTextBox.SelectionColor = Color.Blue
         RxTextBox.AppendText(RxData)
         RxTextBox.ScrollToCaret()
-        If RxData.IndexOf(";") > 0 Then
+        If RxData.IndexOf(";") >= 0 Then
             RxTextBox.AppendText(vbNewLine)
         End If
     End Sub
@@ -631,16 +631,19 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub APFbutton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles APFbutton.CheckedChanged
         RS232.WriteLine("MD0")
-        Dim mode As String = RS232.ReadLine()
-        If (Mid(mode, 4, 1) = "3" Or Mid(mode, 4, 1) = "7") Then
-            If APFbutton.Checked = True Then
-                ContourGroupBox.Enabled = False
-                RS232.WriteLine("CO0002")
-            Else
-                ContourGroupBox.Enabled = True
-                RS232.WriteLine("CO0000")
+        Try
+            Dim mode As String = RS232.ReadLine()
+            If (Mid(mode, 4, 1) = "3" Or Mid(mode, 4, 1) = "7") Then
+                If APFbutton.Checked = True Then
+                    ContourGroupBox.Enabled = False
+                    RS232.WriteLine("CO0002")
+                Else
+                    ContourGroupBox.Enabled = True
+                    RS232.WriteLine("CO0000")
+                End If
             End If
-        End If
+        Catch ex As Exception
+        End Try
     End Sub
 
     'AGC HANG 
