@@ -113,7 +113,6 @@ Partial Public Class MainForm
                 equMenu = 91
                 DspTxWhat = 64
         End Select
-        objWriter = New StreamWriter(FileName)
         ' The processor constants must be selected before ReadCurrentRtxProcEq, because the
         ' Display* boxes are read right after that call returns.
         Select Case CurrentRtx
@@ -179,6 +178,7 @@ Partial Public Class MainForm
         Memory(0, 9) = CInt(DisplayHighQ.Text)
 
 
+        objWriter = New StreamWriter(FileName)
         ' Entry 0 is the current radio setting; entries 1 to 40 are the stored memories, titled
         ' from MemoryName.
         For eqmemCache = 0 To 40
