@@ -70,6 +70,15 @@ Public Class ScopeTests
         MouseTo(f.BandGraphControl, 20000)
         Click(f.OnFlyLoadButton1)
         Assert.That({Rig.Radio("FA"), f.LoadVfoLabel.Text}, [Is].EqualTo({here.Replace(".", "") & "0", here}))
+        ' A custom band typed with one MHz digit is sent with two.
+        Click(f.ScanBandCust)
+        f.CustBandMhz.Text = "7"
+        f.CustBandKhzStart.Text = "000"
+        f.CustBandKhzStop.Text = "010"
+        m = Rig.Mark()
+        Sweep(f.BKG_bandscan, f.BandScopeStartButton)
+        Assert.That(Rig.Sent(m), Has.Some.StartsWith("FA07000000;") And Has.Some.StartsWith("FA07001000;") And Has.None.StartsWith("FA7"))
+        Click(f.ScanBand20)
         Click(f.OnFlyLoadButton0)
     End Sub
 

@@ -41,6 +41,10 @@ Partial Public Class MainForm
         Dim CurCmd As String
         Select Case BandScanSet.CheckedIndex
             Case 0
+                BandGraphControl.Enabled = False
+                BandGraphControl.GraphPane.CurveList.Clear()
+                BandGraphControl.Invalidate()
+                BandGraphControl.AxisChange()
                 Band = "01"
                 ' An ItuRegion outside 1 to 3 matches no case. The previous limits and label then
                 ' stay, and on this band no frequency command is sent.
@@ -451,7 +455,8 @@ Partial Public Class MainForm
                 BandGraphControl.Invalidate()
                 BandGraphControl.AxisChange()
 
-                Band = CustBandMhz.Text
+                ' Padded to two digits, as the band commands and the scan need: "7" becomes "07".
+                Band = CustBandMhz.Text.PadLeft(2, "0"c)
                 ' The custom fields are converted implicitly from text, so blank or non-numeric
                 ' text throws and nothing is sent. The limits are kHz times 100, in the same 10 Hz
                 ' units as the fixed bands: 810 kHz gives 81000.
@@ -460,9 +465,8 @@ Partial Public Class MainForm
                 If ScanA.Checked Then
                     BandSelLabel.Text = Band
                     KhzSelLabel.Text = "Custom " & BandSelLabel.Text
-                    ' Band is reused as the two MHz digits of the command, so it must be exactly
-                    ' two characters. "07" gives FA07000000, but "7" would give the shorter
-                    ' FA7000000. The radio is always set to the whole-MHz start, never to the
+                    ' Band is reused as the two MHz digits of the command, so "07" gives
+                    ' FA07000000. The radio is always set to the whole-MHz start, never to the
                     ' custom lower limit.
                     CurCmd = "FA" & BandSelLabel.Text & "000000"
                     RS232.WriteLine(CurCmd)
