@@ -234,6 +234,7 @@ Partial Public Class MainForm
             name_file = saveFileDialog1.FileName
             ' StreamWriter replaces an existing file of the same name.
             Dim writer As New StreamWriter(name_file)
+            Try
             writer.Write("#ZenmeFen 60" & ";Callsign" & ";Setting_name" & ";Microphone" & _
                          ";Menu_085_TXBPF" & _
                          ";Menu_125_EQ1FR" & _
@@ -425,7 +426,9 @@ Partial Public Class MainForm
                 writer.Write(FormNote.Text)
                 writer.Write(vbCrLf)
             End If
-            writer.Close()
+            Finally
+                writer.Close()
+            End Try
             ' The beep comes only after the file is closed, marking a completed export.
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
         End If
