@@ -214,7 +214,7 @@ Public Class OutsideTests
 
     <Test>
     Public Sub UploadedProfileIsListedAndApplies()
-        Dim f = Rig.Form, name = "T5 " & Date.Now.Ticks, gain = Rig.Radio("MG")
+        Dim f = Rig.Form, name = "T5 +" & Date.Now.Ticks, gain = Rig.Radio("MG")
         Rig.ShowTab(f.FT2KcomTabPage)
         Rig.Answer(DialogResult.Yes)
         f.InternetAccess.PerformClick()
@@ -223,7 +223,7 @@ Public Class OutsideTests
         Assert.That(Rig.Opened(Sub() f.OpenFT2Kweb.PerformClick()), [Is].EqualTo("http://www.radio-users.example"))
         Assert.That(f.Visible)
         Try
-            ' Upload the radio's own setting under a new name.
+            ' Upload the radio's own setting under a new name; its plus sign is sent as a plus.
             f.RtxMemCheck.Checked = True
             f.FormCallsign.Text = "XX0XX"
             f.FormSettingName.Text = name

@@ -151,25 +151,31 @@ Partial Public Class MainForm
 
             ' The band pass reply is read the same way in both branches. ReadLine blocks until a
             ' full line arrives or the port's read timeout expires.
-            RS232.WriteLine(CatPassBnd)
+            Try
+                RS232.WriteLine(CatPassBnd)
 
-            Current = RS232.ReadLine
+                Current = RS232.ReadLine
+            Catch ex As System.Exception
+                MsgBox(ex.Message)
+                MicToFt2kGroup.ValuesSecondary.Heading = Temp
+                Exit Sub
+            End Try
 
             ' Mid is 1-based, so this takes the sixth character of the reply, a digit from 0 to 5.
             ' Any other character leaves BPF as the empty string. Digit 5 is sent as "TTBF" or
             ' "3000", depending on TTBFcheck.
             Select Case Mid(Current, 6, 1)
-                Case 0
+                Case "0"
                     BPF = "050-3000"
-                Case 1
+                Case "1"
                     BPF = "100-2900"
-                Case 2
+                Case "2"
                     BPF = "200-2800"
-                Case 3
+                Case "3"
                     BPF = "300-2700"
-                Case 4
+                Case "4"
                     BPF = "400-2600"
-                Case 5
+                Case "5"
                     If TTBFcheck.Checked = True Then
                         BPF = "TTBF"
                     Else
@@ -238,22 +244,28 @@ Partial Public Class MainForm
             ProcLevel = Int((ProcLevelCursor.Value / ProcLevelCursor.Maximum) * 100)
 
         Else
-            RS232.WriteLine(CatPassBnd)
+            Try
+                RS232.WriteLine(CatPassBnd)
 
-            CurrentBpf = RS232.ReadLine
+                CurrentBpf = RS232.ReadLine
+            Catch ex As System.Exception
+                MsgBox(ex.Message)
+                MicToFt2kGroup.ValuesSecondary.Heading = Temp
+                Exit Sub
+            End Try
 
             Select Case Mid(CurrentBpf, 6, 1)
-                Case 0
+                Case "0"
                     BPF = "050-3000"
-                Case 1
+                Case "1"
                     BPF = "100-2900"
-                Case 2
+                Case "2"
                     BPF = "200-2800"
-                Case 3
+                Case "3"
                     BPF = "300-2700"
-                Case 4
+                Case "4"
                     BPF = "400-2600"
-                Case 5
+                Case "5"
                     If TTBFcheck.Checked = True Then
                         BPF = "TTBF"
                     Else
@@ -335,21 +347,21 @@ Partial Public Class MainForm
         ConnectionHandler = New System.Net.WebClient
         Try
             ConnectionHandler.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-            ' ASCII turns any non-ASCII character in the typed fields into '?'.
+            ' The typed fields are percent-encoded, so the ASCII conversion keeps them intact.
             Dim enc As System.Text.Encoding = System.Text.Encoding.ASCII
             'ENCODE TO ASCII
 
-            MydataBuffer = enc.GetBytes("Callsign=" & CallsignData & "&Setting_Name=" & SettingName & "&Microphone=" & Microphone & "&Menu_085_TXBPF=" & BPF & "&Menu_125_EQ1FR=" & MicFR1 & "&Menu_126_EQ1LV=" & MicLV1 & "&Menu_127_EQ1BW=" & MicBW1 & "&Menu_128_EQ2FR=" & MicFR2 & "&Menu_129_EQ2LV=" & MicLV2 & "&Menu_130_EQ2BW=" & MicBW2 & "&Menu_131_EQ3FR=" & MicFR3 & "&Menu_132_EQ3LV=" & MicLV3 & "&Menu_133_EQ3BW=" & MicBW3 & _
+            MydataBuffer = enc.GetBytes("Callsign=" & Uri.EscapeDataString(CallsignData) & "&Setting_Name=" & Uri.EscapeDataString(SettingName) & "&Microphone=" & Uri.EscapeDataString(Microphone) & "&Menu_085_TXBPF=" & BPF & "&Menu_125_EQ1FR=" & MicFR1 & "&Menu_126_EQ1LV=" & MicLV1 & "&Menu_127_EQ1BW=" & MicBW1 & "&Menu_128_EQ2FR=" & MicFR2 & "&Menu_129_EQ2LV=" & MicLV2 & "&Menu_130_EQ2BW=" & MicBW2 & "&Menu_131_EQ3FR=" & MicFR3 & "&Menu_132_EQ3LV=" & MicLV3 & "&Menu_133_EQ3BW=" & MicBW3 & _
                     "&Menu_134_PE1FR=" & MicPFR1 & "&Menu_135_PE1LV=" & MicPLV1 & "&Menu_136_PE1BW=" & MicPBW1 & "&Menu_137_PE2FR=" & MicPFR2 & "&Menu_138_PE2LV=" & MicPLV2 & "&Menu_139_PE2BW=" & MicPBW2 & "&Menu_140_PE3FR=" & MicPFR3 & "&Menu_141_PE3LV=" & MicPLV3 & "&Menu_142_PE3BW=" & MicPBW3 & _
-                    "&MicGain=" & MicGain & "&ProcGain=" & ProcLevel & "&Serial=" & RtxSn & "&EDSP=" & eDsp & "&Firmware=" & Firmware & "&Notes=" & Notes & "&Submit=Submit")
+                    "&MicGain=" & MicGain & "&ProcGain=" & ProcLevel & "&Serial=" & Uri.EscapeDataString(RtxSn) & "&EDSP=" & Uri.EscapeDataString(eDsp) & "&Firmware=" & Uri.EscapeDataString(Firmware) & "&Notes=" & Uri.EscapeDataString(Notes) & "&Submit=Submit")
 
             MyreturnData = ConnectionHandler.UploadData("http://www.micshare.example/insertmic.php", "POST", MydataBuffer)
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
             Dim Result As String = System.Text.Encoding.ASCII.GetString(MyreturnData)
 
-            ' This is an exact, case-sensitive search for this spelling. Because the test is > 0,
-            ' the phrase counts only when it does not start the reply.
-            If Result.IndexOf("Your submission was succesful.") > 0 Then
+            ' This is an exact, case-sensitive search for this spelling. The phrase counts
+            ' anywhere in the reply, including at its start.
+            If Result.IndexOf("Your submission was succesful.") >= 0 Then
                 MsgBox("You have exported your Microphone EQ settings succesfully into the micshare.example web server.")
             Else
                 MsgBox("There was an error accessing the micshare.example website. Unfortunately your submission failed, please try again.")
@@ -357,6 +369,7 @@ Partial Public Class MainForm
         Catch ex As System.Exception
             MsgBox(ex.Message)
         End Try
+        ConnectionHandler.Dispose()
 
         ' This runs after both success and a caught exception, so the heading saved in Temp and
         ' the group state are always restored.
@@ -473,14 +486,16 @@ Partial Public Class MainForm
             DS.Tables.Add(DT)
         Next
 
-        ' Font tags are stripped from the first table only. This needs at least one table with at
+        ' Font tags are stripped from the first table only. When a table is present, it needs at
         ' least 29 columns, numbered 0 to 28.
+        If DS.Tables.Count > 0 Then
         For ii = 0 To DS.Tables(0).Rows.Count - 1
             For jj = 0 To 28
                 DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "<font face=arial size=1/>", "")
                 DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "</font>", "")
             Next
         Next
+        End If
         Return DS
 
     End Function
