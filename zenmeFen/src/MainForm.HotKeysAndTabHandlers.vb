@@ -9,8 +9,8 @@ Partial Public Class MainForm
     Private Sub InternetAccess_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles InternetAccess.Click
         Dim AnswerforInternetQuestion As Integer
-        ' A No answer leaves the checkbox, panels and browser as they are, so the controls can
-        ' disagree with InternetAccess.Checked.
+        ' A No answer puts the checkbox back to its previous state and leaves the panels and
+        ' browser as they are.
         AnswerforInternetQuestion = MsgBox("This portion of Master Commander requires an active internet connection, are you connected to the internet?", MsgBoxStyle.YesNo, "Warning")
         If AnswerforInternetQuestion = MsgBoxResult.Yes Then
             If InternetAccess.Checked = True Then
@@ -53,6 +53,8 @@ Partial Public Class MainForm
             End If
             ' The status label is hidden on both branches once the work is done.
             CheckInternetLabel.Visible = False
+        Else
+            InternetAccess.Checked = Not InternetAccess.Checked
         End If
     End Sub
 #End Region
