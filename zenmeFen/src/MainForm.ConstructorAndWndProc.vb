@@ -103,16 +103,16 @@ Partial Public Class MainForm
 
         If m.Msg = WM_HOTKEY And m.WParam.ToInt32 = MYKEYID11 Then
             ' Ids 11, 12 and 13 send MD02, MD01 and MD03 in that order; WriteLine appends the
-            ' port's NewLine and throws if the port is not open.
-            RS232.WriteLine("MD02")
+            ' port's NewLine. While the port is closed nothing is sent.
+            If RS232.IsOpen Then RS232.WriteLine("MD02")
         End If
 
         If m.Msg = WM_HOTKEY And m.WParam.ToInt32 = MYKEYID12 Then
-            RS232.WriteLine("MD01")
+            If RS232.IsOpen Then RS232.WriteLine("MD01")
         End If
 
         If m.Msg = WM_HOTKEY And m.WParam.ToInt32 = MYKEYID13 Then
-            RS232.WriteLine("MD03")
+            If RS232.IsOpen Then RS232.WriteLine("MD03")
         End If
 
 
