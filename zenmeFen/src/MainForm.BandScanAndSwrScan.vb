@@ -33,7 +33,7 @@ Imports Microsoft.Office.Interop.Excel
 
 Partial Public Class MainForm
 
-	Private Sub BackgroundWorker3_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BKG_fmscan.RunWorkerCompleted
+	Private Sub BKG_fmscan_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BKG_fmscan.RunWorkerCompleted
 		Me.ControlBox = True
 		RptGroupBox.Enabled = True
 		RptGroupBox2.Enabled = True
@@ -70,7 +70,7 @@ Partial Public Class MainForm
 	''' <summary>
 	''' Runs whether the sweep finished or was cancelled.
 	''' </summary>
-	Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BKG_bandscan.RunWorkerCompleted
+	Private Sub BKG_bandscan_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BKG_bandscan.RunWorkerCompleted
 		ScanApparenceGroupBox.Enabled = True
 		BandSpeedGroupBox.Enabled = True
 		BandScopeStartButton.Enabled = True

@@ -267,7 +267,7 @@ Partial Public Class MainForm
 
 	End Sub
 
-	Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BKG_swr.RunWorkerCompleted
+	Private Sub BKG_swr_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BKG_swr.RunWorkerCompleted
 
 		SwrButton.Enabled = True
 		SwrBandsGroupBox.Enabled = True
