@@ -161,167 +161,167 @@ Partial Public Class MainForm
         TimerDial.Enabled = False
         Try
 
-        ' Stale replies are dropped so each ReadLine below pairs with the command written just
-        ' before it.
-        RS232.DiscardOutBuffer()
-        RS232.DiscardInBuffer()
+            ' Stale replies are dropped so each ReadLine below pairs with the command written just
+            ' before it.
+            RS232.DiscardOutBuffer()
+            RS232.DiscardInBuffer()
 
-        'Main VfoDisplay To Set TrackBar and such
-        RS232.WriteLine("FA")
-        RigReply = RS232.ReadLine()
-        ' For a reply of FA14250000 this shows 14.250.00: positions 3-4, 5-7 and 8-9.
-        MainVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
-        MainVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
+            'Main VfoDisplay To Set TrackBar and such
+            RS232.WriteLine("FA")
+            RigReply = RS232.ReadLine()
+            ' For a reply of FA14250000 this shows 14.250.00: positions 3-4, 5-7 and 8-9.
+            MainVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
+            MainVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
 
-        'Sub VfoDisplay is set separately
-        If (Not VfoAsliderButton.Checked And VfoBsliderButton.Checked) Then
+            'Sub VfoDisplay is set separately
+            If (Not VfoAsliderButton.Checked And VfoBsliderButton.Checked) Then
+                RS232.WriteLine("FB")
+                RigReply = RS232.ReadLine()
+            End If
+
+            'TuningTrackBar
+            FreqTensKhz = CInt(Mid(RigReply, 3, 4))
+
+            Select Case FreqTensKhz
+                'Set and update TuneTrackbar 160 meter range
+                Case 180 To 200
+                    TuneTrackBar.Minimum = CInt(Val(Band160low))
+                    TuneTrackBar.Maximum = CInt(Val(Band160high))
+                    'Set and update TuneTrackbar 80 meter range
+                Case 350 To 399
+                    TuneTrackBar.Minimum = CInt(Val(Band80low))
+                    TuneTrackBar.Maximum = CInt(Val(Band80high))
+                    'Set and update TuneTrackbar 40 meter range
+                Case 700 To 720
+                    TuneTrackBar.Minimum = CInt(Val(Band40low))
+                    TuneTrackBar.Maximum = CInt(Val(Band40high))
+                    'Set and update TuneTrackbar 30 meter range
+                Case 1010 To 1015
+                    TuneTrackBar.Minimum = CInt(Val(Band30low))
+                    TuneTrackBar.Maximum = CInt(Val(Band30high))
+                    'Set and update TuneTrackbar 20 meter range
+                Case 1400 To 1435
+                    TuneTrackBar.Minimum = CInt(Val(Band20low))
+                    TuneTrackBar.Maximum = CInt(Val(Band20high))
+                    'Set and update TuneTrackbar 17 meter range
+                Case 1806 To 1816
+                    TuneTrackBar.Minimum = CInt(Val(Band17low))
+                    TuneTrackBar.Maximum = CInt(Val(Band17high))
+                    'Set and update TuneTrackbar 15 meter range
+                Case 2100 To 2145
+                    TuneTrackBar.Minimum = CInt(Val(Band15low))
+                    TuneTrackBar.Maximum = CInt(Val(Band15high))
+                    'Set and update TuneTrackbar 12 meter range
+                Case 2489 To 2499
+                    TuneTrackBar.Minimum = CInt(Val(Band12low))
+                    TuneTrackBar.Maximum = CInt(Val(Band12high))
+                    'Set and update TuneTrackbar 10 meter range
+                Case 2800 To 2899
+                    TuneTrackBar.Minimum = CInt(Val(Band10low))
+                    TuneTrackBar.Maximum = CInt(Val(Band10high))
+                    'Set and update TuneTrackbar 10 meterb range
+                Case 2900 To 2970
+                    TuneTrackBar.Minimum = CInt(Val(Band10blow))
+                    TuneTrackBar.Maximum = CInt(Val(Band10bhigh))
+                    'Set and update TuneTrackbar 6 meter range
+                Case 5000 To 5099
+                    TuneTrackBar.Minimum = CInt(Val(Band6low))
+                    TuneTrackBar.Maximum = CInt(Val(Band6high))
+                Case Else
+                    'Set TuneTrackBar dynamically based on 100 kHz interval
+                    TuneTrackBar.Minimum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000)
+                    TuneTrackBar.Maximum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000 + 1000)	  'Set TuneTrackBar's 100 kHz steps +
+
+            End Select
+
+            'Set TuneTrackbar value
+            TuneTrackBar.Value = CInt(Val(Mid(RigReply, 3, 5)))
+            'Set TuningTrackbar value
+            TuningTrackBar.Value = CInt(Val(Mid(RigReply, 8, 2)))		'Set the VFO tuning rate level
+
+            'Set correct current mode button
+            RS232.WriteLine("MD0")
+            RigReply = RS232.ReadLine()
+
+            ' Matching is exact, so a reply with extra characters checks no button and leaves the
+            ' previous mode shown.
+            Select Case (RigReply)
+                Case "MD01"		'Lower Side
+                    LSBbutton.Checked = True
+                Case "MD02"		'Upper Side
+                    USBbutton.Checked = True
+                Case "MD03"		'Morse/CW
+                    Cw1Button.Checked = True
+                Case "MD04"		'Frequency Modulation
+                    FmButton.Checked = True
+                Case "MD05"		'Amplitude Modulation
+                    AmButton.Checked = True
+                Case "MD06"		'RTTY Lower
+                    RttylButton.Checked = True
+                Case "MD07"
+                    Cw2Button.Checked = True
+                Case "MD08"		'Packet
+                    PktlButton.Checked = True
+                Case "MD09"		'RTTY Upper
+                    RttyuButton.Checked = True
+                Case "MD0A"		'Packet
+                    PktfButton.Checked = True
+                Case "MD0B"		'Frequency Modulation
+                    FmnButton.Checked = True
+                Case "MD0C"		'Packet
+                    PktuButton.Checked = True
+            End Select
+
+            'Sub VfoDisplay Read
             RS232.WriteLine("FB")
             RigReply = RS232.ReadLine()
-        End If
+            SubVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
+            SubVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
 
-        'TuningTrackBar
-        FreqTensKhz = CInt(Mid(RigReply, 3, 4))
-
-        Select Case FreqTensKhz
-            'Set and update TuneTrackbar 160 meter range
-            Case 180 To 200
-                TuneTrackBar.Minimum = CInt(Val(Band160low))
-                TuneTrackBar.Maximum = CInt(Val(Band160high))
-                'Set and update TuneTrackbar 80 meter range
-            Case 350 To 399
-                TuneTrackBar.Minimum = CInt(Val(Band80low))
-                TuneTrackBar.Maximum = CInt(Val(Band80high))
-                'Set and update TuneTrackbar 40 meter range
-            Case 700 To 720
-                TuneTrackBar.Minimum = CInt(Val(Band40low))
-                TuneTrackBar.Maximum = CInt(Val(Band40high))
-                'Set and update TuneTrackbar 30 meter range
-            Case 1010 To 1015
-                TuneTrackBar.Minimum = CInt(Val(Band30low))
-                TuneTrackBar.Maximum = CInt(Val(Band30high))
-                'Set and update TuneTrackbar 20 meter range
-            Case 1400 To 1435
-                TuneTrackBar.Minimum = CInt(Val(Band20low))
-                TuneTrackBar.Maximum = CInt(Val(Band20high))
-                'Set and update TuneTrackbar 17 meter range
-            Case 1806 To 1816
-                TuneTrackBar.Minimum = CInt(Val(Band17low))
-                TuneTrackBar.Maximum = CInt(Val(Band17high))
-                'Set and update TuneTrackbar 15 meter range
-            Case 2100 To 2145
-                TuneTrackBar.Minimum = CInt(Val(Band15low))
-                TuneTrackBar.Maximum = CInt(Val(Band15high))
-                'Set and update TuneTrackbar 12 meter range
-            Case 2489 To 2499
-                TuneTrackBar.Minimum = CInt(Val(Band12low))
-                TuneTrackBar.Maximum = CInt(Val(Band12high))
-                'Set and update TuneTrackbar 10 meter range
-            Case 2800 To 2899
-                TuneTrackBar.Minimum = CInt(Val(Band10low))
-                TuneTrackBar.Maximum = CInt(Val(Band10high))
-                'Set and update TuneTrackbar 10 meterb range
-            Case 2900 To 2970
-                TuneTrackBar.Minimum = CInt(Val(Band10blow))
-                TuneTrackBar.Maximum = CInt(Val(Band10bhigh))
-                'Set and update TuneTrackbar 6 meter range
-            Case 5000 To 5099
-                TuneTrackBar.Minimum = CInt(Val(Band6low))
-                TuneTrackBar.Maximum = CInt(Val(Band6high))
-            Case Else
-                'Set TuneTrackBar dynamically based on 100 kHz interval
-                TuneTrackBar.Minimum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000)
-                TuneTrackBar.Maximum = CInt(CDbl(Mid(RigReply, 3, 2)) * 1000 + 1000)	  'Set TuneTrackBar's 100 kHz steps +
-
-        End Select
-
-        'Set TuneTrackbar value
-        TuneTrackBar.Value = CInt(Val(Mid(RigReply, 3, 5)))
-        'Set TuningTrackbar value
-        TuningTrackBar.Value = CInt(Val(Mid(RigReply, 8, 2)))		'Set the VFO tuning rate level
-
-        'Set correct current mode button
-        RS232.WriteLine("MD0")
-        RigReply = RS232.ReadLine()
-
-        ' Matching is exact, so a reply with extra characters checks no button and leaves the
-        ' previous mode shown.
-        Select Case (RigReply)
-            Case "MD01"		'Lower Side
-                LSBbutton.Checked = True
-            Case "MD02"		'Upper Side
-                USBbutton.Checked = True
-            Case "MD03"		'Morse/CW
-                Cw1Button.Checked = True
-            Case "MD04"		'Frequency Modulation
-                FmButton.Checked = True
-            Case "MD05"		'Amplitude Modulation
-                AmButton.Checked = True
-            Case "MD06"		'RTTY Lower
-                RttylButton.Checked = True
-            Case "MD07"
-                Cw2Button.Checked = True
-            Case "MD08"		'Packet
-                PktlButton.Checked = True
-            Case "MD09"		'RTTY Upper
-                RttyuButton.Checked = True
-            Case "MD0A"		'Packet
-                PktfButton.Checked = True
-            Case "MD0B"		'Frequency Modulation
-                FmnButton.Checked = True
-            Case "MD0C"		'Packet
-                PktuButton.Checked = True
-        End Select
-
-        'Sub VfoDisplay Read
-        RS232.WriteLine("FB")
-        RigReply = RS232.ReadLine()
-        SubVfoDisplay.Text = Mid(RigReply, 3, 2) & "." & Mid(RigReply, 5, 3) & "." & Mid(RigReply, 8, 2)
-        SubVfoDisplay.SelectionAlignment = HorizontalAlignment.Center
-
-        'Check on Is rig in transmit/receive (TX0; or TX1;)
-        RS232.WriteLine("TX")
-        RigReply = RS232.ReadLine()
-        'DialPttbutton
-        If (Mid(RigReply, 3, 1) = "0") Then
-            'PTT not pressed
-            RS232.WriteLine("RM1")
+            'Check on Is rig in transmit/receive (TX0; or TX1;)
+            RS232.WriteLine("TX")
             RigReply = RS232.ReadLine()
-            DialSmeter.Level = CInt(Val(Mid(RigReply, 4, 3)))
-            MainVfoDisplay.ForeColor = SampleFontLabel.ForeColor
-            DialPTTbutton.Checked = False
-        Else
-            'PTT pressed
-
-            If (CurrentRtx <> "FT 9000") Then
-                RS232.WriteLine("RM5")
+            'DialPttbutton
+            If (Mid(RigReply, 3, 1) = "0") Then
+                'PTT not pressed
+                RS232.WriteLine("RM1")
                 RigReply = RS232.ReadLine()
                 DialSmeter.Level = CInt(Val(Mid(RigReply, 4, 3)))
-                MainVfoDisplay.ForeColor = Color.BlueViolet
-                DialPTTbutton.Checked = True
+                MainVfoDisplay.ForeColor = SampleFontLabel.ForeColor
+                DialPTTbutton.Checked = False
             Else
-                ' This command is one character longer than RM5, so its level starts at position 5
-                ' instead of 4. The value sits after the echoed command in the reply.
-                RS232.WriteLine("RM08")
-                RigReply = RS232.ReadLine()
-                DialSmeter.Level = CInt(Val(Mid(RigReply, 5, 3)))
-                MainVfoDisplay.ForeColor = Color.BlueViolet
-                DialPTTbutton.Checked = True
+                'PTT pressed
+
+                If (CurrentRtx <> "FT 9000") Then
+                    RS232.WriteLine("RM5")
+                    RigReply = RS232.ReadLine()
+                    DialSmeter.Level = CInt(Val(Mid(RigReply, 4, 3)))
+                    MainVfoDisplay.ForeColor = Color.BlueViolet
+                    DialPTTbutton.Checked = True
+                Else
+                    ' This command is one character longer than RM5, so its level starts at position 5
+                    ' instead of 4. The value sits after the echoed command in the reply.
+                    RS232.WriteLine("RM08")
+                    RigReply = RS232.ReadLine()
+                    DialSmeter.Level = CInt(Val(Mid(RigReply, 5, 3)))
+                    MainVfoDisplay.ForeColor = Color.BlueViolet
+                    DialPTTbutton.Checked = True
+                End If
+
             End If
 
-        End If
+            'Let us have one check of Af gain after 10 cycles
+            If (DialRefresh = 10) Then
+                DialRefresh = 0
 
-        'Let us have one check of Af gain after 10 cycles
-        If (DialRefresh = 10) Then
-            DialRefresh = 0
-
-            ReadCurrentRtxAfGain()
-            ' Skipped for FT 950. Other rigs read both gain values.
-            If (CurrentRtx <> "FT 950") Then
-                ReadCurrentRtxAf2Gain()
+                ReadCurrentRtxAfGain()
+                ' Skipped for FT 950. Other rigs read both gain values.
+                If (CurrentRtx <> "FT 950") Then
+                    ReadCurrentRtxAf2Gain()
+                End If
+            Else
+                DialRefresh = CByte(DialRefresh + 1)
             End If
-        Else
-            DialRefresh = CByte(DialRefresh + 1)
-        End If
 
         Catch ex As TimeoutException
         Catch ex As InvalidCastException

@@ -235,197 +235,197 @@ Partial Public Class MainForm
             ' StreamWriter replaces an existing file of the same name.
             Dim writer As New StreamWriter(name_file)
             Try
-            writer.Write("#ZenmeFen 60" & ";Callsign" & ";Setting_name" & ";Microphone" & _
-                         ";Menu_085_TXBPF" & _
-                         ";Menu_125_EQ1FR" & _
-                         ";Menu_126_EQ1LV" & _
-                         ";Menu_127_EQ1BW" & _
-                         ";Menu_128_EQ2FR" & _
-                         ";Menu_129_EQ2LV" & _
-                         ";Menu_130_EQ2BW" & _
-                         ";Menu_131_EQ3FR" & _
-                         ";Menu_132_EQ3LV" & _
-                         ";Menu_133_EQ3BW" & _
-                         ";Menu_134_PE1FR" & _
-                         ";Menu_135_PE1LV" & _
-                         ";Menu_136_PE1BW" & _
-                         ";Menu_137_PE2FR" & _
-                         ";Menu_138_PE2LV" & _
-                         ";Menu_139_PE2BW" & _
-                         ";Menu_140_PE3FR" & _
-                         ";Menu_141_PE3LV" & _
-                         ";Menu_142_PE3BW" & _
-                         ";serial" & ";Edsp" & ";Firmware" & ";Note")
-            writer.Write(vbCrLf)
-            writer.Write(FormCallsign.Text & Separator)
-            writer.Write(FormSettingName.Text & Separator)
-            writer.Write(FormMicrophone.Text & Separator)
-
-            ' The radio is read live only when RtxMemCheck is checked, and the results overwrite
-            ' row 0 of Memory. Otherwise the values come from the slot chosen in FormMemory.
-            If RtxMemCheck.Checked = True Then
-                Select Case CurrentRtx
-                    Case "FT 9000"
-                        SetCatConstantEquFt9000()
-                    Case "FT 2000D"
-                        SetCatConstantEquFt2000()
-                    Case "FT 2000D PEP"
-                        SetCatConstantEquFt2000PEP()
-                    Case "FT 2000"
-                        SetCatConstantEquFt2000()
-                    Case "FT 2000 PEP"
-                        SetCatConstantEquFt2000PEP()
-                    Case "FT 950"
-                        SetCatConstantEquFt950()
-                End Select
-                ' The equalizer readers fill the shared Display* boxes. The SetCatConstantEqu*
-                ' call above must first pick the command set for CurrentRtx. A model not listed
-                ' here keeps whatever constants were set before.
-                ReadCurrentRtxEq()
-                ' These nine values must be copied out before ReadCurrentRtxProcEq runs, because
-                ' it writes the processor equalizer into the same Display* boxes.
-                Memory(0, 1) = CInt(DisplayLowFreq.Text)
-                Memory(0, 2) = CInt(DisplayMidFreq.Text)
-                Memory(0, 3) = CInt(DisplayHighFreq.Text)
-                Memory(0, 4) = CInt(DisplayLowGain.Text)
-                Memory(0, 5) = CInt(DisplayMidGain.Text)
-                Memory(0, 6) = CInt(DisplayHighGain.Text)
-                Memory(0, 7) = CInt(DisplayLowQ.Text)
-                Memory(0, 8) = CInt(DisplayMidQ.Text)
-                Memory(0, 9) = CInt(DisplayHighQ.Text)
-
-                Select Case CurrentRtx
-                    Case "FT 9000"
-                        SetCatConstantProcFt9000()
-                    Case "FT 2000D"
-                        SetCatConstantProcFt2000()
-                    Case "FT 2000D PEP"
-                        SetCatConstantProcFt2000PEP()
-                    Case "FT 2000"
-                        SetCatConstantProcFt2000()
-                    Case "FT 2000 PEP"
-                        SetCatConstantProcFt2000PEP()
-                    Case "FT 950"
-                        SetCatConstantProcFt950()
-                End Select
-                ReadCurrentRtxProcEq()
-                Memory(0, 13) = CInt(DisplayLowFreq.Text)
-                Memory(0, 14) = CInt(DisplayMidFreq.Text)
-                Memory(0, 15) = CInt(DisplayHighFreq.Text)
-                Memory(0, 16) = CInt(DisplayLowGain.Text)
-                Memory(0, 17) = CInt(DisplayMidGain.Text)
-                Memory(0, 18) = CInt(DisplayHighGain.Text)
-                Memory(0, 19) = CInt(DisplayLowQ.Text)
-                Memory(0, 20) = CInt(DisplayMidQ.Text)
-                Memory(0, 21) = CInt(DisplayHighQ.Text)
-                Dim TxBpfMemory As String
-                Dim RtxBPF As String
-                RS232.WriteLine(CatPassBnd)
-                TxBpfMemory = RS232.ReadLine
-                ' The pass band digit is the sixth character of the reply. A digit outside 0 to 5
-                ' matches no case and writes neither a field nor a separator, so the row then has
-                ' one field fewer.
-                RtxBPF = Mid(TxBpfMemory, 6, 1)
-                Select Case RtxBPF
-                    Case 0
-                        writer.Write("050-3000" & Separator)
-                    Case 1
-                        writer.Write("100-2900" & Separator)
-                    Case 2
-                        writer.Write("200-2800" & Separator)
-                    Case 3
-                        writer.Write("300-2700" & Separator)
-                    Case 4
-                        writer.Write("400-2600" & Separator)
-                    Case 5
-                        ' Value 5 is written as TTBF or 3000 according to TTBFcheck, not according
-                        ' to anything read from the radio.
-                        If (TTBFcheck.Checked = True) Then
-                            writer.Write("TTBF" & Separator)
-                        Else
-                            writer.Write("3000" & Separator)
-                        End If
-                End Select
-
-                ' Memory keeps three frequencies in columns 1-3, three gains in 4-6 and three Q
-                ' values in 7-9. The file wants each band as frequency, level, bandwidth, so the
-                ' order 1,4,7 then 2,5,8 then 3,6,9 matches EQ1FR, EQ1LV, EQ1BW and so on.
-                writer.Write(Memory(0, 1) & Separator)
-                writer.Write(Memory(0, 4) & Separator)
-                writer.Write(Memory(0, 7) & Separator)
-                writer.Write(Memory(0, 2) & Separator)
-                writer.Write(Memory(0, 5) & Separator)
-                writer.Write(Memory(0, 8) & Separator)
-                writer.Write(Memory(0, 3) & Separator)
-                writer.Write(Memory(0, 6) & Separator)
-                writer.Write(Memory(0, 9) & Separator)
-
-                ' The processor equalizer uses the same layout shifted by 12 (columns 13-21) and
-                ' fills the PE columns.
-                writer.Write(Memory(0, 13) & Separator)
-                writer.Write(Memory(0, 16) & Separator)
-                writer.Write(Memory(0, 19) & Separator)
-                writer.Write(Memory(0, 14) & Separator)
-                writer.Write(Memory(0, 17) & Separator)
-                writer.Write(Memory(0, 20) & Separator)
-                writer.Write(Memory(0, 15) & Separator)
-                writer.Write(Memory(0, 18) & Separator)
-                writer.Write(Memory(0, 21) & Separator)
-                writer.Write(FormRtxSn.Text & Separator)
-                writer.Write(FormEdsp.Text & Separator)
-                writer.Write(FormFirmware.Text & Separator)
-                writer.Write(FormNote.Text)
+                writer.Write("#ZenmeFen 60" & ";Callsign" & ";Setting_name" & ";Microphone" & _
+                             ";Menu_085_TXBPF" & _
+                             ";Menu_125_EQ1FR" & _
+                             ";Menu_126_EQ1LV" & _
+                             ";Menu_127_EQ1BW" & _
+                             ";Menu_128_EQ2FR" & _
+                             ";Menu_129_EQ2LV" & _
+                             ";Menu_130_EQ2BW" & _
+                             ";Menu_131_EQ3FR" & _
+                             ";Menu_132_EQ3LV" & _
+                             ";Menu_133_EQ3BW" & _
+                             ";Menu_134_PE1FR" & _
+                             ";Menu_135_PE1LV" & _
+                             ";Menu_136_PE1BW" & _
+                             ";Menu_137_PE2FR" & _
+                             ";Menu_138_PE2LV" & _
+                             ";Menu_139_PE2BW" & _
+                             ";Menu_140_PE3FR" & _
+                             ";Menu_141_PE3LV" & _
+                             ";Menu_142_PE3BW" & _
+                             ";serial" & ";Edsp" & ";Firmware" & ";Note")
                 writer.Write(vbCrLf)
-            Else
-                Dim TxBpfMemory As String
-                Dim RtxBPF As String
-                RS232.WriteLine(CatPassBnd)
-                TxBpfMemory = RS232.ReadLine
-                RtxBPF = Mid(TxBpfMemory, 6, 1)
-                Select Case RtxBPF
-                    Case 0
-                        writer.Write("050-3000" & Separator)
-                    Case 1
-                        writer.Write("100-2900" & Separator)
-                    Case 2
-                        writer.Write("200-2800" & Separator)
-                    Case 3
-                        writer.Write("300-2700" & Separator)
-                    Case 4
-                        writer.Write("400-2600" & Separator)
-                    Case 5
-                        If (TTBFcheck.Checked = True) Then
-                            writer.Write("TTBF" & Separator)
-                        Else
-                            writer.Write("3000" & Separator)
-                        End If
-                End Select
-                ' The row index is the FormMemory slot, and the column order is the same as in the
-                ' live branch.
-                writer.Write(Memory((CInt(FormMemory.Value)), 1) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 4) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 7) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 2) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 5) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 8) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 3) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 6) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 9) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 13) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 16) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 19) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 14) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 17) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 20) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 15) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 18) & Separator)
-                writer.Write(Memory((CInt(FormMemory.Value)), 21) & Separator)
-                writer.Write(FormRtxSn.Text & Separator)
-                writer.Write(FormEdsp.Text & Separator)
-                writer.Write(FormFirmware.Text & Separator)
-                writer.Write(FormNote.Text)
-                writer.Write(vbCrLf)
-            End If
+                writer.Write(FormCallsign.Text & Separator)
+                writer.Write(FormSettingName.Text & Separator)
+                writer.Write(FormMicrophone.Text & Separator)
+
+                ' The radio is read live only when RtxMemCheck is checked, and the results overwrite
+                ' row 0 of Memory. Otherwise the values come from the slot chosen in FormMemory.
+                If RtxMemCheck.Checked = True Then
+                    Select Case CurrentRtx
+                        Case "FT 9000"
+                            SetCatConstantEquFt9000()
+                        Case "FT 2000D"
+                            SetCatConstantEquFt2000()
+                        Case "FT 2000D PEP"
+                            SetCatConstantEquFt2000PEP()
+                        Case "FT 2000"
+                            SetCatConstantEquFt2000()
+                        Case "FT 2000 PEP"
+                            SetCatConstantEquFt2000PEP()
+                        Case "FT 950"
+                            SetCatConstantEquFt950()
+                    End Select
+                    ' The equalizer readers fill the shared Display* boxes. The SetCatConstantEqu*
+                    ' call above must first pick the command set for CurrentRtx. A model not listed
+                    ' here keeps whatever constants were set before.
+                    ReadCurrentRtxEq()
+                    ' These nine values must be copied out before ReadCurrentRtxProcEq runs, because
+                    ' it writes the processor equalizer into the same Display* boxes.
+                    Memory(0, 1) = CInt(DisplayLowFreq.Text)
+                    Memory(0, 2) = CInt(DisplayMidFreq.Text)
+                    Memory(0, 3) = CInt(DisplayHighFreq.Text)
+                    Memory(0, 4) = CInt(DisplayLowGain.Text)
+                    Memory(0, 5) = CInt(DisplayMidGain.Text)
+                    Memory(0, 6) = CInt(DisplayHighGain.Text)
+                    Memory(0, 7) = CInt(DisplayLowQ.Text)
+                    Memory(0, 8) = CInt(DisplayMidQ.Text)
+                    Memory(0, 9) = CInt(DisplayHighQ.Text)
+
+                    Select Case CurrentRtx
+                        Case "FT 9000"
+                            SetCatConstantProcFt9000()
+                        Case "FT 2000D"
+                            SetCatConstantProcFt2000()
+                        Case "FT 2000D PEP"
+                            SetCatConstantProcFt2000PEP()
+                        Case "FT 2000"
+                            SetCatConstantProcFt2000()
+                        Case "FT 2000 PEP"
+                            SetCatConstantProcFt2000PEP()
+                        Case "FT 950"
+                            SetCatConstantProcFt950()
+                    End Select
+                    ReadCurrentRtxProcEq()
+                    Memory(0, 13) = CInt(DisplayLowFreq.Text)
+                    Memory(0, 14) = CInt(DisplayMidFreq.Text)
+                    Memory(0, 15) = CInt(DisplayHighFreq.Text)
+                    Memory(0, 16) = CInt(DisplayLowGain.Text)
+                    Memory(0, 17) = CInt(DisplayMidGain.Text)
+                    Memory(0, 18) = CInt(DisplayHighGain.Text)
+                    Memory(0, 19) = CInt(DisplayLowQ.Text)
+                    Memory(0, 20) = CInt(DisplayMidQ.Text)
+                    Memory(0, 21) = CInt(DisplayHighQ.Text)
+                    Dim TxBpfMemory As String
+                    Dim RtxBPF As String
+                    RS232.WriteLine(CatPassBnd)
+                    TxBpfMemory = RS232.ReadLine
+                    ' The pass band digit is the sixth character of the reply. A digit outside 0 to 5
+                    ' matches no case and writes neither a field nor a separator, so the row then has
+                    ' one field fewer.
+                    RtxBPF = Mid(TxBpfMemory, 6, 1)
+                    Select Case RtxBPF
+                        Case 0
+                            writer.Write("050-3000" & Separator)
+                        Case 1
+                            writer.Write("100-2900" & Separator)
+                        Case 2
+                            writer.Write("200-2800" & Separator)
+                        Case 3
+                            writer.Write("300-2700" & Separator)
+                        Case 4
+                            writer.Write("400-2600" & Separator)
+                        Case 5
+                            ' Value 5 is written as TTBF or 3000 according to TTBFcheck, not according
+                            ' to anything read from the radio.
+                            If (TTBFcheck.Checked = True) Then
+                                writer.Write("TTBF" & Separator)
+                            Else
+                                writer.Write("3000" & Separator)
+                            End If
+                    End Select
+
+                    ' Memory keeps three frequencies in columns 1-3, three gains in 4-6 and three Q
+                    ' values in 7-9. The file wants each band as frequency, level, bandwidth, so the
+                    ' order 1,4,7 then 2,5,8 then 3,6,9 matches EQ1FR, EQ1LV, EQ1BW and so on.
+                    writer.Write(Memory(0, 1) & Separator)
+                    writer.Write(Memory(0, 4) & Separator)
+                    writer.Write(Memory(0, 7) & Separator)
+                    writer.Write(Memory(0, 2) & Separator)
+                    writer.Write(Memory(0, 5) & Separator)
+                    writer.Write(Memory(0, 8) & Separator)
+                    writer.Write(Memory(0, 3) & Separator)
+                    writer.Write(Memory(0, 6) & Separator)
+                    writer.Write(Memory(0, 9) & Separator)
+
+                    ' The processor equalizer uses the same layout shifted by 12 (columns 13-21) and
+                    ' fills the PE columns.
+                    writer.Write(Memory(0, 13) & Separator)
+                    writer.Write(Memory(0, 16) & Separator)
+                    writer.Write(Memory(0, 19) & Separator)
+                    writer.Write(Memory(0, 14) & Separator)
+                    writer.Write(Memory(0, 17) & Separator)
+                    writer.Write(Memory(0, 20) & Separator)
+                    writer.Write(Memory(0, 15) & Separator)
+                    writer.Write(Memory(0, 18) & Separator)
+                    writer.Write(Memory(0, 21) & Separator)
+                    writer.Write(FormRtxSn.Text & Separator)
+                    writer.Write(FormEdsp.Text & Separator)
+                    writer.Write(FormFirmware.Text & Separator)
+                    writer.Write(FormNote.Text)
+                    writer.Write(vbCrLf)
+                Else
+                    Dim TxBpfMemory As String
+                    Dim RtxBPF As String
+                    RS232.WriteLine(CatPassBnd)
+                    TxBpfMemory = RS232.ReadLine
+                    RtxBPF = Mid(TxBpfMemory, 6, 1)
+                    Select Case RtxBPF
+                        Case 0
+                            writer.Write("050-3000" & Separator)
+                        Case 1
+                            writer.Write("100-2900" & Separator)
+                        Case 2
+                            writer.Write("200-2800" & Separator)
+                        Case 3
+                            writer.Write("300-2700" & Separator)
+                        Case 4
+                            writer.Write("400-2600" & Separator)
+                        Case 5
+                            If (TTBFcheck.Checked = True) Then
+                                writer.Write("TTBF" & Separator)
+                            Else
+                                writer.Write("3000" & Separator)
+                            End If
+                    End Select
+                    ' The row index is the FormMemory slot, and the column order is the same as in the
+                    ' live branch.
+                    writer.Write(Memory((CInt(FormMemory.Value)), 1) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 4) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 7) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 2) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 5) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 8) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 3) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 6) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 9) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 13) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 16) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 19) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 14) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 17) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 20) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 15) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 18) & Separator)
+                    writer.Write(Memory((CInt(FormMemory.Value)), 21) & Separator)
+                    writer.Write(FormRtxSn.Text & Separator)
+                    writer.Write(FormEdsp.Text & Separator)
+                    writer.Write(FormFirmware.Text & Separator)
+                    writer.Write(FormNote.Text)
+                    writer.Write(vbCrLf)
+                End If
             Finally
                 writer.Close()
             End Try

@@ -489,12 +489,12 @@ Partial Public Class MainForm
         ' Font tags are stripped from the first table only. When a table is present, it needs at
         ' least 29 columns, numbered 0 to 28.
         If DS.Tables.Count > 0 Then
-        For ii = 0 To DS.Tables(0).Rows.Count - 1
-            For jj = 0 To 28
-                DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "<font face=arial size=1/>", "")
-                DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "</font>", "")
+            For ii = 0 To DS.Tables(0).Rows.Count - 1
+                For jj = 0 To 28
+                    DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "<font face=arial size=1/>", "")
+                    DS.Tables(0).Rows(ii)(jj) = Replace(DS.Tables(0).Rows(ii)(jj), "</font>", "")
+                Next
             Next
-        Next
         End If
         Return DS
 
