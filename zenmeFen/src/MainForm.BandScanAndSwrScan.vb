@@ -140,6 +140,9 @@ Partial Public Class MainForm
 		gp.Fill = New Fill(Color.Lavender, Color.White, 90.0F)
 		BandGraphControl.AxisChange()
 
+		' The VFO choice is read once, on the UI thread: its group stays disabled while the scan runs.
+		Dim ScanOnVfoA As Boolean = CBool(Me.Invoke(New Func(Of Boolean)(Function() ScanA.Checked)))
+
 		'SCAN EVERY ITEM
 		Do
 			' The jump from 255 down to 0 just left of the range draws a vertical marker where
@@ -158,7 +161,7 @@ Partial Public Class MainForm
 				' length.
 				StrFreq = i.ToString.PadLeft(5, "0"c)
 
-				If CBool(Me.Invoke(New Func(Of Boolean)(Function() ScanA.Checked))) = True Then
+				If ScanOnVfoA = True Then
 					RS232.WriteLine("FA" & Band & StrFreq & "0")
 					RS232.WriteLine("SM0")
 				Else
