@@ -42,6 +42,11 @@ Public Class ScopeTests
         Dim f = Rig.Form
         Rig.ShowTab(f.PanoramicTabPage)
         Assert.That(f.ScanBand20.Checked)
+        ' Before any sweep the S 9 label and its line stand at 127 of the 0-255 scale, inside the chart.
+        Dim pane = f.BandGraphControl.GraphPane
+        For Each s9 In pane.GraphObjList.Take(2)
+            Assert.That(s9.Location.Transform(pane).Y, [Is].InRange(pane.Chart.Rect.Top, pane.Chart.Rect.Bottom))
+        Next
         Click(f.BandSpeed4)
         Click(f.ScanA)
         Dim m = Rig.Mark()

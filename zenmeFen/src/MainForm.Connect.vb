@@ -679,8 +679,11 @@ Partial Public Class MainForm
             WriteLogToDisk(ex.ToString)
 
 
-            RS232.DiscardInBuffer()
-            RS232.DiscardOutBuffer()
+            ' A port that failed before or while opening has no buffers to clear.
+            If RS232.IsOpen Then
+                RS232.DiscardInBuffer()
+                RS232.DiscardOutBuffer()
+            End If
             RS232.Dispose()
             RS232.Close()
             A_Connect.Visible = True

@@ -112,20 +112,20 @@ Partial Public Class MainForm
         spectrumgraphpaneS9.FontSpec.IsBold = True 'some tweaking makes S9 label looks good
         spectrumgraphpaneS9.FontSpec.IsItalic = True 'some tweaking makes S9 label looks good
         ' It should always be clipped to the chart rect in any case
-        spectrumgraphpaneS9.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        spectrumgraphpaneS9.Location.CoordinateFrame = CoordType.XChartFractionYScale
         spectrumgraphpaneS9.IsClippedToChartRect = True
         spectrumgraphpane.GraphObjList.Add(spectrumgraphpaneS9) 'Add s9 label
 
         Dim lineS9 As New LineObj(Color.Red, 0, 127, 80, 127) 'Set the red line location from (0,127) to (80,127)
-        lineS9.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        lineS9.Location.CoordinateFrame = CoordType.XChartFractionYScale
         spectrumgraphpane.GraphObjList.Add(lineS9) 'Add s9 line
 
         Dim LineDb0 As New LineObj(Color.Red, 0, 0, 80, 0) 'Set the red line location from (0,0) to (80,0)
-        LineDb0.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        LineDb0.Location.CoordinateFrame = CoordType.XChartFractionYScale
         spectrumgraphpane.GraphObjList.Add(LineDb0) 'Add 0 dB line
 
         Dim LineDb255 As New LineObj(Color.Red, 0, 255, 80, 255) 'Set the red line location from (0,255) to (80,255)
-        LineDb255.Location.CoordinateFrame = CoordType.XChartFractionYPaneFraction
+        LineDb255.Location.CoordinateFrame = CoordType.XChartFractionYScale
         spectrumgraphpane.GraphObjList.Add(LineDb255) 'Add 255 line
 
         'Set grid vertical
@@ -1002,12 +1002,13 @@ Partial Public Class MainForm
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         'guess the serial port from current Windows/HAL installed com/rs232 port
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        For PortIndex As Byte = 0 To My.Computer.Ports.SerialPortNames.Count - 1
+        For PortIndex As Integer = 0 To My.Computer.Ports.SerialPortNames.Count - 1
             ComPortListBox.Items.Add(My.Computer.Ports.SerialPortNames(PortIndex))
         Next
         ' The saved value is a position in the list just built, not a port name. If ports have
-        ' been added or removed since it was saved, the same index can pick a different port.
-        ComPortListBox.SelectedIndex = My.Settings.ComPreset
+        ' been added or removed since it was saved, the same index can pick a different port, and
+        ' one past the end of the list selects none.
+        If My.Settings.ComPreset < ComPortListBox.Items.Count Then ComPortListBox.SelectedIndex = My.Settings.ComPreset
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         'deserialize last Rtx default baudrate
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
