@@ -35,6 +35,17 @@ Public Class OutsideTests
         Dim before = Wavs()
         Rig.Form.SayFreqButton.PerformClick()
         Assert.That(Spoken(before), [Is].EqualTo({"Frequency, " & Rig.Radio("FA").Substring(0, 7)}))
+        ' A radio switched off answers nothing, and nothing is spoken.
+        before = Wavs()
+        AtRadio("PS0")
+        Try
+            Rig.Form.SayFreqButton.PerformClick()
+            Rig.Form.SaySignalButton.PerformClick()
+            Rig.Form.SayModeButton.PerformClick()
+        Finally
+            AtRadio("PS1")
+        End Try
+        Assert.That(Spoken(before), [Is].Empty)
     End Sub
 
     <Test>
@@ -231,9 +242,27 @@ Public Class OutsideTests
             Rig.Said.Clear()
             f.WebExportButton.PerformClick()
             Assert.That(Rig.Said, Has.Some.StartsWith("You have exported your Microphone EQ settings succesfully"))
-            CType(Rig.Field(f.WebDownList, "Face"), Button).PerformClick()
+            ' Another user's profile with its first EQ gain at -3 dB.
+            Using web As New Net.WebClient()
+                web.UploadValues("http://www.micshare.example/insertmic.php", New Specialized.NameValueCollection From {{"Setting_Name", name & "-3"}, {"Menu_126_EQ1LV", "-3"}})
+            End Using
+            Dim download = CType(Rig.Field(f.WebDownList, "Face"), Button)
+            download.PerformClick()
             Dim row = f.WebMicSettingGrid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(2).Value) = name)
             Assert.That({row.Cells(1).Value, row.Cells(27).Value}, [Is].EqualTo({"XX0XX", CStr(percent)}))
+            Assert.That(f.WebMicSettingGrid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(2).Value) = name & "-3").Cells(9).Value, [Is].EqualTo("-3"))
+            ' With the site down the error is shown, and the list comes back to be downloaded again.
+            Dim site = Process.GetProcessById(CInt(File.ReadAllText(Path.Combine(Environment.GetEnvironmentVariable("ZENMEFEN_WEB_DATA"), "server.pid"))))
+            site.Kill()
+            site.WaitForExit()
+            Rig.Said.Clear()
+            Try
+                download.PerformClick()
+            Finally
+                Process.Start("sh", "stubs/web/web.sh start").WaitForExit()
+            End Try
+            Assert.That(Rig.Said, Has.Some.StartsWith("Error reading the mic list"))
+            Assert.That(f.WebMicSettingGrid.Enabled And f.LoadWebSettingConfirm.Visible And f.WebMicListGroup.ValuesPrimary.Description = "")
             ' Apply it after the radio's mic gain was turned: the shared percentage comes back.
             AtRadio("MG200")
             f.WebMicSettingGrid.CurrentCell = row.Cells(0)

@@ -16,7 +16,12 @@ Partial Public Class MainForm
         ' " or "Modo, " is spoken.
         RS232.WriteLine("MD0")
         Dim Modb As String
-        Dim Mode As String = RS232.ReadLine()
+        Dim Mode As String
+        Try
+            Mode = RS232.ReadLine()
+        Catch ex As TimeoutException
+            Exit Sub
+        End Try
         Modb = ""
 
         Select Case Mode

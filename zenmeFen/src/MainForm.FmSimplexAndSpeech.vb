@@ -442,9 +442,14 @@ Partial Public Class MainForm
 	Private Sub SayFreqButton_Click(sender As Object, e As EventArgs) Handles SayFreqButton.Click
 		vox.Rate = RateOfSpeech
 		RS232.WriteLine("FA")
-		' ReadLine blocks until a NewLine arrives or ReadTimeout expires, and a timeout exception
-		' is not caught here.
-		Dim freqstring As String = RS232.ReadLine()
+		' ReadLine blocks until a NewLine arrives or ReadTimeout expires. A radio that does not
+		' answer in time leaves nothing to speak.
+		Dim freqstring As String
+		Try
+			freqstring = RS232.ReadLine()
+		Catch ex As TimeoutException
+			Exit Sub
+		End Try
 		If LanguageButton.Text = "English" Then
 			' Mid skips the first two characters and takes the next seven. A reply shaped like the
 			' commands above, "FA29520000", is spoken as "2952000". Mid returns a shorter string
@@ -458,7 +463,12 @@ Partial Public Class MainForm
 	Private Sub SaySignalButton_Click(sender As Object, e As EventArgs) Handles SaySignalButton.Click
 		vox.Rate = RateOfSpeech
 		RS232.WriteLine("RM1") 'S-meter from 0 to 255
-		Dim smeter As String = RS232.ReadLine()
+		Dim smeter As String
+		Try
+			smeter = RS232.ReadLine()
+		Catch ex As TimeoutException
+			Exit Sub
+		End Try
 		' Val returns 0 for empty or non-numeric text. Readings above 255 are also shown as 0, so
 		' both are spoken in the lowest band.
 		If Val(Mid(smeter, 4, 3)) > 255 Then
