@@ -20,6 +20,9 @@ namespace Microsoft.Office.Interop.Excel
         public Range Cells { get { return ((Worksheet)ActiveWorkbook.ActiveSheet).Cells; } }
 
         public bool Visible { get; set; }
+
+        /// <summary>Closes Excel: its workbooks are dropped unsaved.</summary>
+        public void Quit() { Workbooks = new Workbooks(this); ActiveWorkbook = null; }
     }
 
     public class Workbooks

@@ -105,6 +105,9 @@ Partial Public Class MainForm
             xlapp.Workbooks.Open(savefile.FileName)
             xlapp.Visible = True
             My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Beep)
+        Else
+            ' Nothing is shown when the save is cancelled, so the hidden Excel is closed.
+            xlapp.Quit()
         End If
 
     End Sub
